@@ -1,0 +1,69 @@
+Namespace AddMarker
+Partial Class MarkerForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbt_MetodaSkalowania002 As RadioButton
+    Friend WithEvents bkt_00_MarkerKolor As Button
+    Friend WithEvents cmt_MarkeryPosrednieA As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents cmt_MarkerStronyA As ComboBox
+    Friend WithEvents Panel9 As Panel
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents cmt_MarkeryPosrednieB As ComboBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents cmt_MarkerStronyB As ComboBox
+    Friend WithEvents GradientLabel5 As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents cmt_MarkerStronyC As ComboBox
+    Friend WithEvents GradientLabel6 As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents cmt_MarkerStronyD As ComboBox
+    Friend WithEvents GradientLabel7 As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents TableLayoutPanel4 As TableLayoutPanel
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents cmt_MarkerStronyE As ComboBox
+    Friend WithEvents GradientLabel8 As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents Lbl_StatusLicencji As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents GroupBarItemOpcje As Syncfusion.Windows.Forms.Tools.GroupBarItem
+    Friend WithEvents ButtonX_Wykonaj As System.Windows.Forms.Button
+    Friend WithEvents ButtonX_Otworz As System.Windows.Forms.Button
+    Friend WithEvents lbl_Trial As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TableLayoutPanel5 As TableLayoutPanel
+    Friend WithEvents lbl_Podglad As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents GradientLabel12 As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents tlp_SposobSkalowania As TableLayoutPanel
+    Friend WithEvents rbf_SkalowanieSzerWys000 As RadioButton
+    Friend WithEvents rbf_SkalowanieSzerWys001 As RadioButton
+    Friend WithEvents rbf_SkalowanieSzerWys002 As RadioButton
+    Friend WithEvents glbl_Skalowanie2 As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents GradientLabel1 As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents glbl_SzerWys As Syncfusion.Windows.Forms.Tools.GradientLabel
+    Friend WithEvents rbt_MetodaSkalowania000 As RadioButton
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents ToolStripStatusLabel4 As ToolStripStatusLabel
+    Friend WithEvents ProgressBarX2File As Syncfusion.Windows.Forms.Tools.StatusStripProgressBar
+    Friend WithEvents Lbl_IloscStron As Label
+    Friend WithEvents btn_Lupka As Syncfusion.Windows.Forms.Tools.CheckBoxAdv
+    Friend WithEvents btn_PaskiPrzewijania As Syncfusion.Windows.Forms.Tools.CheckBoxAdv
+End Class
+End Namespace
