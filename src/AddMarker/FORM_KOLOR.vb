@@ -37,7 +37,7 @@ Public Class Form_Kolor
         If wczytywanieKolor Then Exit Sub
         If rb_CMYK.Checked Then
             SpotColorManager.IsDrawingPreview = True
-            SpotColorManager.WinnerDark = False
+            SpotColorManager.Crop_Marks_C = False
             ' Full tint outside spot mode.
             SpotColorManager.DefaultAlpha = CByte(100)
             SpotColorManager.RowCount = CInt(nudC.Value)
@@ -48,7 +48,7 @@ Public Class Form_Kolor
 
         If rb_RGB.Checked Then
             SpotColorManager.IsDrawingPreview = False
-            SpotColorManager.WinnerDark = False
+            SpotColorManager.Crop_Marks_C = False
             SpotColorManager.DefaultAlpha = CByte(100)
             SpotColorManager.StepCount = CInt(nudR.Value)
             SpotColorManager.RetryCount = CInt(nudG.Value)
@@ -59,12 +59,12 @@ Public Class Form_Kolor
             ' An empty name and the reserved all-separations name are both rejected. The message
             ' is shown and nothing is drawn, so the previous preview stays on screen.
             If CBox_ListaSpot.Text = "" Or CBox_ListaSpot.Text = My.Resources.LocalizedStrings.txtDuze Then
-                SpotColorManager.MyMsg(My.Resources.LocalizedStrings.txtBledna_nazwa_koloru, My.Resources.LocalizedStrings.txtBlad, "33", "", "", "x"c, False)
+                SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtBledna_nazwa_koloru, My.Resources.LocalizedStrings.txtBlad, "33", "", "", "x"c, False)
                 CBox_ListaSpot.Focus()
                 Exit Sub
             End If
             SpotColorManager.SpotColorName = CBox_ListaSpot.Text
-            SpotColorManager.WinnerDark = True
+            SpotColorManager.Crop_Marks_C = True
             SpotColorManager.DefaultAlpha = CByte(SliderTinta.Value)
             SpotColorManager.RowCount = CInt(nudC.Value)
             SpotColorManager.SpotIndex = CInt(nudM.Value)
@@ -74,7 +74,7 @@ Public Class Form_Kolor
 
         If rb_ALL.Checked Then
             SpotColorManager.SpotColorName = My.Resources.LocalizedStrings.txtDuze
-            SpotColorManager.WinnerDark = True
+            SpotColorManager.Crop_Marks_C = True
             SpotColorManager.DefaultAlpha = CByte(100)
             SpotColorManager.RowCount = 100
             SpotColorManager.SpotIndex = 100
@@ -182,7 +182,7 @@ Public Class Form_Kolor
 
         If rb_CMYK.Checked Then
             SpotColorManager.IsDrawingPreview = True
-            SpotColorManager.WinnerDark = False
+            SpotColorManager.Crop_Marks_C = False
             SpotColorManager.DefaultAlpha = CByte(100)
             SpotColorManager.RowCount = CInt(nudC.Value)
             SpotColorManager.SpotIndex = CInt(nudM.Value)
@@ -197,7 +197,7 @@ Public Class Form_Kolor
         End If
         If rb_RGB.Checked Then
             SpotColorManager.IsDrawingPreview = False
-            SpotColorManager.WinnerDark = False
+            SpotColorManager.Crop_Marks_C = False
             SpotColorManager.DefaultAlpha = CByte(100)
             SpotColorManager.StepCount = CInt(nudR.Value)
             SpotColorManager.RetryCount = CInt(nudG.Value)
@@ -205,12 +205,12 @@ Public Class Form_Kolor
         End If
         If rb_SPOT.Checked Then
             If CBox_ListaSpot.Text = "" Or CBox_ListaSpot.Text = My.Resources.LocalizedStrings.txtDuze Then
-                SpotColorManager.MyMsg(My.Resources.LocalizedStrings.txtBledna_nazwa_koloru, My.Resources.LocalizedStrings.txtBlad, "33", "", "", "x"c, False)
+                SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtBledna_nazwa_koloru, My.Resources.LocalizedStrings.txtBlad, "33", "", "", "x"c, False)
                 CBox_ListaSpot.Focus()
                 Exit Sub
             End If
             SpotColorManager.SpotColorName = CBox_ListaSpot.Text
-            SpotColorManager.WinnerDark = True
+            SpotColorManager.Crop_Marks_C = True
             SpotColorManager.DefaultAlpha = CByte(SliderTinta.Value)
             SpotColorManager.RowCount = CInt(nudC.Value)
             SpotColorManager.SpotIndex = CInt(nudM.Value)
@@ -219,7 +219,7 @@ Public Class Form_Kolor
         End If
         If rb_ALL.Checked Then
             SpotColorManager.SpotColorName = My.Resources.LocalizedStrings.txtDuze
-            SpotColorManager.WinnerDark = True
+            SpotColorManager.Crop_Marks_C = True
             SpotColorManager.DefaultAlpha = CByte(100)
             SpotColorManager.RowCount = 100
             SpotColorManager.SpotIndex = 100
@@ -243,7 +243,7 @@ Public Class Form_Kolor
         SpotColorManager.StepCount = _lastR
         SpotColorManager.RetryCount = _lastG
         SpotColorManager.ColumnCount = _lastB
-        SpotColorManager.WinnerDark = _lastDodatek
+        SpotColorManager.Crop_Marks_C = _lastDodatek
         SpotColorManager.SpotColorName = _lastSName
         SpotColorManager.DefaultAlpha = _lastImin
         SpotColorManager.IsDrawingPreview = _lastCMYK
@@ -309,7 +309,7 @@ Public Class Form_Kolor
         wczytywanieKolor = True
         _czytajKolor = True
         If CBox_ListaSpot.Text = "" Or CBox_ListaSpot.Text = My.Resources.LocalizedStrings.txtDuze Then
-            SpotColorManager.MyMsg(My.Resources.LocalizedStrings.txtBledna_nazwa_koloru, My.Resources.LocalizedStrings.txtBlad, "33", "", "", "!"c, False)
+            SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtBledna_nazwa_koloru, My.Resources.LocalizedStrings.txtBlad, "33", "", "", "!"c, False)
             CBox_ListaSpot.Focus()
             wczytywanieKolor = False
             Exit Sub
@@ -361,7 +361,7 @@ Public Class Form_Kolor
         _lastR = CByte(SpotColorManager.StepCount)
         _lastG = CByte(SpotColorManager.RetryCount)
         _lastB = CByte(SpotColorManager.ColumnCount)
-        _lastDodatek = SpotColorManager.WinnerDark
+        _lastDodatek = SpotColorManager.Crop_Marks_C
         _lastSName = SpotColorManager.SpotColorName
         _lastImin = SpotColorManager.DefaultAlpha
         _lastCMYK = SpotColorManager.IsDrawingPreview
@@ -449,7 +449,7 @@ Public Class Form_Kolor
                         SpotColorManager.LineCount = CInt(tmpCzarnyWTmp * 100.0F)
                     End If
                 End If
-                SpotColorManager.WinnerDark = False
+                SpotColorManager.Crop_Marks_C = False
                 SpotColorManager.IsDrawingPreview = True
                 ' The guard stays on while the eight controls are filled, so their handlers do not
                 ' redraw the preview eight times.
@@ -477,7 +477,7 @@ Public Class Form_Kolor
 
         If Not wczytywanieKolor Then
             If rb_SPOT.Checked Then
-                SpotColorManager.WinnerDark = True
+                SpotColorManager.Crop_Marks_C = True
                 Dim partsc() As String
                 Try
                     partsc = Split(SpotColorManager.SpotColorDefinitions(CBox_ListaSpot.Text).ToString, " ")
@@ -542,7 +542,7 @@ Public Class Form_Kolor
             If rb_ALL.Checked Then
 
                 ' Pokaz_kolor sets the name, tint and components for this mode.
-                SpotColorManager.WinnerDark = True
+                SpotColorManager.Crop_Marks_C = True
                 Pokaz_kolor()
 
             End If
@@ -597,7 +597,7 @@ Public Class Form_Kolor
                     SpotColorManager.RetryCount = CInt((255 * (1 - (SpotColorManager.SpotIndex / 100)) * (1 - (SpotColorManager.LineCount / 100))))
                     SpotColorManager.ColumnCount = CInt((255 * (1 - (SpotColorManager.ItemCount / 100)) * (1 - (SpotColorManager.LineCount / 100))))
                 End If
-                SpotColorManager.WinnerDark = False
+                SpotColorManager.Crop_Marks_C = False
                 SpotColorManager.IsDrawingPreview = False
                 wczytywanieKolor = True
                 nudR.Value = CInt(SpotColorManager.StepCount)

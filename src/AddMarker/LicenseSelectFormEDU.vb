@@ -47,7 +47,7 @@ Public Class LicenseSelectFormEDU
             Me.Cursor = Cursors.WaitCursor
 
             ' try to activate the local license
-            AppMyServices.MyServices.Application.HasValidLicense(Me.serverAddressText.Text, Convert.ToInt32(Me.serverPortUpDown.Value))
+            AppMyServices.MyServices.Application.ActivateFloatingLicense(Me.serverAddressText.Text, Convert.ToInt32(Me.serverPortUpDown.Value))
 
             Me.Cursor = Cursors.Default
         End If
@@ -56,7 +56,7 @@ Public Class LicenseSelectFormEDU
 
 
     Private Sub pricingPageLinkLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AppMyServices.MyServices.Application.ActivateEgzamin()
+        AppMyServices.MyServices.Application.ActivateUserLicense()
         Me.Close()
 
 
@@ -69,7 +69,7 @@ Public Class LicenseSelectFormEDU
 
     Private Sub ButtonEgzamin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonEgzamin.Click
 
-        AppMyServices.MyServices.Application.ActivateEgzamin()
+        AppMyServices.MyServices.Application.ActivateUserLicense()
 
 
         Me.Close()

@@ -56,7 +56,7 @@ Partial Public Class MarkerForm
     End Sub
 
 
-    Private Sub CheckVersionOnLoad(sender As Object, e As EventArgs)
+    Private Sub CheckVersionOnLoad(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             If CInt(_latestVersion.Replace(".", "")) > CInt(My.Application.Info.Version.ToString.Replace(".", "")) Then
                 My.Forms.DialogFormNowaWersja.ButtonX_Wykonaj.Text = "Pobierz najnowszą wersję " & _latestVersion & "."
@@ -138,7 +138,7 @@ Partial Public Class MarkerForm
         End If
 
         GroupBarItemMarkery.Text = (SpotColorManager.GetText_Path("pnMarkery") + ": " + SpotColorManager.ReadStringSetting("SelectedTab") + " - " + _markerSize.ToString + "cm, " + SpotColorManager.GetText_Path("pnOdleglosc") + " " + _pageTotal.ToString).ToUpper
-        If Not SpotColorManager.ReadBoolSetting("CentrujNaStronie") Then
+        If Not SpotColorManager.ReadBoolSetting("cbt_CentrujNaStronie") Then ' mended: read "CentrujNaStronie", a node the check box never writes
             GroupBarItemKorekcyjna.Text = (SpotColorManager.GetText_Path("pnLinieKorekcyjne") + " " + nst_SzerokoscLK.Value.ToString).ToUpper
         Else
             GroupBarItemKorekcyjna.Text = (SpotColorManager.GetText_Path("pnWycentrujZawartosc") + " " + nst_SzerokoscLK.Value.ToString).ToUpper
@@ -155,28 +155,28 @@ Partial Public Class MarkerForm
         ' Child order is fixed: 0 type, 1 ink name, 2 to 5 components, 6 tint. The type match
         ' ignores case. An unknown type returns DefaultSpotColor and leaves the button text
         ' unchanged. A missing node makes SelectSingleNode return Nothing, and nothing here
-        ' catches the resulting exception.
-        If xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(0).InnerText.ToLower = "cmyk" Then
+        ' catches the resulting exception. Mended: "Color/" was looked up at the document root only.
+        If xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(0).InnerText.ToLower = "cmyk" Then
             ' Percentages become fractions, e.g. 40 gives 0.4. CSng parses with the current
             ' culture's decimal separator.
-            pv_Color = New CmykColor(CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(2).InnerText) / 100, CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(3).InnerText) / 100, CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(4).InnerText) / 100, CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(5).InnerText) / 100)
-            Klawisz.Text = TabColorsText(pm_TabIndex) + " C:" + xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(2).InnerText + " M:" + xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(3).InnerText + " Y:" + xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(4).InnerText + " K:" + xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(5).InnerText
+            pv_Color = New CmykColor(CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(2).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(3).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(4).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(5).InnerText) / 100)
+            Klawisz.Text = TabColorsText(pm_TabIndex) + " C:" + xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(2).InnerText + " M:" + xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(3).InnerText + " Y:" + xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(4).InnerText + " K:" + xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(5).InnerText
         End If
 
-        If xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(0).InnerText.ToLower = "rgb" Then
+        If xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(0).InnerText.ToLower = "rgb" Then
             ' CByte accepts only 0 to 255 and throws outside that range.
-            pv_Color = New RgbColor(CByte(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(2).InnerText), CByte(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(3).InnerText), CByte(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(4).InnerText))
-            Klawisz.Text = TabColorsText(pm_TabIndex) + " R:" + xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(2).InnerText + " G:" + xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(3).InnerText + " B:" + xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(4).InnerText
+            pv_Color = New RgbColor(CByte(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(2).InnerText), CByte(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(3).InnerText), CByte(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(4).InnerText))
+            Klawisz.Text = TabColorsText(pm_TabIndex) + " R:" + xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(2).InnerText + " G:" + xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(3).InnerText + " B:" + xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(4).InnerText
         End If
 
-        If xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(0).InnerText.ToLower = "spot" Then
+        If xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(0).InnerText.ToLower = "spot" Then
 
-            Dim PvColor As New CmykColor(CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(2).InnerText) / 100, CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(3).InnerText) / 100, CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(4).InnerText) / 100, CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(5).InnerText) / 100)
-            pc_SpotColorInk = New SpotColorInk(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(1).InnerText, PvColor)
+            Dim PvColor As New CmykColor(CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(2).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(3).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(4).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(5).InnerText) / 100)
+            pc_SpotColorInk = New SpotColorInk(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(1).InnerText, PvColor)
             ' Tint is a percentage, e.g. 50 gives 0.5. The CMYK built above is the ink's alternate
             ' colour.
-            pv_Color = New SpotColor(CSng(xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(6).InnerText) / 100, pc_SpotColorInk)
-            Klawisz.Text = TabColorsText(pm_TabIndex) + " " + pc_SpotColorInk.Name + " - " + My.Resources.LocalizedStrings.txtOdcien + ": " + xml_doc.SelectSingleNode("Color/" + NazwaNode).ChildNodes(6).InnerText + "%"
+            pv_Color = New SpotColor(CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(6).InnerText) / 100, pc_SpotColorInk)
+            Klawisz.Text = TabColorsText(pm_TabIndex) + " " + pc_SpotColorInk.Name + " - " + My.Resources.LocalizedStrings.txtOdcien + ": " + xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(6).InnerText + "%"
         End If
         Return pv_Color
 

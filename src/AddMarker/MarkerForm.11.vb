@@ -25,7 +25,7 @@ Partial Public Class MarkerForm
                 SpotColorManager.SpotIndex = xlmdok.SelectSingleNode(".//" & NazwaNode).ChildNodes(3).InnerText
                 SpotColorManager.ItemCount = xlmdok.SelectSingleNode(".//" & NazwaNode).ChildNodes(4).InnerText
                 SpotColorManager.LineCount = xlmdok.SelectSingleNode(".//" & NazwaNode).ChildNodes(5).InnerText
-                SpotColorManager.IsSpotColor = True
+                SpotColorManager.Crop_Marks_C = True
                 SpotColorManager.SpotColorName = xlmdok.SelectSingleNode(".//" & NazwaNode).ChildNodes(1).InnerText
                 SpotColorManager.DefaultAlpha = CInt(xlmdok.SelectSingleNode(".//" & NazwaNode).ChildNodes(6).InnerText)
                 ' A spot name already in the list keeps its existing "C,M,Y,K" entry. The combo is
@@ -53,7 +53,7 @@ Partial Public Class MarkerForm
             SpotColorManager.StepCount = 255 * (1 - (SpotColorManager.RowCount / 100)) * (1 - (SpotColorManager.LineCount / 100))
             SpotColorManager.RetryCount = 255 * (1 - (SpotColorManager.SpotIndex / 100)) * (1 - (SpotColorManager.LineCount / 100))
             SpotColorManager.ColumnCount = 255 * (1 - (SpotColorManager.ItemCount / 100)) * (1 - (SpotColorManager.LineCount / 100))
-            SpotColorManager.IsSpotColor = False
+            SpotColorManager.Crop_Marks_C = False
             Form_Kolor.rb_CMYK.Checked = True
         End If
 
@@ -80,7 +80,7 @@ Partial Public Class MarkerForm
                 SpotColorManager.ItemCount = (1 - SpotColorManager.ColumnCount / 255 - MinVal) / (1 - MinVal) * 100
                 SpotColorManager.LineCount = MinVal * 100
             End If
-            SpotColorManager.IsSpotColor = False
+            SpotColorManager.Crop_Marks_C = False
             Form_Kolor.rb_RGB.Checked = True
 
         End If
@@ -89,7 +89,7 @@ Partial Public Class MarkerForm
         ' SpotColorManager after OK.
         If Form_Kolor.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            If SpotColorManager.IsSpotColor = True Then
+            If SpotColorManager.Crop_Marks_C = True Then
 
                 xlmdok.SelectSingleNode(".//" & NazwaNode).ChildNodes(1).InnerText = SpotColorManager.SpotColorName
                 ' Tint is kept as a percentage. CInt on the next load throws if this text is not
@@ -110,7 +110,7 @@ Partial Public Class MarkerForm
                 xlmdok.SelectSingleNode(".//" & NazwaNode).ChildNodes(5).InnerText = SpotColorManager.LineCount
             End If
 
-            If SpotColorManager.IsSpotColor = False Then
+            If SpotColorManager.Crop_Marks_C = False Then
                 ' IsDrawingPreview is True after a cmyk load and False after an rgb load, so it
                 ' chooses between CMYK and RGB output.
                 If SpotColorManager.IsDrawingPreview = True Then

@@ -168,7 +168,7 @@ Partial Public Class MarkerForm
     ''' Accepts a drag for copying only when the first dragged file has the extension in string
     ''' 20998.
     ''' </summary>
-    Private Sub HandleFileDragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub HandleFileDragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter, GroupBar1.DragEnter
         Dim files() As String = e.Data.GetData(StringResources.StringTable.GetString(22884), True)
         ' The files array is only indexed after this check confirms the format. When the format is
         ' absent, e.Effect is left unchanged.

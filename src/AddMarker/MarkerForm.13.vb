@@ -2,7 +2,7 @@ Namespace AddMarker
     Partial Public Class MarkerForm
         Inherits Form
 
-        Private Sub OnFileDrop(sender As Object, e As DragEventArgs)
+        Private Sub OnFileDrop(sender As Object, e As DragEventArgs) Handles Me.DragDrop, GroupBar1.DragDrop
             Dim arrFiles() As String = e.Data.GetData(DataFormats.FileDrop, True)
             ' In VB a Nothing string equals "", so a missing path is skipped as well as an empty
             ' one. Only the first dropped file is used.
@@ -17,7 +17,7 @@ Namespace AddMarker
                     nud_Filepage.Value = 1
                     SpotColorManager.CurrentPage = New ceTe.DynamicPDF.Merger.ImportedPage(SpotColorManager.CurrentDocument.GetPage(Convert.ToInt32(nud_Filepage.Value)))
 
-                    fb_Filesave.SelectedPath = System.IO.Path.GetDirectoryName(SpotColorManager.LastFilePath)
+                    FolderBrowserDialog1.SelectedPath = System.IO.Path.GetDirectoryName(SpotColorManager.LastFilePath)
                     ' NumericUpDown pulls Minimum down when Maximum drops below it. Setting
                     ' Minimum back to 1 then raises Maximum, so a zero-page count still ends as a
                     ' 1..1 range.
@@ -37,7 +37,7 @@ Namespace AddMarker
                     Narysuj_podglad()
 
                 Catch ex As Exception
-                    SpotColorManager.Komunikat(SpotColorManager.LastFilePath & vbNewLine & ex.Message, My.Resources.LocalizedStrings.txtKomunikat, "", "", My.Resources.LocalizedStrings.txtBlad, "!"c, False)
+                    SpotColorManager.NaszMsgBox(SpotColorManager.LastFilePath & vbNewLine & ex.Message, My.Resources.LocalizedStrings.txtKomunikat, "", "", My.Resources.LocalizedStrings.txtBlad, "!"c, False)
                 End Try
 
             End If
@@ -48,7 +48,7 @@ Namespace AddMarker
         Private Sub OnScaleOptionChanged(sender As Object, e As EventArgs) _
             Handles rbt_MetodaSkalowania002.CheckedChanged, rbf_SkalowanieSzerWys000.CheckedChanged, _
                     rbf_SkalowanieSzerWys001.CheckedChanged, rbf_SkalowanieSzerWys002.CheckedChanged, _
-                    rbt_MetodaSkalowania000.CheckedChanged
+                    rbt_MetodaSkalowania000.CheckedChanged, rbt_MetodaSkalowania001.CheckedChanged
             WlaczWylaczKontrolkiSkalowanie()
         End Sub
 
@@ -110,18 +110,19 @@ Namespace AddMarker
 
             End If
         End Sub
-        Private Sub OnTabIndexChanged(sender As Object, e As EventArgs)
+        Private Sub OnTabSelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControlAdv1.SelectedIndexChanged
             ' Tabs 0–4 map to "000", "090", "180", "-90" and "-180". Any other index leaves the
-            ' stored orientation unchanged but still redraws.
-            If TabControlAdv1.SelectedIndex = 0 Then SpotColorManager.SettingsDocument.SelectSingleNode("Orientacja").InnerText = "000"
-            If TabControlAdv1.SelectedIndex = 1 Then SpotColorManager.SettingsDocument.SelectSingleNode("Orientacja").InnerText = "090"
-            If TabControlAdv1.SelectedIndex = 2 Then SpotColorManager.SettingsDocument.SelectSingleNode("Orientacja").InnerText = "180"
-            If TabControlAdv1.SelectedIndex = 3 Then SpotColorManager.SettingsDocument.SelectSingleNode("Orientacja").InnerText = "-90"
-            If TabControlAdv1.SelectedIndex = 4 Then SpotColorManager.SettingsDocument.SelectSingleNode("Orientacja").InnerText = "-180"
+            ' stored orientation unchanged but still redraws. Mended: "Orientacja" (and
+            ' "CutOffLine/", "Color/" elsewhere) was looked up at the document root only.
+            If TabControlAdv1.SelectedIndex = 0 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "000"
+            If TabControlAdv1.SelectedIndex = 1 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "090"
+            If TabControlAdv1.SelectedIndex = 2 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "180"
+            If TabControlAdv1.SelectedIndex = 3 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "-90"
+            If TabControlAdv1.SelectedIndex = 4 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "-180"
             Narysuj_podglad()
         End Sub
 
-        Private Sub OnGroupBarSelectionChanged(sender As Object, e As EventArgs)
+        Private Sub OnGroupBarSelectionChanged(sender As Object, e As EventArgs) Handles GroupBar1.GroupBarItemSelected
             If GroupBar1.SelectedItem = 0 Then
                 GroupBarItemKorekcyjna.Font = New Font("Segoe UI", 9.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             Else
@@ -137,12 +138,14 @@ Namespace AddMarker
             Else
                 GroupBarItemMarkery.Font = New Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
             End If
-            If GroupBar1.SelectedItem = 4 Then
+            ' Mended: the items are 0-3 (Korekcyjna, Skalowanie, Markery, Opcje); this tested 4 and
+            ' undid the bold of item 0, and Opcje was tested as 5.
+            If GroupBar1.SelectedItem = 0 Then
                 GroupBarItemKorekcyjna.Font = New Font("Segoe UI", 9.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             Else
                 GroupBarItemKorekcyjna.Font = New Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
             End If
-            If GroupBar1.SelectedItem = 5 Then
+            If GroupBar1.SelectedItem = 3 Then
                 GroupBarItemOpcje.Font = New Font("Segoe UI", 9.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             Else
                 GroupBarItemOpcje.Font = New Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
@@ -151,7 +154,7 @@ Namespace AddMarker
 
         '**************************************     Funkcje linii korekcyjnej    ************************************
         'Linia korekcyjna
-        Private Sub OnCorrectionLineChanged(sender As Object, e As EventArgs)
+        Private Sub OnCorrectionLineChanged(sender As Object, e As EventArgs) Handles cbt_LiniaKorekcyjna.CheckedChanged
             ' All correction-line inputs follow the checkbox. Their labels follow through the Sync
             ' handlers below.
             nst_SzerokoscLK.Enabled = cbt_LiniaKorekcyjna.Checked
@@ -159,25 +162,25 @@ Namespace AddMarker
             nst_OdlegloscLK.Enabled = cbt_LiniaKorekcyjna.Checked
             cmt_LKStrony.Enabled = cbt_LiniaKorekcyjna.Checked
         End Sub
-        Private Sub SyncSizeLabelEnabled(sender As Object, e As EventArgs)
+        Private Sub SyncSizeLabelEnabled(sender As Object, e As EventArgs) Handles nst_SzerokoscLK.EnabledChanged
             ' Keeps each label's enabled state equal to its input's, so it greys out together with
             ' it.
             lbl_nst_SzerokoscLK.Enabled = nst_SzerokoscLK.Enabled
         End Sub
-        Private Sub SyncDistanceLabelEnabled(sender As Object, e As EventArgs)
+        Private Sub SyncDistanceLabelEnabled(sender As Object, e As EventArgs) Handles nst_OdlegloscLK.EnabledChanged
             lbl_nst_OdlegloscLK.Enabled = nst_OdlegloscLK.Enabled
         End Sub
-        Private Sub SyncPagesLabelEnabled(sender As Object, e As EventArgs)
+        Private Sub SyncPagesLabelEnabled(sender As Object, e As EventArgs) Handles cmt_LKStrony.EnabledChanged
             lbl_cmt_LKStrony.Enabled = cmt_LKStrony.Enabled
         End Sub
-        Private Sub UpdateXmlValue(sender As Object, e As EventArgs)
+        Private Sub UpdateXmlValue(sender As Object, e As EventArgs) Handles nud_ProcentSzerokosc.ValueChanged, nud_ProcentWysokosc.ValueChanged
             ' Skipped while IsInitializing is set, so values loaded into the controls do not write
             ' back or redraw. OnFileDrop clears the flag.
             If Not SpotColorManager.IsInitializing Then
-                ' sender.ToString() is used as the element name under CutOffLine, and Value is
-                ' read late-bound, so each control wired here must return its node name and expose
-                ' Value.
-                With SpotColorManager.SettingsDocument.SelectSingleNode("CutOffLine/" & sender.ToString())
+                ' sender.Name is used as the element name under CutOffLine (mended: it was
+                ' sender.ToString(), which gives the type and range, not a node name), and Value is
+                ' read late-bound.
+                With SpotColorManager.SettingsDocument.SelectSingleNode(".//CutOffLine/" & sender.Name)
                     ' CStr formats with the current culture, so the decimal separator follows the
                     ' system setting. The later ToString on the resulting string returns it
                     ' unchanged. Math.Abs stores -2.5 as 2.5.
@@ -189,13 +192,13 @@ Namespace AddMarker
             End If
         End Sub
 
-        Private Sub OnPaintProcessEvents(sender As Object, e As PaintEventArgs)
+        Private Sub OnPaintProcessEvents(sender As Object, e As PaintEventArgs) Handles ProgressBarX1Page.Paint
             ' DoEvents inside Paint lets queued messages run, so other handlers can execute in the
             ' middle of painting.
             System.Windows.Forms.Application.DoEvents()
         End Sub
 
-        Private Sub OnKeyDownConfirmCancel(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+        Private Sub OnKeyDownConfirmCancel(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
             If (e.KeyCode = Keys.Escape) Then
                 ' HasChanges carries the answer to the abort prompt. It ends True only when the
                 ' user confirms with Yes. Keys other than Escape leave it unchanged.
@@ -210,7 +213,7 @@ Namespace AddMarker
         End Sub
         '**************************************     Funkcje Statusbar    ********************************************
 
-        Private Sub SyncPageProgressVisible(sender As Object, e As EventArgs)
+        Private Sub SyncPageProgressVisible(sender As Object, e As EventArgs) Handles ProgressBarX1Page.VisibleChanged
             ' The value label is shown only while its progress bar is visible.
             ProgressBarX1Page_value.Visible = ProgressBarX1Page.Visible
         End Sub
@@ -226,48 +229,59 @@ Namespace AddMarker
             ProgressBarX2File_value.Visible = ProgressBarX2File.Visible
         End Sub
 
-        Private Sub OnLoadSettingsShown(sender As System.Object, e As System.EventArgs)
-            ' The number picks a radio button and the note at the same child index of "list".
+        Private Sub OnLoadSettingsShown(sender As System.Object, e As System.EventArgs) Handles ButtonSave.Click
+            ' The number picks a radio button and the note at the same child index of "Colors"
+            ' (mended: read here as "number"/"list", which Form_Ustawienia never writes).
             ' Values outside 0–9 leave both untouched, and a non-numeric value makes CInt throw.
-            Select Case CInt(SpotColorManager.NodeCheckList.SelectSingleNode("number").InnerText)
+            Select Case CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText)
                 Case 0
                     Form_Ustawienia.Rb0.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(0).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(0).InnerText
                 Case 1
                     Form_Ustawienia.Rb1.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(1).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(1).InnerText
                 Case 2
                     Form_Ustawienia.Rb2.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(2).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(2).InnerText
                 Case 3
-                    Form_Ustawienia.Rb2.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(3).InnerText
+                    Form_Ustawienia.Rb3.Checked = True ' mended: was Rb2
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(3).InnerText
                 Case 4
                     Form_Ustawienia.Rb4.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(4).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(4).InnerText
                 Case 5
                     Form_Ustawienia.Rb5.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(5).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(5).InnerText
                 Case 6
                     Form_Ustawienia.Rb6.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(6).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(6).InnerText
                 Case 7
                     Form_Ustawienia.Rb7.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(7).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(7).InnerText
                 Case 8
                     Form_Ustawienia.Rb8.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(8).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(8).InnerText
                 Case 9
                     Form_Ustawienia.Rb9.Checked = True
-                    Form_Ustawienia.tb_Note.Text = SpotColorManager.NodeCheckList.SelectSingleNode("list").ChildNodes(9).InnerText
+                    Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(9).InnerText
 
             End Select
-            ' The caption shows the number plus one, so 2 gives "O programie3".
-            Form_Ustawienia.ButtonOpen.Text = "O programie" & CStr(CInt(SpotColorManager.NodeCheckList.SelectSingleNode("number").InnerText) + 1)
-            Form_Ustawienia.ButtonSave.Text = "Kwalifikacja" & CStr(CInt(SpotColorManager.NodeCheckList.SelectSingleNode("number").InnerText) + 1)
+            ' The caption shows the number plus one (mended: the words were "O programie" and
+            ' "Kwalifikacja", not the dialog's own Open_Marker and Save).
+            Form_Ustawienia.ButtonOpen.Text = My.Resources.Open_Marker & CStr(CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText) + 1)
+            Form_Ustawienia.ButtonSave.Text = My.Resources.Save & CStr(CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText) + 1)
 
             ' This is modal and blocks until the settings dialog closes.
             Form_Ustawienia.ShowDialog()
+        End Sub
+        Private Sub ButtonProgram_Click(sender As Object, e As EventArgs) Handles ButtonProgram.Click
+            Form_OProgramie.ShowDialog()
+        End Sub
+        Private Sub ButtonAktywacja_Click(sender As Object, e As EventArgs) Handles ButtonAktywacja.Click
+            LicenseSelectFormEDU.ShowDialog()
+        End Sub
+        Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+            Form_Opcje.ShowDialog()
         End Sub
 
         Private Sub OnCheckedToggleSync(sender As Object, e As EventArgs) Handles btn_Lupka.EnabledChanged, btn_PaskiPrzewijania.EnabledChanged
@@ -289,7 +303,7 @@ Namespace AddMarker
             End If
         End Sub
 
-        Private Sub OnActualSizeClick(sender As Object, e As EventArgs)
+        Private Sub OnActualSizeClick(sender As Object, e As EventArgs) Handles btn_ViewerWysokosc.Click
             ' Unchecking the magnifier first fires its CheckStateChanged handler, which also sets
             ' cursor mode 10. The explicit line covers the case where it was already unchecked.
             btn_Lupka.Checked = False
@@ -298,28 +312,28 @@ Namespace AddMarker
             Viewer.ZoomMode = 0
         End Sub
 
-        Private Sub OnFitWidthClick(sender As Object, e As EventArgs)
+        Private Sub OnFitWidthClick(sender As Object, e As EventArgs) Handles btn_ViewerSzerokosc.Click
             btn_Lupka.Checked = False
             btn_WorkMode.Checked = False
             Viewer.CursorMode = 10
             Viewer.ZoomMode = 1
         End Sub
 
-        Private Sub OnFitPageClick(sender As Object, e As EventArgs)
+        Private Sub OnFitPageClick(sender As Object, e As EventArgs) Handles btn_ViewerFit.Click
             btn_Lupka.Checked = False
             btn_WorkMode.Checked = False
             Viewer.CursorMode = 10
             Viewer.ZoomMode = 2
         End Sub
 
-        Private Sub OnZoomResetClick(sender As Object, e As EventArgs)
+        Private Sub OnZoomResetClick(sender As Object, e As EventArgs) Handles btn_Zoom100.Click
             btn_Lupka.Checked = False
             btn_WorkMode.Checked = False
             Viewer.CursorMode = 10
             Viewer.ZoomPercent = 1.0F
         End Sub
 
-        Private Sub OnZoomInClick(sender As Object, e As EventArgs)
+        Private Sub OnZoomInClick(sender As Object, e As EventArgs) Handles btn_ZoomPlus30.Click
             btn_Lupka.Checked = False
             btn_WorkMode.Checked = False
             Viewer.CursorMode = 10
@@ -331,7 +345,7 @@ Namespace AddMarker
             End Try
         End Sub
 
-        Private Sub OnZoomOutClick(sender As Object, e As EventArgs)
+        Private Sub OnZoomOutClick(sender As Object, e As EventArgs) Handles btn_ZoomMinus30.Click
             btn_Lupka.Checked = False
             btn_WorkMode.Checked = False
             Viewer.CursorMode = 10
@@ -340,7 +354,7 @@ Namespace AddMarker
             Catch ex As Exception
             End Try
         End Sub
-        Private Sub OnGridToggled(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Private Sub OnGridToggled(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SIATKA.CheckStateChanged
             ' The grid toggle also clears the magnifier and work mode, resets the cursor and
             ' redraws, so the preview reflects the grid state.
             If btn_SIATKA.Checked = True Then

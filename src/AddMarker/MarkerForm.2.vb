@@ -13,6 +13,8 @@ Partial Public Class MarkerForm
     Friend WithEvents cbt_CentrujNaStronie As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
 
+    Private Const idApplikacji As String = "pl-PL"
+
     Public PrzetwarzanieFolderu As Boolean = False
     Public tryb As Boolean = False
 
@@ -31,6 +33,15 @@ Partial Public Class MarkerForm
     Private Sub HandleFormDisposed(sender As Object, e As EventArgs) Handles Me.Disposed
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows the licence state in the status bar, and the trial days used while no licence is loaded.
+    ''' </summary>
+    Public Sub UpdateLicense()
+        Lbl_StatusLicencji.Text = Infralution.Licensing.Forms.EvaluationMonitor.LicencseStatus
+        lbl_Trial.Visible = Not Infralution.Licensing.Forms.EvaluationMonitor.Licencja_Zaladowana
+        lbl_Trial.Text = "Wersja próbna: dzień " & SpotColorManager.DefaultPageCount & " z 30"
     End Sub
 
     Public Sub New()

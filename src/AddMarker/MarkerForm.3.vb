@@ -27,7 +27,7 @@ Partial Public Class MarkerForm
     ''' the XML files, then the templates. IsInitializing stays True while controls are filled in
     ''' code.
     ''' </summary>
-    Private Sub InitializeWorkspace(sender As Object, e As EventArgs)
+    Private Sub InitializeWorkspace(sender As Object, e As EventArgs) Handles Me.Load
         Hide()
         SplashScreen1.ProgressBarAdv1.Value = 0
         SplashScreen1.Show()
@@ -81,13 +81,13 @@ Partial Public Class MarkerForm
         'w tym celu odczytuje plik i aktualizuje kolejny numer wydruku wynikami
 
         Dim fsXml As New System.IO.FileStream(SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(12010), IO.FileMode.Open, IO.FileAccess.Read)
-        SpotColorManager.ConfigDocument.Load(fsXml)
+        SpotColorManager.Xml_Dokumenty.Load(fsXml)
         fsXml.Close()
 
         '------------------------------------
         '-- Pobieram liczbę ile wykonano wydrukow
         '------------------------------------
-        Dim fsXml_for_prints_count As New System.IO.FileStream(SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(11948) & SpotColorManager.ConfigDocument.SelectSingleNode(StringResources.StringTable.GetString(11708)).InnerText & StringResources.StringTable.GetString(11978), IO.FileMode.Open, IO.FileAccess.Read)
+        Dim fsXml_for_prints_count As New System.IO.FileStream(SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(11948) & SpotColorManager.Xml_Dokumenty.SelectSingleNode(StringResources.StringTable.GetString(11708)).InnerText & StringResources.StringTable.GetString(11978), IO.FileMode.Open, IO.FileAccess.Read)
         SpotColorManager.SettingsDocument.Load(fsXml_for_prints_count)
         fsXml_for_prints_count.Close()
 
@@ -134,7 +134,7 @@ Partial Public Class MarkerForm
         '-----------------------------
         '-- Wyświetlamy wartość na przycisku SAVE
         '-----------------------------
-        ButtonSave.Text = StringResources.StringTable.GetString(12048) & CInt(SpotColorManager.ConfigDocument.SelectSingleNode(StringResources.StringTable.GetString(11708)).InnerText) + 1 & StringResources.StringTable.GetString(12106)
+        ButtonSave.Text = StringResources.StringTable.GetString(12048) & CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(StringResources.StringTable.GetString(11708)).InnerText) + 1 & StringResources.StringTable.GetString(12106)
 
         SplashScreen1.ProgressBarAdv1.Value = SplashScreen1.ProgressBarAdv1.Value + 5
 

@@ -175,7 +175,7 @@ SprobujPonownie:
             strona = Nothing
         End If
     End Sub
-    Private Sub OnPagePreviewChanged(ByVal e As System.Object, ByVal o As System.EventArgs)
+    Private Sub OnPagePreviewChanged(ByVal e As System.Object, ByVal o As System.EventArgs) Handles nud_Filepage.ValueChanged
         If SpotColorManager.LastFilePath <> "" Then 'ze jest PDF wybrany
             SpotColorManager.CurrentPage = New ImportedPage(SpotColorManager.CurrentDocument.GetPage(nud_Filepage.Value))
             Oblicz_Skalowanie(SpotColorManager.CurrentPage)

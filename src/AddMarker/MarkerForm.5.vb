@@ -1,7 +1,7 @@
 Imports ceTe.DynamicPDF
 Imports ceTe.DynamicPDF.PageElements
 Imports AppPaths
-Imports Common
+Imports ToSN1WOtiaNXltEOps
 Imports StringResources
 
 Namespace AddMarker

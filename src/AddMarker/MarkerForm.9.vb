@@ -59,7 +59,7 @@ Partial Public Class MarkerForm
         End If
 
     End Sub
-    Private Sub ProcessFolderButtonClick(sender As Object, e As EventArgs)
+    Private Sub ProcessFolderButtonClick(sender As Object, e As EventArgs) Handles ButtonFolder.Click
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             ' A copy of the settings node is kept so it can be written back on cancel and at the
             ' end, undoing whatever the per-page work changes.
@@ -126,7 +126,7 @@ Partial Public Class MarkerForm
                     Next a
                 Catch ex As Exception
                     ' A file that fails is reported, and the loop moves on to the next file.
-                    SpotColorManager.Lokalizator(XX(K) & vbNewLine & ex.Message, StringResources.StringTable.GetString(20754), "", "", StringResources.StringTable.GetString(11348), "!"c, False)
+                    SpotColorManager.NaszMsgBox(XX(K) & vbNewLine & ex.Message, StringResources.StringTable.GetString(20754), "", "", StringResources.StringTable.GetString(11348), "!"c, False)
                 End Try
 
             Next K
@@ -171,11 +171,11 @@ Partial Public Class MarkerForm
                 Oblicz_Skalowanie(SpotColorManager.CurrentPage)
                 Narysuj_podglad()
             Catch ex As Exception
-                SpotColorManager.Lokalizator(OpenFileDialog1.FileName & vbNewLine & ex.Message, StringResources.StringTable.GetString(20754), "", "", StringResources.StringTable.GetString(11348), "!"c, False)
+                SpotColorManager.NaszMsgBox(OpenFileDialog1.FileName & vbNewLine & ex.Message, StringResources.StringTable.GetString(20754), "", "", StringResources.StringTable.GetString(11348), "!"c, False)
             End Try
         End If
     End Sub
-    Private Sub OnContextMenuShowing(sender As Object, e As Viewer.ContextMenuShowingEventArgs)
+    Private Sub OnContextMenuShowing(sender As Object, e As Viewer.ContextMenuShowingEventArgs) Handles Viewer.ContextMenuShowing
         ' The viewer's context menu is always suppressed.
         e.Cancel = True
     End Sub

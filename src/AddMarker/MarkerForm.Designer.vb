@@ -2,6 +2,15 @@ Namespace AddMarker
 Partial Class MarkerForm
     Inherits System.Windows.Forms.Form
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso _components IsNot Nothing Then
+            _components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     'UWAGA: następująca procedura jest wymagana przez Projektanta okien formularzy
     'Możesz to modyfikować, używając Projektanta okien formularzy.  
     'Nie należy modyfikować za pomocą edytora kodu.

@@ -21,7 +21,7 @@ Module FileInstaller
                 Directory.CreateDirectory(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23716))
             End If
         Catch ex As Exception
-            ToSN1WOtiaNXltEOps.SpotColorManager.ShowMessage(My.Resources.LocalizedStrings.txtError1FormGlowna_load, My.Resources.LocalizedStrings.txtOstrzezenie, QVdBgrPu8bV45uP7rD.StringTable.GetString(11348), "", "", "!"c, False)
+            ToSN1WOtiaNXltEOps.SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtError1FormGlowna_load, My.Resources.LocalizedStrings.txtOstrzezenie, QVdBgrPu8bV45uP7rD.StringTable.GetString(11348), "", "", "!"c, False)
         End Try
 
         Try

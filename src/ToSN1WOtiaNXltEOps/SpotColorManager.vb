@@ -309,8 +309,8 @@ Module SpotColorManager
             Dim koloRAMKI_BIS As CmykColor = New CmykColor(CType(Rnd(), Single), CType(Rnd(), Single), CType(Rnd(), Single), CType(Rnd(), Single))
             ' Two diagonals are drawn 5 points in from the corners, each pass with new random CMYK
             ' colours. Rnd without Randomize repeats the same sequence on each run of the program.
-            CType(FG.TransGroup, Group).Add(New Line(5, 5, MojaStrona.Dimensions.Width - 5.0F, MojaStrona.Dimensions.Height - 5.0F, 1, koloRAMKI, LineStyle.Solid))
-            CType(FG.TransGroup, Group).Add(New Line(MojaStrona.Dimensions.Width - 5.0F, 5, 5, MojaStrona.Dimensions.Height - 5.0F, 1, koloRAMKI_BIS, LineStyle.Solid))
+            CType(MarkerForm.TransGroup, Group).Add(New Line(5, 5, MojaStrona.Dimensions.Width - 5.0F, MojaStrona.Dimensions.Height - 5.0F, 1, koloRAMKI, LineStyle.Solid))
+            CType(MarkerForm.TransGroup, Group).Add(New Line(MojaStrona.Dimensions.Width - 5.0F, 5, 5, MojaStrona.Dimensions.Height - 5.0F, 1, koloRAMKI_BIS, LineStyle.Solid))
         Next
 
         If Not BackgroundArea Is Nothing Then
@@ -331,7 +331,7 @@ Module SpotColorManager
             BackgroundArea.X = (MojaStrona.Dimensions.Width - BackgroundArea.Width) / 2.0F
             BackgroundArea.Y = (MojaStrona.Dimensions.Height - BackgroundArea.Height) / 2.0F
             ' The same global BackgroundArea object is resized and added on every call.
-            CType(FG.TransGroup, Group).Add(BackgroundArea)
+            CType(MarkerForm.TransGroup, Group).Add(BackgroundArea)
         End If
     End Sub
 
@@ -406,6 +406,10 @@ Module SpotColorManager
         ' where 0 is False.
         Return CBool(SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & var).InnerText)
     End Function
+    Public Function GetText_Path(ByVal var As String) As String
+        ' Panel captions come from the language file (Language_XML), not from the settings.
+        Return Language_XML.LanguageNode().SelectSingleNode(var).InnerText
+    End Function
 
 #End Region
 
@@ -430,11 +434,11 @@ Module SpotColorManager
                         AddHandler WNUD.GotFocus, New System.EventHandler(AddressOf SendKeysOnFocus)
                         'Dodanie EVENT-u mouse click
                         AddHandler WNUD.MouseClick, New System.Windows.Forms.MouseEventHandler(AddressOf SendKeysOnFocus)
-                        If Left(child.Name.ToString, 4) = "CLC_" Then '-- Edytory numeryczne Mierzone
+                        If Left(child.Name.ToString, 4) = "nst_" Then '-- Edytory numeryczne Mierzone
                             AddHandler WNUD.ValueChanged, New System.EventHandler(AddressOf OnScaleValueChanged)
                         End If
 
-                        If Left(child.Name.ToString, 4) = "CNU_" Then '-- Edytory numeryczne nie-mierzone
+                        If Left(child.Name.ToString, 4) = "nit_" Then '-- Edytory numeryczne nie-mierzone
                             AddHandler WNUD.ValueChanged, New System.EventHandler(AddressOf OnNumericValueChanged)
                         End If
                         ' WinForms raises MouseWheel with HandledMouseEventArgs, which makes the
@@ -444,48 +448,48 @@ Module SpotColorManager
 
                     Case Is = "System.Windows.Forms.RadioButton"
                         Dim WRB As RadioButton = CType(child, System.Windows.Forms.RadioButton)
-                        If Left(child.Name.ToString, 4) = "CRB_" Or Left(child.Name.ToString, 4) = "CRD_" Then
+                        If Left(child.Name.ToString, 4) = "rbt_" Or Left(child.Name.ToString, 4) = "rbf_" Then
                             AddHandler WRB.CheckedChanged, New System.EventHandler(AddressOf OnRadioChecked)
                         End If
 
                     Case Is = "Syncfusion.Windows.Forms.Tools.RadioButtonAdv"
                         Dim WRB As Syncfusion.Windows.Forms.Tools.RadioButtonAdv = CType(child, Syncfusion.Windows.Forms.Tools.RadioButtonAdv)
                         WRB.BackColor = System.Drawing.Color.Transparent
-                        If Left(child.Name.ToString, 4) = "CRB_" Or Left(child.Name.ToString, 4) = "CRD_" Then
+                        If Left(child.Name.ToString, 4) = "rbt_" Or Left(child.Name.ToString, 4) = "rbf_" Then
                             AddHandler WRB.CheckChanged, New System.EventHandler(AddressOf OnRadioChecked)
                         End If
 
                     Case Is = "System.Windows.Forms.CheckBox"
                         Dim WCB As CheckBox = CType(child, System.Windows.Forms.CheckBox)
-                        If Left(child.Name.ToString, 4) = "CCB_" Or Left(child.Name.ToString, 4) = "COB_" Then
+                        If Left(child.Name.ToString, 4) = "cbt_" Or Left(child.Name.ToString, 4) = "cbf_" Then
                             AddHandler WCB.CheckedChanged, New System.EventHandler(AddressOf OnCheckStateChanged)
                         End If
 
                     Case Is = "Syncfusion.Windows.Forms.Tools.CheckBoxAdv"
                         Dim WCB As Syncfusion.Windows.Forms.Tools.CheckBoxAdv = CType(child, Syncfusion.Windows.Forms.Tools.CheckBoxAdv)
                         WCB.BackColor = System.Drawing.Color.Transparent
-                        If Left(child.Name.ToString, 4) = "CCB_" Or Left(child.Name.ToString, 4) = "COB_" Then
+                        If Left(child.Name.ToString, 4) = "cbt_" Or Left(child.Name.ToString, 4) = "cbf_" Then
                             AddHandler WCB.CheckStateChanged, New System.EventHandler(AddressOf OnCheckStateChanged)
                         End If
 
                     Case Is = "System.Windows.Forms.ComboBox"
                         Dim wCo As ComboBox = CType(child, System.Windows.Forms.ComboBox)
-                        If Left(child.Name.ToString, 4) = "CCO_" Or Left(child.Name.ToString, 4) = "CKO_" Then
+                        If Left(child.Name.ToString, 4) = "cmt_" Or Left(child.Name.ToString, 4) = "cmf_" Then
                             AddHandler wCo.SelectedIndexChanged, New System.EventHandler(AddressOf OnSelectedIndexChanged)
                         End If
 
                     Case Is = "System.Windows.Forms.Button"
                         Dim WBu As Button = CType(child, System.Windows.Forms.Button)
-                        If Left(child.Name.ToString, 4) = "BKX_" Or Left(child.Name.ToString, 4) = "BKC_" Then
+                        If Left(child.Name.ToString, 4) = "bkt_" Or Left(child.Name.ToString, 4) = "bkf_" Then
                             AddHandler WBu.Click, New System.EventHandler(AddressOf OnColorButtonClick)
                         End If
 
                     Case Is = "System.Windows.Forms.TextBox"
                         Dim wTe As TextBox = CType(child, System.Windows.Forms.TextBox)
-                        ' Only three characters are compared here, so any name starting TSB or TSC
+                        ' Only three characters are compared here, so any name starting tbt or tbf
                         ' is written back on Leave, while LoadControlValues requires the
                         ' underscore.
-                        If Left(child.Name.ToString, 3) = "TSB" Or Left(child.Name.ToString, 3) = "TSC" Then
+                        If Left(child.Name.ToString, 3) = "tbt" Or Left(child.Name.ToString, 3) = "tbf" Then
                             AddHandler wTe.Leave, New System.EventHandler(AddressOf WprowadzanieDanych_Leave)
                         End If
                 End Select
@@ -505,30 +509,31 @@ Module SpotColorManager
             ' hold a decimal comma. ReadFloatSetting accepts that by turning a comma into a
             ' period.
             WTest.InnerText = CStr(Math.Round(sender.Value, 1) * PointsPerMillimeter).ToString(CultureInfo.InvariantCulture)
-            FG.Oblicz_Skalowanie(CurrentPage)
+            MarkerForm.Oblicz_Skalowanie(CurrentPage)
             ' Only controls whose third name character equals txtPodgladud redraw the preview; the
             ' others only update the XML.
-            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then FG.Narysuj_podglad()
+            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
     End Sub
 
     Public Sub OnNumericValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False Then
             SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.Value
-            FG.Oblicz_Skalowanie(CurrentPage)
-            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then FG.Narysuj_podglad()
+            MarkerForm.Oblicz_Skalowanie(CurrentPage)
+            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
     End Sub
 
     Public Sub OnRadioChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False AndAlso sender.Checked = True Then
-            ' The last three characters of a radio button's name carry its value and the rest is
-            ' the XML key, so "CRB_Pos002" writes 2 to node "CRB_Pos". Only the button being
-            ' checked writes, so the one being cleared does not overwrite it.
-            Dim klucz As String = Left(sender.Name, sender.Name.ToString.Length - 3)
+            ' The last three characters of a radio button's name carry its value and the rest
+            ' after the prefix is the XML key (mended: the prefix was kept, while the restore code
+            ' reads "MetodaSkalowania" etc.), so "rbt_Pos002" writes 2 to node "Pos". Only the
+            ' button being checked writes, so the one being cleared does not overwrite it.
+            Dim klucz As String = Mid(sender.Name, 5, sender.Name.ToString.Length - 7)
             SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & klucz).InnerText = Val(Right(sender.Name, 3))
-            FG.Oblicz_Skalowanie(CurrentPage)
-            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then FG.Narysuj_podglad()
+            MarkerForm.Oblicz_Skalowanie(CurrentPage)
+            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
     End Sub
 
@@ -536,14 +541,16 @@ Module SpotColorManager
         If IsInitializing = False Then
             ' The Boolean is stored as the text "True" or "False".
             SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.Checked
-            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then FG.Narysuj_podglad()
+            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
     End Sub
 
     Public Sub OnSelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False Then
-            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.SelectedText
-            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then FG.Narysuj_podglad()
+            ' Mended: SelectedText (the highlighted part of the edit text) was stored, while
+            ' LoadControlValues and the drawing code read the node back as an integer index.
+            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.SelectedIndex
+            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
     End Sub
     Private Sub WprowadzanieDanych_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -552,19 +559,19 @@ Module SpotColorManager
 
             SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.Text
 
-            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then FG.Narysuj_podglad()
+            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
 
     End Sub
     Public Sub OnColorButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False Then
-            ' Characters 5 and 6 of the name give the colour slot, so "BKX_03" selects
+            ' Characters 5 and 6 of the name give the colour slot, so "bkt_03" selects
             ' TabColors(3). Val yields 0 when they are not digits.
             Dim iKolor As Integer = Val(Mid(sender.Name, 5, 2))
 
-            FG.TabColors(iKolor) = FG.DefiniujKolor(FG.TabColors(iKolor), SettingsDocument, sender.Name.ToString, sender)
+            MarkerForm.TabColors(iKolor) = MarkerForm.DefiniujKolor(MarkerForm.TabColors(iKolor), SettingsDocument, sender.Name.ToString, sender)
 
-            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then FG.Narysuj_podglad()
+            If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
     End Sub
 
@@ -585,34 +592,34 @@ Module SpotColorManager
                         ' This reverses the write in OnScaleValueChanged: 28.346457 points ×
                         ' 0.35278 ≈ 10.0 mm after rounding to one decimal. The result must lie
                         ' within the control's Minimum and Maximum, or setting Value throws.
-                        If Left(child.Name.ToString, 4) = "CLC_" Then WNUD.Value = CDec(Math.Round(ReadFloatSetting(child.Name.ToString) * MillimetersPerPoint, 1))
-                        If Left(child.Name.ToString, 4) = "CNU_" Then WNUD.Value = ReadIntSetting(child.Name.ToString)
+                        If Left(child.Name.ToString, 4) = "nst_" Then WNUD.Value = CDec(Math.Round(ReadFloatSetting(child.Name.ToString) * MillimetersPerPoint, 1))
+                        If Left(child.Name.ToString, 4) = "nit_" Then WNUD.Value = ReadIntSetting(child.Name.ToString)
                         Continue For
 
                     Case Is = "System.Windows.Forms.CheckBox"
                         Dim wCB As CheckBox = CType(child, System.Windows.Forms.CheckBox)
-                        If Left(child.Name.ToString, 4) = "CCB_" Or Left(child.Name.ToString, 4) = "COB_" Then wCB.Checked = ReadBoolSetting(child.Name.ToString)
+                        If Left(child.Name.ToString, 4) = "cbt_" Or Left(child.Name.ToString, 4) = "cbf_" Then wCB.Checked = ReadBoolSetting(child.Name.ToString)
                         Continue For
                     Case Is = "System.Windows.Forms.TextBox"
                         Dim WTC As TextBox = CType(child, System.Windows.Forms.TextBox)
-                        If Left(child.Name.ToString, 4) = "TSB_" Or Left(child.Name.ToString, 4) = "TSC_" Then WTC.Text = ReadStringSetting(child.Name.ToString)
+                        If Left(child.Name.ToString, 4) = "tbt_" Or Left(child.Name.ToString, 4) = "tbf_" Then WTC.Text = ReadStringSetting(child.Name.ToString)
                         Continue For
                     Case Is = "Syncfusion.Windows.Forms.Tools.CheckBoxAdv"
                         Dim wCB As Syncfusion.Windows.Forms.Tools.CheckBoxAdv = CType(child, Syncfusion.Windows.Forms.Tools.CheckBoxAdv)
-                        If Left(child.Name.ToString, 4) = "CCB_" Or Left(child.Name.ToString, 4) = "COB_" Then wCB.Checked = ReadBoolSetting(child.Name.ToString)
+                        If Left(child.Name.ToString, 4) = "cbt_" Or Left(child.Name.ToString, 4) = "cbf_" Then wCB.Checked = ReadBoolSetting(child.Name.ToString)
                         Continue For
                     Case Is = "System.Windows.Forms.ComboBox"
                         Dim wCB As ComboBox = CType(child, System.Windows.Forms.ComboBox)
                         ' The stored number is used as an index and must be -1 to Count − 1, or
                         ' the assignment throws.
-                        If Left(child.Name.ToString, 4) = "CCO_" Or Left(child.Name.ToString, 4) = "CKO_" Then wCB.SelectedIndex = ReadIntSetting(child.Name.ToString)
+                        If Left(child.Name.ToString, 4) = "cmt_" Or Left(child.Name.ToString, 4) = "cmf_" Then wCB.SelectedIndex = ReadIntSetting(child.Name.ToString)
                         Continue For
 
                     Case Is = "System.Windows.Forms.Button"
                         Dim WBu As Button = CType(child, System.Windows.Forms.Button)
-                        If Left(child.Name.ToString, 4) = "BKX_" Or Left(child.Name.ToString, 4) = "BKC_" Then
+                        If Left(child.Name.ToString, 4) = "bkt_" Or Left(child.Name.ToString, 4) = "bkf_" Then
                             Dim x As Integer = CInt(Val(Mid(WBu.Name, 5, 2)))
-                            FG.TabColors(x) = FG.UtworzKolorZNode(SettingsDocument, WBu.Name.ToString, WBu)
+                            MarkerForm.TabColors(x) = MarkerForm.UtworzKolorZNode(SettingsDocument, WBu.Name.ToString, WBu)
                         End If
                         Continue For
                 End Select

@@ -38,7 +38,7 @@ Namespace Licensing.Client
             Global.System.Windows.Forms.Application.SetCompatibleTextRenderingDefault(Global.Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase.UseCompatibleTextRendering)
             ' Validate throws if the provider refuses the type, so Run is never reached.
             Global.System.ComponentModel.LicenseManager.Validate(GetType(MainApplication))
-            My.Application.Run(e)
+            AppMyServices.MyServices.Application.Run(e)
         End Sub
 
         Private Sub OnApplicationStartup(sender As Object, e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
@@ -103,10 +103,10 @@ Namespace Licensing.Client
                 EvaluationMonitor.Licencja_Zaladowana = True
             End If
 
-            ' This writes to the default FG instance before the main form is created.
+            ' This writes to the default MarkerForm instance before the main form is created.
             ' OnCreateMainForm later uses that same instance.
-            My.Forms.FG.Lbl_StatusLicencji.Text = LicenseProvider.GetLicenseStatusText(CurrentLicense)
-            EvaluationMonitor.LicencseStatus = My.Forms.FG.Lbl_StatusLicencji.Text
+            My.Forms.MarkerForm.Lbl_StatusLicencji.Text = LicenseProvider.GetLicenseStatusText(CurrentLicense)
+            EvaluationMonitor.LicencseStatus = My.Forms.MarkerForm.Lbl_StatusLicencji.Text
 
             SpotColorManager.IsBusy = False
             If Not EvaluationMonitor.Licencja_Zaladowana Then
@@ -351,13 +351,13 @@ Namespace Licensing.Client
             Me.IsSingleInstance = True
             Me.EnableVisualStyles = True
             Me.SaveMySettingsOnExit = True
-            ' Closing FG ends the application even if other forms are still open.
+            ' Closing MarkerForm ends the application even if other forms are still open.
             Me.ShutdownStyle = Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
         End Sub
 
         <Global.System.Diagnostics.DebuggerStepThrough()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = My.Forms.FG
+            Me.MainForm = My.Forms.MarkerForm
         End Sub
 
         <Global.System.Diagnostics.DebuggerStepThrough()> _

@@ -200,5 +200,113 @@ Namespace My.Resources
                 Return ResourceManager.GetString(StringResources.StringTable.GetString(8916), resourceCulture)
             End Get
         End Property
+        
+        Friend ReadOnly Property txtDocPg() As String
+            Get
+                Return ResourceManager.GetString("txtDocPg", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtPodgladud() As String
+            Get
+                Return ResourceManager.GetString("txtPodgladud", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtNazwaKoloru() As String
+            Get
+                Return ResourceManager.GetString("txtNazwaKoloru", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtRUstawienia_ListaKolorowDodatkowych() As String
+            Get
+                Return ResourceManager.GetString("txtRUstawienia_ListaKolorowDodatkowych", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtAutor() As String
+            Get
+                Return ResourceManager.GetString("txtAutor", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txttytulmaterialu() As String
+            Get
+                Return ResourceManager.GetString("txttytulmaterialu", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txttemat() As String
+            Get
+                Return ResourceManager.GetString("txttemat", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtSlowa_kluczowe() As String
+            Get
+                Return ResourceManager.GetString("txtSlowa_kluczowe", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtVersje() As String
+            Get
+                Return ResourceManager.GetString("txtVersje", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtPDFX4() As String
+            Get
+                Return ResourceManager.GetString("txtPDFX4", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtOk() As String
+            Get
+                Return ResourceManager.GetString("txtOk", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtBiala() As String
+            Get
+                Return ResourceManager.GetString("txtBiala", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtCzarna() As String
+            Get
+                Return ResourceManager.GetString("txtCzarna", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtDuze() As String
+            Get
+                Return ResourceManager.GetString("txtDuze", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtFokusUwaga() As String
+            Get
+                Return ResourceManager.GetString("txtFokusUwaga", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtPrzegladarkaGrafiki() As String
+            Get
+                Return ResourceManager.GetString("txtPrzegladarkaGrafiki", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtWersjaOnlyUp() As String
+            Get
+                Return ResourceManager.GetString("txtWersjaOnlyUp", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property txtSzkolnyNakladZoplaty() As String
+            Get
+                Return ResourceManager.GetString("txtSzkolnyNakladZoplaty", resourceCulture)
+            End Get
+        End Property
     End Module
 End Namespace

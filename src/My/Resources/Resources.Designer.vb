@@ -774,5 +774,50 @@ Namespace My.Resources
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
+        
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Open_Marker() As String
+            Get
+                Return ResourceManager.GetString("Open_Marker", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Save() As String
+            Get
+                Return ResourceManager.GetString("Save", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Colors() As String
+            Get
+                Return ResourceManager.GetString("Colors", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Unit() As String
+            Get
+                Return ResourceManager.GetString("Unit", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Friend ReadOnly Property Ustawienia_Note_Save() As String
+            Get
+                Return ResourceManager.GetString("Ustawienia_Note_Save", resourceCulture)
+            End Get
+        End Property
     End Module
 End Namespace
