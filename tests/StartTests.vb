@@ -22,7 +22,7 @@ Public Class StartTests
     Friend Shared Sub AnswerNextDialog(fill As Action(Of Form))
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
                                If f Is Nothing Then Return
                                t.Stop()
                                fill(f)

@@ -1,0 +1,59 @@
+Imports System.Reflection
+
+' The main form's own jobs that need no document: viewer zoom, Esc, About, the new-version check.
+Public Class MainFormTests
+    ' Raises a control's event as Windows Forms does, through its protected On<Event> method.
+    Friend Shared Sub Raise(control As Control, method As String, e As EventArgs)
+        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
+    <Fact>
+    Public Sub ZoomButtonsDriveTheViewer()
+        Using form As New MarkerForm
+            form.btn_ZoomPlus30.PerformClick()
+            Assert.Equal(1.3F, CSng(form.Viewer.ZoomPercent), 3)
+            form.btn_ZoomMinus30.PerformClick()
+            Assert.Equal(0.91F, CSng(form.Viewer.ZoomPercent), 3)
+            form.btn_ViewerSzerokosc.PerformClick()
+            Assert.Equal(1, CInt(form.Viewer.ZoomMode))
+            Assert.Equal(10, form.Viewer.CursorMode)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EscapeAsksAndYesStopsTheRun()
+        Using form As New MarkerForm
+            Dim asked As String = Nothing
+            StartTests.AnswerNextDialog(Sub(f)
+                                            asked = f.Text
+                                            f.DialogResult = DialogResult.Yes
+                                        End Sub)
+            Raise(form, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+            Assert.Equal(My.Resources.LocalizedStrings.txtKomunikat, asked)
+            Assert.True(SpotColorManager.HasChanges)
+            Raise(form, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.True(SpotColorManager.HasChanges)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AboutButtonShowsVersion()
+        Using form As New MarkerForm
+            Dim label As String = Nothing
+            StartTests.AnswerNextDialog(Sub(f) label = CType(f, Form_OProgramie).Label1.Text)
+            Raise(form.ButtonProgram, "OnClick", EventArgs.Empty)
+            Assert.Contains(GetType(MarkerForm).Assembly.GetName().Version.ToString, label)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewerPublishedVersionIsOfferedOnShown()
+        Using form As New MarkerForm
+            GetType(MarkerForm).GetField("_latestVersion", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, "99.0.0.0")
+            Dim offered As String = Nothing
+            StartTests.AnswerNextDialog(Sub(f) offered = CType(f, DialogFormNowaWersja).ButtonX_Wykonaj.Text)
+            Raise(form, "OnShown", EventArgs.Empty)
+            Assert.Equal("Pobierz najnowszą wersję 99.0.0.0.", offered)
+        End Using
+    End Sub
+End Class
