@@ -6,7 +6,7 @@ Namespace AddMarker
 Partial Public Class MarkerForm
     Inherits Form
 
-    Private _markerSize As Integer
+    Private _markerSize As Single
 
     ''' <summary>
     ''' Reads the newest published version into _latestVersion; every download or read failure is

@@ -35,6 +35,7 @@ Namespace AddMarker
                     SpotColorManager.IsInitializing = False
                     Oblicz_Skalowanie(SpotColorManager.CurrentPage)
                     Narysuj_podglad()
+                    ButtonX_Wykonaj.Enabled = True ' mended: Run stayed disabled after a document was opened
 
                 Catch ex As Exception
                     SpotColorManager.NaszMsgBox(SpotColorManager.LastFilePath & vbNewLine & ex.Message, My.Resources.LocalizedStrings.txtKomunikat, "", "", My.Resources.LocalizedStrings.txtBlad, "!"c, False)
@@ -111,14 +112,14 @@ Namespace AddMarker
             End If
         End Sub
         Private Sub OnTabSelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControlAdv1.SelectedIndexChanged
-            ' Tabs 0–4 map to "000", "090", "180", "-90" and "-180". Any other index leaves the
-            ' stored orientation unchanged but still redraws. Mended: "Orientacja" (and
-            ' "CutOffLine/", "Color/" elsewhere) was looked up at the document root only.
-            If TabControlAdv1.SelectedIndex = 0 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "000"
-            If TabControlAdv1.SelectedIndex = 1 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "090"
-            If TabControlAdv1.SelectedIndex = 2 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "180"
-            If TabControlAdv1.SelectedIndex = 3 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "-90"
-            If TabControlAdv1.SelectedIndex = 4 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//Orientacja").InnerText = "-180"
+            ' Tabs 0–4 are marker types A–E: the tab code the restore reads (SelectedTab) and the type the
+            ' drawing reads (21056). Mended: it wrote "Orientacja" = "000"… "-180", which nothing reads, so
+            ' picking a tab changed nothing. Any other index leaves both unchanged but still redraws.
+            If TabControlAdv1.SelectedIndex = 0 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//SelectedTab").InnerText = "LS" : SpotColorManager.SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & StringResources.StringTable.GetString(21056)).InnerText = StringResources.StringTable.GetString(2988)
+            If TabControlAdv1.SelectedIndex = 1 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//SelectedTab").InnerText = "SK" : SpotColorManager.SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & StringResources.StringTable.GetString(21056)).InnerText = StringResources.StringTable.GetString(21080)
+            If TabControlAdv1.SelectedIndex = 2 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//SelectedTab").InnerText = "SP" : SpotColorManager.SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & StringResources.StringTable.GetString(21056)).InnerText = StringResources.StringTable.GetString(21086)
+            If TabControlAdv1.SelectedIndex = 3 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//SelectedTab").InnerText = "MK" : SpotColorManager.SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & StringResources.StringTable.GetString(21056)).InnerText = StringResources.StringTable.GetString(21092)
+            If TabControlAdv1.SelectedIndex = 4 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//SelectedTab").InnerText = "KL" : SpotColorManager.SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & StringResources.StringTable.GetString(21056)).InnerText = StringResources.StringTable.GetString(21098)
             Narysuj_podglad()
         End Sub
 

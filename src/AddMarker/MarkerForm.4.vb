@@ -33,6 +33,8 @@ Partial Public Class MarkerForm
                     ' Shows the page count as a percentage, then a suffix from the string table.
                     ' Example: page 3 of 12 gives 25.
                     ProgressBarX1Page_value.Text = Me.ProgressBarX1Page.Value / Me.ProgressBarX1Page.Maximum * 100 & StringResources.StringTable.GetString(20950)
+                    Oblicz_Skalowanie(New ImportedPage(SpotColorManager.CurrentDocument.GetPage(idx))) ' mended: every page took the size of the page last previewed
+                    Oblicz_podglad()
                     DodajMarkeryDoPlikuPDF(SpotColorManager.LastFilePath, SaveFileDialog1.FileName, idx)
                     ' If anything during this page set HasChanges, the run stops, and the controls
                     ' and cursor are restored before leaving. HasChanges is cleared before the
@@ -49,6 +51,7 @@ Partial Public Class MarkerForm
                         Exit Sub
                     End If
                 Next idx
+                Oblicz_Skalowanie(SpotColorManager.CurrentPage) ' back to the previewed page
                 ' When this setting is True, the per-page files are kept and no merged file is
                 ' made.
                 If SpotColorManager.ReadBoolSetting(StringResources.StringTable.GetString(20956)) = False Then
@@ -56,7 +59,7 @@ Partial Public Class MarkerForm
                     doc = New MergeDocument()
                     'wygeneruj plik wyjściowy
                     For idx As Integer = 1 To ListaStron.Length - 1
-                        doc.Append(ListaStron(idx))
+                        If IO.File.Exists(ListaStron(idx)) Then doc.Append(ListaStron(idx)) ' mended: a page that was not written (reported, or cancelled) made the merge throw
                     Next idx
                     Dim pliktempCel As String
                     ' PendingText holds the value last set while saving a page, so the merged name
@@ -66,12 +69,12 @@ Partial Public Class MarkerForm
                     ' they stay on disk.
                     If SpotColorManager.SavePdfDocument(doc, pliktempCel, False, False) = True Then
                         For idx As Integer = 1 To ListaStron.Length - 1
-                            IO.File.Delete(ListaStron(idx))
+                            If IO.File.Exists(ListaStron(idx)) Then IO.File.Delete(ListaStron(idx))
                         Next idx
                     End If
                 End If
                 ' Opens the folder whether or not the merged save succeeded.
-                Process.Start(IO.Path.GetDirectoryName(SaveFileDialog1.FileName))
+                Try : Process.Start(IO.Path.GetDirectoryName(SaveFileDialog1.FileName)) : Catch ex As System.ComponentModel.Win32Exception : End Try ' mended: with no program to show a folder (Mono on Linux) this threw after the work was done
             End If
             Me.ProgressBarX1Page.Visible = False
             Me.ProgressBarX1Page.Value = 0
@@ -213,6 +216,7 @@ SprobujPonownie:
 
                 _markerMode = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(17780))
         End Select
+        _markerSize = Math.Round(_marginSize * SpotColorManager.MillimetersPerPoint / 10, 1) ' mended: never set, so the Markery caption always said 0cm
 
 
         ' At 90 or 270 degrees, the two size settings swap roles. Any other angle leaves both

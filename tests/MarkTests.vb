@@ -1,0 +1,161 @@
+Imports PdfSharp.Pdf.IO
+Imports StringResources
+
+' Issue 9's jobs through the program's own code, behind the start (Workspace): a PDF opened by dropping it, page
+' navigation and the preview, Run (one PDF per page, then merged), the folder job, a page file that cannot be written.
+Public Class MarkTests
+    ' Three pages: A4 portrait, landscape, portrait (points). Marker type A of the settings adds 28.3 pt each side.
+    Private Shared ReadOnly Three As Integer() = {595, 842, 842, 595, 595, 842}
+
+    Private Shared Function Sizes(file As String) As String()
+        Using d = PdfReader.Open(file, PdfDocumentOpenMode.Import)
+            Return d.Pages.Cast(Of PdfSharp.Pdf.PdfPage).Select(Function(p) $"{Math.Round(p.Width.Point)}x{Math.Round(p.Height.Point)}").ToArray()
+        End Using
+    End Function
+
+    ' Page 1 of a PDF at 72 dpi, rendered by pdftoppm.
+    Private Shared Function Render(pdf As String) As Drawing.Bitmap
+        Dim png = Path.Combine(Workspace.Folder, Guid.NewGuid().ToString("N"))
+        Process.Start("pdftoppm", $"-r 72 -f 1 -l 1 -singlefile -png ""{pdf}"" ""{png}""").WaitForExit()
+        Return New Drawing.Bitmap(png & ".png")
+    End Function
+
+    Private Shared ReadOnly Property Preview As String
+        Get
+            Return AppPaths.FileInstaller._targetDirectory & StringTable.GetString(21478)
+        End Get
+    End Property
+
+    ' The names Run gives its files beside the chosen one: "" for the merged file, or a page number.
+    Private Shared Function Output(chosen As String, Optional page As String = "") As String
+        If page <> "" Then page = StringTable.GetString(21010) & Left(My.Resources.LocalizedStrings.txtStrona, 1).ToUpper & page
+        Return Path.GetDirectoryName(chosen) & StringTable.GetString(20992) & Path.GetFileNameWithoutExtension(chosen) & page & StringTable.GetString(21042) & StringTable.GetString(20998)
+    End Function
+
+    <Fact>
+    Public Sub StartLoadsTheSettingsDocuments()
+        Dim f = Workspace.Start()
+        Try
+            Assert.False(SpotColorManager.IsInitializing)
+            Assert.Equal(10D, f.nst_DlugoscA.Value)
+            Assert.Equal("CMYK", f.TabColors(0).ToString)
+        Finally
+            Workspace.Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DroppedPdfShowsPageCountAndPreview()
+        Dim f = Workspace.Start()
+        Try
+            Dim shown = Workspace.Answer()
+            Workspace.Drop(f, Workspace.MakePdf("in.pdf", Three))
+            Assert.Equal("", String.Join("|", shown))
+            Assert.Equal(3D, f.nud_Filepage.Maximum)
+            Assert.Contains("3", f.Lbl_IloscStron.Text)
+            Assert.Equal({"652x898"}, Sizes(Preview))
+            Assert.True(f.ButtonX_Wykonaj.Enabled)
+        Finally
+            Workspace.Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NextPageRedrawsPreviewWithThatPage()
+        Dim f = Workspace.Start()
+        Try
+            Workspace.Drop(f, Workspace.MakePdf("in.pdf", Three))
+            f.nud_Filepage.Value = 2
+            Using png = Render(Preview) ' page 2 is the dark grey one
+                Assert.Equal(Drawing.Color.DarkGray.ToArgb, png.GetPixel(326, 449).ToArgb)
+            End Using
+            Assert.Contains(StringTable.GetString(21426) & "297" & StringTable.GetString(21272), f.Text)
+        Finally
+            Workspace.Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RunWritesOneMergedPdfWithMarksAroundEveryPage()
+        Dim f = Workspace.Start()
+        Try
+            Workspace.Drop(f, Workspace.MakePdf("in.pdf", Three))
+            Dim chosen = Path.Combine(Workspace.Folder, "out", "job.pdf")
+            Directory.CreateDirectory(Path.GetDirectoryName(chosen))
+            Dim shown = Workspace.Answer(Workspace.Accept(chosen))
+            Workspace.Click(f.ButtonX_Wykonaj)
+            Assert.Equal(1, shown.Count)
+            Assert.Equal({"652x898", "652x898", "652x898"}, Sizes(Output(chosen)))
+            Assert.False(File.Exists(Output(chosen, "1")))
+            ' Page 1 at 72 dpi: the marks (magenta) lie in the 28 pt margin, the page itself (grey) inside it.
+            Using png = Render(Output(chosen))
+                Dim marks = From x In Enumerable.Range(0, png.Width) From y In Enumerable.Range(0, png.Height)
+                            Let c = png.GetPixel(x, y) Where c.R > 150 AndAlso c.G < 120 AndAlso c.B > 80 Select x, y
+                Assert.InRange(marks.Count, 100, 5000)
+                Assert.All(marks, Sub(m) Assert.True(m.x < 31 OrElse m.x > 620 OrElse m.y < 31 OrElse m.y > 867))
+                Assert.Equal(Drawing.Color.LightGray.ToArgb, png.GetPixel(326, 450).ToArgb)
+            End Using
+        Finally
+            Workspace.Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FolderJobMarksEveryPdfOfTheFolderAfterARun()
+        Dim f = Workspace.Start()
+        Try
+            Dim a = Workspace.MakePdf(Path.Combine("folder", "a.pdf"), 595, 842)
+            Workspace.MakePdf(Path.Combine("folder", "b.pdf"), 842, 595, 595, 842)
+            Workspace.Drop(f, a)
+            Dim shown = Workspace.Answer(Workspace.Accept(Path.Combine(Workspace.Folder, "folder", "a.pdf")), Workspace.Accept())
+            Workspace.Click(f.ButtonX_Wykonaj)
+            f.GroupBar1.SelectedItem = 3 ' the Opcje panel, which holds the folder button
+            Workspace.Click(f.ButtonFolder)
+            Assert.Equal(2, shown.Count)
+            Dim folder = Path.GetDirectoryName(a)
+            Assert.Equal({"652x898"}, Sizes(Output(Path.Combine(folder, "a.pdf"), "1")))
+            Assert.Equal({"652x898"}, Sizes(Output(Path.Combine(folder, "b.pdf"), "1")))
+            Assert.Equal({"652x898"}, Sizes(Output(Path.Combine(folder, "b.pdf"), "2")))
+        Finally
+            Workspace.Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PageFileThatCannotBeWrittenIsReportedAndTheRestMerged()
+        Dim f = Workspace.Start()
+        Try
+            Workspace.Drop(f, Workspace.MakePdf("in.pdf", Three))
+            Dim chosen = Path.Combine(Workspace.Folder, "out", "job.pdf")
+            Directory.CreateDirectory(Path.GetDirectoryName(chosen))
+            Directory.CreateDirectory(Output(chosen, "2")) ' a folder where page 2's file goes
+            Dim shown = Workspace.Answer(Workspace.Accept(chosen))
+            Workspace.Click(f.ButtonX_Wykonaj)
+            Assert.Equal(2, shown.Count)
+            Assert.Equal(My.Resources.LocalizedStrings.txtKomunikat & ": " & My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & """" & Output(chosen, "2") & """", shown(1).Split(ChrW(10))(0))
+            Assert.Equal({"652x898", "652x898"}, Sizes(Output(chosen)))
+        Finally
+            Workspace.Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MarkerTabChoosesTheMarksDrawnAndIsKept()
+        Dim f = Workspace.Start()
+        Try
+            Workspace.Drop(f, Workspace.MakePdf("in.pdf", Three))
+            Assert.Contains(": LS - 1CM,", f.GroupBarItemMarkery.Text)
+            f.GroupBar1.SelectedItem = 2 ' the Markery panel, which holds the tabs
+            Assert.NotEqual(IntPtr.Zero, f.TabControlAdv1.Handle) ' shown, as the panel shows it: it raises its selection change only then
+            f.TabControlAdv1.SelectedIndex = 2
+            Assert.Equal({"612x859"}, Sizes(Preview))
+            Assert.Contains(": SP - 0,3CM,", f.GroupBarItemMarkery.Text)
+            f.TabControlAdv1.SelectedIndex = 0
+            SpotColorManager.SettingsDocument.SelectSingleNode("//SelectedTab").InnerText = "SP"
+            f.PrzywrocWartosciKontrolek()
+            Assert.Equal(2, f.TabControlAdv1.SelectedIndex)
+        Finally
+            Workspace.Close(f)
+        End Try
+    End Sub
+End Class
