@@ -56,4 +56,13 @@ Public Class MainFormTests
             Assert.Equal("Pobierz najnowszą wersję 99.0.0.0.", offered)
         End Using
     End Sub
+
+    ' The activation dialog reads the licence-server settings in its constructor; their names are hidden strings.
+    <Fact>
+    Public Sub ActivationButtonReachesTheDialogUpToItsHiddenSettingNames()
+        Using form As New MarkerForm
+            Dim stopped = Assert.Throws(Of TargetInvocationException)(Sub() Raise(form.ButtonAktywacja, "OnClick", EventArgs.Empty))
+            Assert.Contains("S8964", stopped.InnerException.ToString)
+        End Using
+    End Sub
 End Class

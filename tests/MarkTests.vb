@@ -158,4 +158,30 @@ Public Class MarkTests
             Workspace.Close(f)
         End Try
     End Sub
+    <Fact>
+    Public Sub SettingControlsStoreTheirValueAndRedrawWhenTheirThirdLetterIsT()
+        Dim f = Workspace.Start()
+        Try
+            Workspace.Drop(f, Workspace.MakePdf("in.pdf", Three))
+            Dim node = Function(name As String) SpotColorManager.SettingsDocument.SelectSingleNode("//" & name).InnerText
+            File.Delete(Preview)
+            f.nst_DlugoscA.Value = 12.5D ' millimetres, stored in points
+            Assert.Equal(35.43, CDbl(node("nst_DlugoscA")), 2)
+            Assert.True(File.Exists(Preview))
+            File.Delete(Preview)
+            f.rbt_ObrotPlikuWejsciowego090.Checked = True ' the radio's last three letters are its value
+            Assert.Equal("90", node("ObrotPlikuWejsciowego"))
+            Assert.True(File.Exists(Preview))
+            File.Delete(Preview)
+            f.cmt_MarkerStronyA.SelectedIndex = 2
+            Assert.Equal("2", node("cmt_MarkerStronyA"))
+            Assert.True(File.Exists(Preview))
+            File.Delete(Preview)
+            f.cbf_Linearyzacja.CheckState = CheckState.Checked ' "f": stored, no redraw
+            Assert.Equal("True", node("cbf_Linearyzacja"))
+            Assert.False(File.Exists(Preview))
+        Finally
+            Workspace.Close(f)
+        End Try
+    End Sub
 End Class
