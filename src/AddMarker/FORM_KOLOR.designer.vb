@@ -159,7 +159,6 @@ Partial Class Form_Kolor
         'rb_CMYK
         '
         resources.ApplyResources(Me.rb_CMYK, "rb_CMYK")
-        Me.rb_CMYK.Checked = True
         Me.rb_CMYK.Name = "rb_CMYK"
         Me.rb_CMYK.TabStop = True
         Me.rb_CMYK.UseVisualStyleBackColor = True
@@ -367,6 +366,9 @@ Partial Class Form_Kolor
         Me.SliderM.Maximum = 100
         Me.SliderM.Name = "SliderM"
         Me.SliderM.TickStyle = System.Windows.Forms.TickStyle.None
+        ' Moved here from rb_CMYK's block: its CheckedChanged handler sets SliderK.Value = 100, which Mono's
+        ' TrackBar refuses before Maximum = 100 is set (.NET defers the check until EndInit).
+        Me.rb_CMYK.Checked = True
         '
         'Label1
         '

@@ -298,7 +298,7 @@ Public Class Form_Kolor
         SpotColorManager.SpotColorDefinitions.Remove((CBox_ListaSpot.Text))
         SpotColorManager.SaveSpotColorList()
         ' Rebinding the data source is how the combo comes to show the changed list.
-        CBox_ListaSpot.DataSource = New BindingSource(SpotColorManager.SpotColorDefinitions, Nothing)
+        CBox_ListaSpot.DataSource = New BindingSource(SpotColorManager.SpotColorDefinitions.ToList, Nothing)
         CBox_ListaSpot.DisplayMember = "Key"
         CBox_ListaSpot.Refresh()
         wczytywanieKolor = False
@@ -322,7 +322,7 @@ Public Class Form_Kolor
         SpotColorManager.SpotColorDefinitions.Remove((CBox_ListaSpot.Text.ToString))
         ' This is the format that the selection and spot handlers read back with Split on a space.
         SpotColorManager.SpotColorDefinitions.Add(CBox_ListaSpot.Text.ToString, CStr(nudC.Value) & " " & CStr(nudM.Value) & " " & CStr(nudY.Value) & " " & CStr(nudK.Value))
-        CBox_ListaSpot.DataSource = New BindingSource(SpotColorManager.SpotColorDefinitions, Nothing)
+        CBox_ListaSpot.DataSource = New BindingSource(SpotColorManager.SpotColorDefinitions.ToList, Nothing)
         CBox_ListaSpot.DisplayMember = "Key"
         CBox_ListaSpot.Refresh()
         SpotColorManager.SaveSpotColorList()

@@ -37,13 +37,15 @@ Public Class Form_Ustawienia
             Using writer As New Xml.XmlTextWriter(SpotColorManager.AppDataFolder & "\Marker_" & Nr & ".xml", System.Text.Encoding.UTF8)
                 writer.Formatting = Xml.Formatting.Indented
                 writer.WriteStartDocument()
-                writer.WriteRaw(SpotColorManager.SettingsDocument.SelectSingleNode("/").OuterXml)
+                ' Mended here and below: the whole document ("/") was written, so a loaded file's own XML
+                ' declaration followed WriteStartDocument's and the file could not be opened again.
+                writer.WriteRaw(SpotColorManager.SettingsDocument.DocumentElement.OuterXml)
             End Using
             SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(Nr).InnerText = tb_Note.Text
             Using writer As New Xml.XmlTextWriter(SpotColorManager.AppDataFolder & "\Settings.xml", System.Text.Encoding.UTF8)
                 writer.Formatting = Xml.Formatting.Indented
                 writer.WriteStartDocument()
-                writer.WriteRaw(SpotColorManager.Xml_Dokumenty.SelectSingleNode("/").OuterXml)
+                writer.WriteRaw(SpotColorManager.Xml_Dokumenty.DocumentElement.OuterXml)
             End Using
             MarkerForm.ButtonSave.Text = My.Resources.Save & (CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText) + 1) & My.Resources.Colors
             Me.Close()
@@ -84,6 +86,8 @@ Public Class Form_Ustawienia
         End If
         ' Defaults are filled in before the preview is redrawn, so it reads a complete document.
         MarkerForm.ButtonSave.Text = My.Resources.Save & (CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText) + 1) & My.Resources.Colors
+        ' Mended: the controls and the marks' colours (TabColors) kept the previous slot's values.
+        MarkerForm.PrzywrocWartosciKontrolek()
         MarkerForm.Narysuj_podglad()
     End Sub
 

@@ -119,10 +119,11 @@ Module SpotColorManager
                     If Not blad Then
                         ' A repeated name makes Add throw ArgumentException, which is caught as a
                         ' SystemException, so the first definition of a name wins.
+                        ' Mended: kept as "C,M,Y,K", while Form_Kolor saves and reads "C M Y K".
                         SpotColorDefinitions.Add(FieldBuffer(0, 0), _
-                                                    FieldBuffer(0, 1) & "," _
-                                                    & FieldBuffer(0, 2) & "," _
-                                                    & FieldBuffer(0, 3) & "," _
+                                                    FieldBuffer(0, 1) & " " _
+                                                    & FieldBuffer(0, 2) & " " _
+                                                    & FieldBuffer(0, 3) & " " _
                                                     & FieldBuffer(0, 4))
                         CSpot += 1
                     End If
@@ -139,8 +140,9 @@ Module SpotColorManager
         SpotColorDefinitions.Remove(My.Resources.LocalizedStrings.txtCzarna) '- Usuwanie z Definicji Kolorow Koloru "Czarny"
         Form_Kolor.CBox_ListaSpot.DisplayMember = My.Resources.LocalizedStrings.txtNazwaKoloru
         ' SortedDictionary keeps the names in key order, and binding it makes each list item a
-        ' KeyValuePair.
-        Form_Kolor.CBox_ListaSpot.DataSource = New BindingSource(SpotColorDefinitions, Nothing)
+        ' KeyValuePair. Mended here and where the list is rebound: bound as a copied list (.ToList, as
+        ' .NET's BindingSource copies it anyway), because Mono's throws on an empty dictionary.
+        Form_Kolor.CBox_ListaSpot.DataSource = New BindingSource(SpotColorDefinitions.ToList, Nothing)
 
         ' The file is rewritten straight away, so lines rejected above are not kept in it.
         SaveSpotColorList()
@@ -153,8 +155,9 @@ Module SpotColorManager
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             Dim SW As IO.StreamWriter = New IO.StreamWriter(AppDataFolder & My.Resources.LocalizedStrings.txtRUstawienia_ListaKolorowDodatkowych)
             For ix = 0 To Form_Kolor.CBox_ListaSpot.Items.Count - 1
-                ' Line breaks are stripped so each item stays on a single line of the file.
-                Dim dane As String = Form_Kolor.CBox_ListaSpot.Items.Item(ix).ToString.Replace(Chr(10), "").ToString.Replace(Chr(13), "")
+                ' Line breaks are stripped so each item stays on a single line of the file. Mended:
+                ' the bound KeyValuePair's ToString ("[Name, C M Y K]") was written, which the loader drops.
+                Dim dane As String = (Form_Kolor.CBox_ListaSpot.Items.Item(ix).Key & "," & Replace(Form_Kolor.CBox_ListaSpot.Items.Item(ix).Value, " ", ",")).ToString.Replace(Chr(10), "").ToString.Replace(Chr(13), "")
                 SW.WriteLine(dane)
             Next ix
             SW.Close()
