@@ -26,7 +26,7 @@ Public Class DialogTests
         Workspace.Drop(f, Workspace.MakePdf("in.pdf", 595, 842))
         Workspace.Answer(Workspace.Accept(Path.Combine(Workspace.Folder, "job.pdf")))
         Workspace.Click(f.ButtonX_Wykonaj)
-        Return Workspace.Folder & StringTable.GetString(20992) & "job" & StringTable.GetString(21042) & StringTable.GetString(20998)
+        Return Workspace.Output(Path.Combine(Workspace.Folder, "job.pdf"))
     End Function
 
     <Fact>
@@ -87,8 +87,7 @@ Public Class DialogTests
             Assert.EndsWith(" C: 0 M: 0 Y: 100 K: 0", f.bkt_00_MarkerKolor.Text)
             Dim pdf = Run(f)
             ' Page 1 at 72 dpi: the marks are yellow now, where the settings had them magenta.
-            Process.Start("pdftoppm", $"-r 72 -singlefile -png ""{pdf}"" ""{pdf}""").WaitForExit()
-            Using png As New Drawing.Bitmap(pdf & ".png")
+            Using png = Workspace.Render(pdf)
                 Dim colours = (From x In Enumerable.Range(0, png.Width) From y In Enumerable.Range(0, 31) Select png.GetPixel(x, y)).ToList()
                 Assert.InRange(colours.Where(Function(c) c.R > 200 AndAlso c.G > 200 AndAlso c.B < 80).Count, 20, 5000)
                 Assert.DoesNotContain(colours, Function(c) c.R > 150 AndAlso c.G < 120 AndAlso c.B > 80)

@@ -13,24 +13,11 @@ Public Class MarkTests
         End Using
     End Function
 
-    ' Page 1 of a PDF at 72 dpi, rendered by pdftoppm.
-    Private Shared Function Render(pdf As String) As Drawing.Bitmap
-        Dim png = Path.Combine(Workspace.Folder, Guid.NewGuid().ToString("N"))
-        Process.Start("pdftoppm", $"-r 72 -f 1 -l 1 -singlefile -png ""{pdf}"" ""{png}""").WaitForExit()
-        Return New Drawing.Bitmap(png & ".png")
-    End Function
-
     Private Shared ReadOnly Property Preview As String
         Get
             Return AppPaths.FileInstaller._targetDirectory & StringTable.GetString(21478)
         End Get
     End Property
-
-    ' The names Run gives its files beside the chosen one: "" for the merged file, or a page number.
-    Private Shared Function Output(chosen As String, Optional page As String = "") As String
-        If page <> "" Then page = StringTable.GetString(21010) & Left(My.Resources.LocalizedStrings.txtStrona, 1).ToUpper & page
-        Return Path.GetDirectoryName(chosen) & StringTable.GetString(20992) & Path.GetFileNameWithoutExtension(chosen) & page & StringTable.GetString(21042) & StringTable.GetString(20998)
-    End Function
 
     <Fact>
     Public Sub StartLoadsTheSettingsDocuments()
@@ -66,7 +53,7 @@ Public Class MarkTests
         Try
             Workspace.Drop(f, Workspace.MakePdf("in.pdf", Three))
             f.nud_Filepage.Value = 2
-            Using png = Render(Preview) ' page 2 is the dark grey one
+            Using png = Workspace.Render(Preview) ' page 2 is the dark grey one
                 Assert.Equal(Drawing.Color.DarkGray.ToArgb, png.GetPixel(326, 449).ToArgb)
             End Using
             Assert.Contains(StringTable.GetString(21426) & "297" & StringTable.GetString(21272), f.Text)
@@ -85,10 +72,10 @@ Public Class MarkTests
             Dim shown = Workspace.Answer(Workspace.Accept(chosen))
             Workspace.Click(f.ButtonX_Wykonaj)
             Assert.Equal(1, shown.Count)
-            Assert.Equal({"652x898", "652x898", "652x898"}, Sizes(Output(chosen)))
-            Assert.False(File.Exists(Output(chosen, "1")))
+            Assert.Equal({"652x898", "652x898", "652x898"}, Sizes(Workspace.Output(chosen)))
+            Assert.False(File.Exists(Workspace.Output(chosen, "1")))
             ' Page 1 at 72 dpi: the marks (magenta) lie in the 28 pt margin, the page itself (grey) inside it.
-            Using png = Render(Output(chosen))
+            Using png = Workspace.Render(Workspace.Output(chosen))
                 Dim marks = From x In Enumerable.Range(0, png.Width) From y In Enumerable.Range(0, png.Height)
                             Let c = png.GetPixel(x, y) Where c.R > 150 AndAlso c.G < 120 AndAlso c.B > 80 Select x, y
                 Assert.InRange(marks.Count, 100, 5000)
@@ -113,9 +100,9 @@ Public Class MarkTests
             Workspace.Click(f.ButtonFolder)
             Assert.Equal(2, shown.Count)
             Dim folder = Path.GetDirectoryName(a)
-            Assert.Equal({"652x898"}, Sizes(Output(Path.Combine(folder, "a.pdf"), "1")))
-            Assert.Equal({"652x898"}, Sizes(Output(Path.Combine(folder, "b.pdf"), "1")))
-            Assert.Equal({"652x898"}, Sizes(Output(Path.Combine(folder, "b.pdf"), "2")))
+            Assert.Equal({"652x898"}, Sizes(Workspace.Output(Path.Combine(folder, "a.pdf"), "1")))
+            Assert.Equal({"652x898"}, Sizes(Workspace.Output(Path.Combine(folder, "b.pdf"), "1")))
+            Assert.Equal({"652x898"}, Sizes(Workspace.Output(Path.Combine(folder, "b.pdf"), "2")))
         Finally
             Workspace.Close(f)
         End Try
@@ -128,12 +115,12 @@ Public Class MarkTests
             Workspace.Drop(f, Workspace.MakePdf("in.pdf", Three))
             Dim chosen = Path.Combine(Workspace.Folder, "out", "job.pdf")
             Directory.CreateDirectory(Path.GetDirectoryName(chosen))
-            Directory.CreateDirectory(Output(chosen, "2")) ' a folder where page 2's file goes
+            Directory.CreateDirectory(Workspace.Output(chosen, "2")) ' a folder where page 2's file goes
             Dim shown = Workspace.Answer(Workspace.Accept(chosen))
             Workspace.Click(f.ButtonX_Wykonaj)
             Assert.Equal(2, shown.Count)
-            Assert.Equal(My.Resources.LocalizedStrings.txtKomunikat & ": " & My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & """" & Output(chosen, "2") & """", shown(1).Split(ChrW(10))(0))
-            Assert.Equal({"652x898", "652x898"}, Sizes(Output(chosen)))
+            Assert.Equal(My.Resources.LocalizedStrings.txtKomunikat & ": " & My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & """" & Workspace.Output(chosen, "2") & """", shown(1).Split(ChrW(10))(0))
+            Assert.Equal({"652x898", "652x898"}, Sizes(Workspace.Output(chosen)))
         Finally
             Workspace.Close(f)
         End Try

@@ -146,4 +146,17 @@ Friend Class Workspace
         My.Forms.Form_Kolor = Nothing
         Try : Directory.Delete(Folder, True) : Catch ex As IOException : End Try
     End Sub
+
+    ' Page 1 of a PDF at 72 dpi, rendered by pdftoppm.
+    Friend Shared Function Render(pdf As String) As Drawing.Bitmap
+        Dim png = Path.Combine(Folder, Guid.NewGuid().ToString("N"))
+        Process.Start("pdftoppm", $"-r 72 -f 1 -l 1 -singlefile -png ""{pdf}"" ""{png}""").WaitForExit()
+        Return New Drawing.Bitmap(png & ".png")
+    End Function
+
+    ' The names Run gives its files beside the chosen one: "" for the merged file, or a page number.
+    Friend Shared Function Output(chosen As String, Optional page As String = "") As String
+        If page <> "" Then page = StringTable.GetString(21010) & Left(My.Resources.LocalizedStrings.txtStrona, 1).ToUpper & page
+        Return Path.GetDirectoryName(chosen) & StringTable.GetString(20992) & Path.GetFileNameWithoutExtension(chosen) & page & StringTable.GetString(21042) & StringTable.GetString(20998)
+    End Function
 End Class
