@@ -3,7 +3,7 @@ Public Class Form_Opcje
 #Region "Form_Load"
     ''' <summary>
     ''' The node is cloned, so later edits to SettingsDocument leave the copy intact for Cancel to
-    ''' compare against. Mended: General_Settings was looked up at the document root only.
+    ''' compare against.
     ''' </summary>
     Private Sub Form_Opcje_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SpotColorManager.AttachControlHandlers(Me)

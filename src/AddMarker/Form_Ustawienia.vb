@@ -37,8 +37,7 @@ Public Class Form_Ustawienia
             Using writer As New Xml.XmlTextWriter(SpotColorManager.AppDataFolder & "\Marker_" & Nr & ".xml", System.Text.Encoding.UTF8)
                 writer.Formatting = Xml.Formatting.Indented
                 writer.WriteStartDocument()
-                ' Mended here and below: the whole document ("/") was written, so a loaded file's own XML
-                ' declaration followed WriteStartDocument's and the file could not be opened again.
+                ' Here and below only the root element is written: WriteStartDocument writes the declaration.
                 writer.WriteRaw(SpotColorManager.SettingsDocument.DocumentElement.OuterXml)
             End Using
             SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(Nr).InnerText = tb_Note.Text
@@ -61,7 +60,7 @@ Public Class Form_Ustawienia
         SpotColorManager.SettingsDocument.Load(fs)
         fs.Close()
         ' Missing entries are appended under /Marker/Ustawienia, which must exist in the loaded
-        ' file. Mended: they and Nr_Kolorow_SB/Colors were looked up at the document root only.
+        ' file.
         If SpotColorManager.SettingsDocument.SelectSingleNode(".//" & My.Resources.Unit) Is Nothing Then
             Dim Node2 As XmlNode = SpotColorManager.SettingsDocument.CreateElement(My.Resources.Unit)
             SpotColorManager.SettingsDocument.SelectSingleNode("/Marker/Ustawienia").AppendChild(Node2)
@@ -86,7 +85,7 @@ Public Class Form_Ustawienia
         End If
         ' Defaults are filled in before the preview is redrawn, so it reads a complete document.
         MarkerForm.ButtonSave.Text = My.Resources.Save & (CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText) + 1) & My.Resources.Colors
-        ' Mended: the controls and the marks' colours (TabColors) kept the previous slot's values.
+        ' The controls and the marks' colours (TabColors) take the loaded slot's values.
         MarkerForm.PrzywrocWartosciKontrolek()
         MarkerForm.Narysuj_podglad()
     End Sub

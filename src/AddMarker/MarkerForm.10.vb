@@ -138,7 +138,7 @@ Partial Public Class MarkerForm
         End If
 
         GroupBarItemMarkery.Text = (SpotColorManager.GetText_Path("pnMarkery") + ": " + SpotColorManager.ReadStringSetting("SelectedTab") + " - " + _markerSize.ToString + "cm, " + SpotColorManager.GetText_Path("pnOdleglosc") + " " + _pageTotal.ToString).ToUpper
-        If Not SpotColorManager.ReadBoolSetting("cbt_CentrujNaStronie") Then ' mended: read "CentrujNaStronie", a node the check box never writes
+        If Not SpotColorManager.ReadBoolSetting("cbt_CentrujNaStronie") Then
             GroupBarItemKorekcyjna.Text = (SpotColorManager.GetText_Path("pnLinieKorekcyjne") + " " + nst_SzerokoscLK.Value.ToString).ToUpper
         Else
             GroupBarItemKorekcyjna.Text = (SpotColorManager.GetText_Path("pnWycentrujZawartosc") + " " + nst_SzerokoscLK.Value.ToString).ToUpper
@@ -155,7 +155,7 @@ Partial Public Class MarkerForm
         ' Child order is fixed: 0 type, 1 ink name, 2 to 5 components, 6 tint. The type match
         ' ignores case. An unknown type returns DefaultSpotColor and leaves the button text
         ' unchanged. A missing node makes SelectSingleNode return Nothing, and nothing here
-        ' catches the resulting exception. Mended: "Color/" was looked up at the document root only.
+        ' catches the resulting exception.
         If xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(0).InnerText.ToLower = "cmyk" Then
             ' Percentages become fractions, e.g. 40 gives 0.4. CSng parses with the current
             ' culture's decimal separator.

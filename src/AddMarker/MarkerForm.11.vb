@@ -31,7 +31,7 @@ Partial Public Class MarkerForm
                 ' A spot name already in the list keeps its existing "C M Y K" entry. The combo is
                 ' rebound only when a new entry is added, so the new name appears in the list.
                 If SpotColorManager.SpotColorDefinitions.ContainsKey(SpotColorManager.SpotColorName) = False Then
-                    SpotColorManager.SpotColorDefinitions.Add(SpotColorManager.SpotColorName, SpotColorManager.RowCount & " " & SpotColorManager.SpotIndex & " " & SpotColorManager.ItemCount & " " & SpotColorManager.LineCount) ' mended: "," (Form_Kolor splits on a space)
+                    SpotColorManager.SpotColorDefinitions.Add(SpotColorManager.SpotColorName, SpotColorManager.RowCount & " " & SpotColorManager.SpotIndex & " " & SpotColorManager.ItemCount & " " & SpotColorManager.LineCount) ' Form_Kolor splits the entry on spaces
 
                     Form_Kolor.CBox_ListaSpot.DataSource = New BindingSource(SpotColorManager.SpotColorDefinitions.ToList, Nothing)
                     Form_Kolor.CBox_ListaSpot.DisplayMember = "Key"
@@ -130,7 +130,7 @@ Partial Public Class MarkerForm
 
                     ' CByte rounds fractional values and throws if a channel is outside 0–255.
                     DefiniujKolor = New ceTe.DynamicPDF.RgbColor(CByte(SpotColorManager.StepCount), CByte(SpotColorManager.RetryCount), CByte(SpotColorManager.ColumnCount))
-                    Klawisz.Text = TabColorsText(tLoader) & " R: " & SpotColorManager.StepCount & " G: " & SpotColorManager.RetryCount & " B: " & SpotColorManager.ColumnCount ' mended: no separators
+                    Klawisz.Text = TabColorsText(tLoader) & " R: " & SpotColorManager.StepCount & " G: " & SpotColorManager.RetryCount & " B: " & SpotColorManager.ColumnCount
 
                     xlmdok.SelectSingleNode(".//" & NazwaNode).ChildNodes(0).InnerText = DefiniujKolor.ToString
                     ' Only children 2 to 4 are written for RGB, so child 5 keeps its previous

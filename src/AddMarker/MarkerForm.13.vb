@@ -35,7 +35,7 @@ Namespace AddMarker
                     SpotColorManager.IsInitializing = False
                     Oblicz_Skalowanie(SpotColorManager.CurrentPage)
                     Narysuj_podglad()
-                    ButtonX_Wykonaj.Enabled = True ' mended: Run stayed disabled after a document was opened
+                    ButtonX_Wykonaj.Enabled = True
 
                 Catch ex As Exception
                     SpotColorManager.NaszMsgBox(SpotColorManager.LastFilePath & vbNewLine & ex.Message, My.Resources.LocalizedStrings.txtKomunikat, "", "", My.Resources.LocalizedStrings.txtBlad, "!"c, False)
@@ -113,8 +113,7 @@ Namespace AddMarker
         End Sub
         Private Sub OnTabSelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControlAdv1.SelectedIndexChanged
             ' Tabs 0–4 are marker types A–E: the tab code the restore reads (SelectedTab) and the type the
-            ' drawing reads (21056). Mended: it wrote "Orientacja" = "000"… "-180", which nothing reads, so
-            ' picking a tab changed nothing. Any other index leaves both unchanged but still redraws.
+            ' drawing reads (21056). Any other index leaves both unchanged but still redraws.
             If TabControlAdv1.SelectedIndex = 0 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//SelectedTab").InnerText = "LS" : SpotColorManager.SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & StringResources.StringTable.GetString(21056)).InnerText = StringResources.StringTable.GetString(2988)
             If TabControlAdv1.SelectedIndex = 1 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//SelectedTab").InnerText = "SK" : SpotColorManager.SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & StringResources.StringTable.GetString(21056)).InnerText = StringResources.StringTable.GetString(21080)
             If TabControlAdv1.SelectedIndex = 2 Then SpotColorManager.SettingsDocument.SelectSingleNode(".//SelectedTab").InnerText = "SP" : SpotColorManager.SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & StringResources.StringTable.GetString(21056)).InnerText = StringResources.StringTable.GetString(21086)
@@ -139,8 +138,7 @@ Namespace AddMarker
             Else
                 GroupBarItemMarkery.Font = New Font("Segoe UI", 9.0!, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
             End If
-            ' Mended: the items are 0-3 (Korekcyjna, Skalowanie, Markery, Opcje); this tested 4 and
-            ' undid the bold of item 0, and Opcje was tested as 5.
+            ' The items are 0-3: Korekcyjna, Skalowanie, Markery and Opcje.
             If GroupBar1.SelectedItem = 0 Then
                 GroupBarItemKorekcyjna.Font = New Font("Segoe UI", 9.0!, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             Else
@@ -178,9 +176,7 @@ Namespace AddMarker
             ' Skipped while IsInitializing is set, so values loaded into the controls do not write
             ' back or redraw. OnFileDrop clears the flag.
             If Not SpotColorManager.IsInitializing Then
-                ' sender.Name is used as the element name under CutOffLine (mended: it was
-                ' sender.ToString(), which gives the type and range, not a node name), and Value is
-                ' read late-bound.
+                ' sender.Name is used as the element name under CutOffLine, and Value is read late-bound.
                 With SpotColorManager.SettingsDocument.SelectSingleNode(".//CutOffLine/" & sender.Name)
                     ' CStr formats with the current culture, so the decimal separator follows the
                     ' system setting. The later ToString on the resulting string returns it
@@ -231,8 +227,7 @@ Namespace AddMarker
         End Sub
 
         Private Sub OnLoadSettingsShown(sender As System.Object, e As System.EventArgs) Handles ButtonSave.Click
-            ' The number picks a radio button and the note at the same child index of "Colors"
-            ' (mended: read here as "number"/"list", which Form_Ustawienia never writes).
+            ' The number picks a radio button and the note at the same child index of "Colors".
             ' Values outside 0–9 leave both untouched, and a non-numeric value makes CInt throw.
             Select Case CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText)
                 Case 0
@@ -245,7 +240,7 @@ Namespace AddMarker
                     Form_Ustawienia.Rb2.Checked = True
                     Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(2).InnerText
                 Case 3
-                    Form_Ustawienia.Rb3.Checked = True ' mended: was Rb2
+                    Form_Ustawienia.Rb3.Checked = True
                     Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(3).InnerText
                 Case 4
                     Form_Ustawienia.Rb4.Checked = True
@@ -267,8 +262,7 @@ Namespace AddMarker
                     Form_Ustawienia.tb_Note.Text = SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Colors").ChildNodes(9).InnerText
 
             End Select
-            ' The caption shows the number plus one (mended: the words were "O programie" and
-            ' "Kwalifikacja", not the dialog's own Open_Marker and Save).
+            ' The caption shows the number plus one, so 2 gives Open_Marker & "3".
             Form_Ustawienia.ButtonOpen.Text = My.Resources.Open_Marker & CStr(CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText) + 1)
             Form_Ustawienia.ButtonSave.Text = My.Resources.Save & CStr(CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText) + 1)
 

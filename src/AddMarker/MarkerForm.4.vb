@@ -33,7 +33,7 @@ Partial Public Class MarkerForm
                     ' Shows the page count as a percentage, then a suffix from the string table.
                     ' Example: page 3 of 12 gives 25.
                     ProgressBarX1Page_value.Text = Me.ProgressBarX1Page.Value / Me.ProgressBarX1Page.Maximum * 100 & StringResources.StringTable.GetString(20950)
-                    Oblicz_Skalowanie(New ImportedPage(SpotColorManager.CurrentDocument.GetPage(idx))) ' mended: every page took the size of the page last previewed
+                    Oblicz_Skalowanie(New ImportedPage(SpotColorManager.CurrentDocument.GetPage(idx)))
                     Oblicz_podglad()
                     DodajMarkeryDoPlikuPDF(SpotColorManager.LastFilePath, SaveFileDialog1.FileName, idx)
                     ' If anything during this page set HasChanges, the run stops, and the controls
@@ -59,7 +59,7 @@ Partial Public Class MarkerForm
                     doc = New MergeDocument()
                     'wygeneruj plik wyjściowy
                     For idx As Integer = 1 To ListaStron.Length - 1
-                        If IO.File.Exists(ListaStron(idx)) Then doc.Append(ListaStron(idx)) ' mended: a page that was not written (reported, or cancelled) made the merge throw
+                        If IO.File.Exists(ListaStron(idx)) Then doc.Append(ListaStron(idx)) ' a page not written (reported, or cancelled) is left out
                     Next idx
                     Dim pliktempCel As String
                     ' PendingText holds the value last set while saving a page, so the merged name
@@ -74,7 +74,7 @@ Partial Public Class MarkerForm
                     End If
                 End If
                 ' Opens the folder whether or not the merged save succeeded.
-                Try : Process.Start(IO.Path.GetDirectoryName(SaveFileDialog1.FileName)) : Catch ex As System.ComponentModel.Win32Exception : End Try ' mended: with no program to show a folder (Mono on Linux) this threw after the work was done
+                Try : Process.Start(IO.Path.GetDirectoryName(SaveFileDialog1.FileName)) : Catch ex As System.ComponentModel.Win32Exception : End Try ' with no program to show a folder (Mono on Linux) nothing opens
             End If
             Me.ProgressBarX1Page.Visible = False
             Me.ProgressBarX1Page.Value = 0
@@ -216,7 +216,7 @@ SprobujPonownie:
 
                 _markerMode = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(17780))
         End Select
-        _markerSize = Math.Round(_marginSize * SpotColorManager.MillimetersPerPoint / 10, 1) ' mended: never set, so the Markery caption always said 0cm
+        _markerSize = Math.Round(_marginSize * SpotColorManager.MillimetersPerPoint / 10, 1) ' in cm, for the Markery caption
 
 
         ' At 90 or 270 degrees, the two size settings swap roles. Any other angle leaves both

@@ -100,7 +100,7 @@ Partial Public Class MarkerForm
                     ' This sizes the array to Count + 1 slots, so the 1-based page numbers used
                     ' below index it directly.
                     ReDim ListaStron(Pobrana.Pages.Count)
-                    Me.ProgressBarX1Page.Maximum = Pobrana.Pages.Count ' mended: kept the last run's page count, so a longer file failed
+                    Me.ProgressBarX1Page.Maximum = Pobrana.Pages.Count
                     For a As Integer = 1 To Pobrana.Pages.Count
                         Dim RefoX As New Merger.ImportedPage(Pobrana.GetPage(a))
                         PrzetwarzanieFolderu = True
@@ -138,7 +138,7 @@ Partial Public Class MarkerForm
             aPanel1.Enabled = True
             aPanel2.Enabled = True
             ' Starting a folder path opens it in the shell so the results can be seen.
-            Try : System.Diagnostics.Process.Start(FolderBrowserDialog1.SelectedPath, CStr(Me.TopMost)) : Catch ex As System.ComponentModel.Win32Exception : End Try ' mended: as in OnSaveClick
+            Try : System.Diagnostics.Process.Start(FolderBrowserDialog1.SelectedPath, CStr(Me.TopMost)) : Catch ex As System.ComponentModel.Win32Exception : End Try ' with no program to show a folder (Mono on Linux) nothing opens
             PrzetwarzanieFolderu = False
             SpotColorManager.SettingsDocument.SelectSingleNode(StringResources.StringTable.GetString(21524)).InnerXml = SpotColorManager.CurrentNode.InnerXml
             SpotColorManager.LoadControlValues(Me)
@@ -171,7 +171,7 @@ Partial Public Class MarkerForm
                 SpotColorManager.IsInitializing = False
                 Oblicz_Skalowanie(SpotColorManager.CurrentPage)
                 Narysuj_podglad()
-                ButtonX_Wykonaj.Enabled = True ' mended: Run stayed disabled after a document was opened
+                ButtonX_Wykonaj.Enabled = True
             Catch ex As Exception
                 SpotColorManager.NaszMsgBox(OpenFileDialog1.FileName & vbNewLine & ex.Message, StringResources.StringTable.GetString(20754), "", "", StringResources.StringTable.GetString(11348), "!"c, False)
             End Try

@@ -119,7 +119,7 @@ Module SpotColorManager
                     If Not blad Then
                         ' A repeated name makes Add throw ArgumentException, which is caught as a
                         ' SystemException, so the first definition of a name wins.
-                        ' Mended: kept as "C,M,Y,K", while Form_Kolor saves and reads "C M Y K".
+                        ' The file's "C,M,Y,K" is kept as "C M Y K", which Form_Kolor splits on spaces.
                         SpotColorDefinitions.Add(FieldBuffer(0, 0), _
                                                     FieldBuffer(0, 1) & " " _
                                                     & FieldBuffer(0, 2) & " " _
@@ -140,8 +140,8 @@ Module SpotColorManager
         SpotColorDefinitions.Remove(My.Resources.LocalizedStrings.txtCzarna) '- Usuwanie z Definicji Kolorow Koloru "Czarny"
         Form_Kolor.CBox_ListaSpot.DisplayMember = My.Resources.LocalizedStrings.txtNazwaKoloru
         ' SortedDictionary keeps the names in key order, and binding it makes each list item a
-        ' KeyValuePair. Mended here and where the list is rebound: bound as a copied list (.ToList, as
-        ' .NET's BindingSource copies it anyway), because Mono's throws on an empty dictionary.
+        ' KeyValuePair.
+        ' A copy (.ToList) is bound, as Mono's BindingSource throws on an empty dictionary.
         Form_Kolor.CBox_ListaSpot.DataSource = New BindingSource(SpotColorDefinitions.ToList, Nothing)
 
         ' The file is rewritten straight away, so lines rejected above are not kept in it.
@@ -155,8 +155,8 @@ Module SpotColorManager
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             Dim SW As IO.StreamWriter = New IO.StreamWriter(AppDataFolder & My.Resources.LocalizedStrings.txtRUstawienia_ListaKolorowDodatkowych)
             For ix = 0 To Form_Kolor.CBox_ListaSpot.Items.Count - 1
-                ' Line breaks are stripped so each item stays on a single line of the file. Mended:
-                ' the bound KeyValuePair's ToString ("[Name, C M Y K]") was written, which the loader drops.
+                ' Line breaks are stripped so each item stays on a single line of the file.
+                ' Each item is written as "Name,C,M,Y,K", the format the loader reads.
                 Dim dane As String = (Form_Kolor.CBox_ListaSpot.Items.Item(ix).Key & "," & Replace(Form_Kolor.CBox_ListaSpot.Items.Item(ix).Value, " ", ",")).ToString.Replace(Chr(10), "").ToString.Replace(Chr(13), "")
                 SW.WriteLine(dane)
             Next ix
@@ -530,8 +530,7 @@ Module SpotColorManager
     Public Sub OnRadioChecked(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False AndAlso sender.Checked = True Then
             ' The last three characters of a radio button's name carry its value and the rest
-            ' after the prefix is the XML key (mended: the prefix was kept, while the restore code
-            ' reads "MetodaSkalowania" etc.), so "rbt_Pos002" writes 2 to node "Pos". Only the
+            ' after the prefix is the XML key, so "rbt_Pos002" writes 2 to node "Pos". Only the
             ' button being checked writes, so the one being cleared does not overwrite it.
             Dim klucz As String = Mid(sender.Name, 5, sender.Name.ToString.Length - 7)
             SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & klucz).InnerText = Val(Right(sender.Name, 3))
@@ -550,8 +549,7 @@ Module SpotColorManager
 
     Public Sub OnSelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False Then
-            ' Mended: SelectedText (the highlighted part of the edit text) was stored, while
-            ' LoadControlValues and the drawing code read the node back as an integer index.
+            ' The index is stored, as LoadControlValues and the drawing code read it back.
             SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.SelectedIndex
             If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
