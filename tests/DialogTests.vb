@@ -85,6 +85,11 @@ Public Class DialogTests
             Dim node = SpotColorManager.SettingsDocument.SelectSingleNode("//Color/bkt_00_MarkerKolor")
             Assert.Equal("CMYK  0 0 100 0 100", String.Join(" ", node.ChildNodes.Cast(Of XmlNode).Select(Function(n) n.InnerText)))
             Assert.EndsWith(" C: 0 M: 0 Y: 100 K: 0", f.bkt_00_MarkerKolor.Text)
+            ChooseColour(f, Sub(k) ' an edit, then the window's close box: as Cancel, nothing of the edit is kept
+                                k.nudC.Value = 40
+                                k.Close()
+                            End Sub)
+            Assert.Equal(0, SpotColorManager.RowCount)
             Dim pdf = Run(f)
             ' Page 1 at 72 dpi: the marks are yellow now, where the settings had them magenta.
             Using png = Workspace.Render(pdf)
@@ -162,7 +167,17 @@ Public Class DialogTests
                 Assert.Equal(28.3F, SpotColorManager.ReadFloatSetting("nst_DlugoscA"))
                 Assert.Equal(My.Resources.Save & "3" & My.Resources.Colors, f.ButtonSave.Text)
             Next
-            Assert.Contains("Druga", File.ReadAllText(Path.Combine(SpotColorManager.AppDataFolder, "Settings.xml")))
+            Dim settings As New XmlDocument
+            settings.Load(Path.Combine(SpotColorManager.AppDataFolder, "Settings.xml"))
+            Assert.Equal("Druga", settings.SelectSingleNode("//Colors").ChildNodes(2).InnerText)
+            Dim message As String = Nothing
+            Options(f, f.ButtonSave, Sub(d) ' slot 6, never saved: reported, and the settings stay
+                                         CType(d, Form_Ustawienia).Rb5.Checked = True
+                                         StartTests.AnswerNextDialog(Sub(m) message = m.Controls.Find("LabelX_komunikat", True)(0).Text)
+                                         CType(d, Form_Ustawienia).ButtonOpen.PerformClick()
+                                     End Sub)
+            Assert.Contains("Marker_5.xml", message)
+            Assert.Equal(28.3F, SpotColorManager.ReadFloatSetting("nst_DlugoscA"))
         Finally
             Workspace.Close(f)
         End Try

@@ -48,13 +48,18 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub NewerPublishedVersionIsOfferedOnShown()
-        Using form As New MarkerForm
-            GetType(MarkerForm).GetField("_latestVersion", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, "99.0.0.0")
-            Dim offered As String = Nothing
-            StartTests.AnswerNextDialog(Sub(f) offered = CType(f, DialogFormNowaWersja).ButtonX_Wykonaj.Text)
-            Raise(form, "OnShown", EventArgs.Empty)
-            Assert.Equal("Pobierz najnowszą wersję 99.0.0.0.", offered)
+        Dim offered As New List(Of String)
+        Using form As New MarkerForm, answer As New Timer With {.Interval = 100, .Enabled = True} ' closes each offer shown
+            AddHandler answer.Tick, Sub()
+                                        Dim d = Application.OpenForms.OfType(Of DialogFormNowaWersja).FirstOrDefault(Function(x) x.Visible)
+                                        If d IsNot Nothing Then offered.Add(d.ButtonX_Wykonaj.Text) : d.Close()
+                                    End Sub
+            For Each published In {"0.99.0.0", "99.0.0.0"} ' 0.99 is older than this build (1.0.0.0): not offered
+                GetType(MarkerForm).GetField("_latestVersion", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, published)
+                Raise(form, "OnShown", EventArgs.Empty)
+            Next
         End Using
+        Assert.Equal({"Pobierz najnowszą wersję 99.0.0.0."}, offered)
     End Sub
 
     ' The activation dialog reads the licence-server settings in its constructor; their names are hidden strings.

@@ -57,6 +57,13 @@ Public Class MarkTests
                 Assert.Equal(Drawing.Color.DarkGray.ToArgb, png.GetPixel(326, 449).ToArgb)
             End Using
             Assert.Contains(StringTable.GetString(21426) & "297" & StringTable.GetString(21272), f.Text)
+            ' The correction strip on side 3 (2.8 pt) lies along the right page edge, as side 2's along the left.
+            SpotColorManager.SettingsDocument.SelectSingleNode("//" & StringTable.GetString(18652)).InnerText = "True"
+            SpotColorManager.SettingsDocument.SelectSingleNode("//" & StringTable.GetString(21158)).InnerText = "3"
+            f.nud_Filepage.Value = 1
+            Using png = Workspace.Render(Preview)
+                Assert.Equal(Drawing.Color.FromArgb(236, 0, 140).ToArgb, png.GetPixel(650, 300).ToArgb)
+            End Using
         Finally
             Workspace.Close(f)
         End Try
@@ -141,6 +148,14 @@ Public Class MarkTests
             SpotColorManager.SettingsDocument.SelectSingleNode("//SelectedTab").InnerText = "SP"
             f.PrzywrocWartosciKontrolek()
             Assert.Equal(2, f.TabControlAdv1.SelectedIndex)
+            ' Type D marks the pages its own combo box chooses (all), not those type A chose before it (odd).
+            SpotColorManager.SettingsDocument.SelectSingleNode("//" & StringTable.GetString(13822)).InnerText = "1"
+            f.TabControlAdv1.SelectedIndex = 0
+            f.nud_Filepage.Value = 2
+            f.TabControlAdv1.SelectedIndex = 3
+            Using png = Workspace.Render(Preview) ' the frame of type D, 2.8 pt wide, on the page's edge
+                Assert.Equal(Drawing.Color.FromArgb(236, 0, 140).ToArgb, png.GetPixel(1, 300).ToArgb)
+            End Using
         Finally
             Workspace.Close(f)
         End Try

@@ -42,7 +42,7 @@ Friend Class Workspace
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Folder)
         Dim app = Path.Combine(Folder, StringTable.GetString(20376))
         Directory.CreateDirectory(app)
-        File.WriteAllText(app & StringTable.GetString(12010), "<" & StringTable.GetString(11708) & "><Nr_Kolorow_SB>0</Nr_Kolorow_SB><Colors>" &
+        File.WriteAllText(app & StringTable.GetString(12010), "<?xml version=""1.0"" encoding=""utf-8""?><" & StringTable.GetString(11708) & "><Nr_Kolorow_SB>0</Nr_Kolorow_SB><Colors>" &
                           String.Concat(Enumerable.Repeat("<Note/>", 10)) & "</Colors></" & StringTable.GetString(11708) & ">")
         Dim root = StringTable.GetString(21524)
         Dim x As New Text.StringBuilder("<" & root & ">")
@@ -75,15 +75,19 @@ Friend Class Workspace
     ' The start as far as the user reaches it: the licence and trial check of MainApplication, then the main
     ' form's Load (InitializeWorkspace) with the documents made above. It stops at its first migration check,
     ' whose node path is a hidden string (the token finds no node); the test goes on behind that point with the
-    ' steps that follow it there. The form is not shown: a second Load would stop at the same place.
+    ' steps that follow it there. The form is not shown: a second Load would stop at the same place. Before that
+    ' the start warns that it could not install its bundled files: their archive, under a hidden name, is not here.
     Friend Shared Function Start() As MarkerForm
         Make()
         SpotColorManager.IsInitializing = True ' as at the program's start; an earlier test in this process cleared it
         SpotColorManager.LastFilePath = ""
         StartTests.RunStartupCheck()
         Dim f = My.Forms.MarkerForm
+        Dim warning As String = Nothing
+        StartTests.AnswerNextDialog(Sub(d) warning = d.Controls.Find("LabelX_komunikat", True)(0).Text)
         Dim stopped = Assert.Throws(Of TargetInvocationException)(Sub() MainFormTests.Raise(f, "OnLoad", EventArgs.Empty))
         Assert.IsType(Of NullReferenceException)(stopped.InnerException)
+        Assert.Contains(StringTable.GetString(23740), warning)
         Assert.Equal(StringTable.GetString(21524), SpotColorManager.SettingsDocument.DocumentElement.Name)
         f.TabColorsText(0) = StringTable.GetString(20452)
         f.TabColorsText(1) = StringTable.GetString(20482)

@@ -98,8 +98,8 @@ Public Class Form_Kolor
         End If
 
         ' The all-separations colour uses the ink held by SpotColorManager rather than one built
-        ' here.
-        If rb_ALL.Checked Then mamKolor = New SpotColor(100.0F, SpotColorManager.SpotInk)
+        ' here, at full tint.
+        If rb_ALL.Checked Then mamKolor = New SpotColor(1.0F, SpotColorManager.SpotInk)
 
         If rb_RGB.Checked Then mamKolor = New RgbColor(CByte(SpotColorManager.StepCount), CByte(SpotColorManager.RetryCount), CByte(SpotColorManager.ColumnCount))
         Try
@@ -341,6 +341,10 @@ Public Class Form_Kolor
         nudM.Value = CDec(50)
         nudY.Value = CDec(50)
         nudK.Value = CDec(50)
+        SliderC.Value = 50
+        SliderM.Value = 50
+        SliderY.Value = 50
+        SliderK.Value = 50
         TableLayoutPanel1.Enabled = True
         CBox_ListaSpot.Focus()
         ButtonX_Usun.Enabled = True
@@ -350,6 +354,9 @@ Public Class Form_Kolor
 
     Private Sub Kolor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         wczytywanieKolor = True
+        ' Each opening starts with no result (Mono keeps the last one), so closing sees OK only
+        ' when OK was pressed this time.
+        Me.DialogResult = DialogResult.None
         ' Snapshot of every SpotColorManager value this dialog changes. The mode handlers and the
         ' preview write into it as the user edits, and cancelling restores it.
         _lastKyellink = SpotColorManager.RowCount
@@ -569,6 +576,21 @@ Public Class Form_Kolor
     End Sub
 
     Private Sub Kolor_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
+        ' Closing without OK (the window's close box) cancels as well: the snapshot is restored.
+        If Me.DialogResult <> DialogResult.OK Then
+            SpotColorManager.RowCount = _lastKyellink
+            SpotColorManager.LineCount = _lastBlack
+            SpotColorManager.SpotIndex = _lastMagenta
+            SpotColorManager.ItemCount = _lastDark
+            SpotColorManager.StepCount = _lastR
+            SpotColorManager.RetryCount = _lastG
+            SpotColorManager.ColumnCount = _lastB
+            SpotColorManager.Crop_Marks_C = _lastDodatek
+            SpotColorManager.SpotColorName = _lastSName
+            SpotColorManager.DefaultAlpha = _lastImin
+            SpotColorManager.IsDrawingPreview = _lastCMYK
+            SpotColorManager.ColorPrefix = _lastTwoimntn
+        End If
         ms.Dispose()
     End Sub
 

@@ -39,7 +39,9 @@ Public Class Form_OProgramie
     End Sub
 
     Private Sub LabelX1_Click(sender As System.Object, e As System.EventArgs) Handles LabelX1.Click
-        System.Diagnostics.Process.Start("http://" & LabelX1.Text)
+        ' The caption begins with a word before the address, so the address is taken from its
+        ' "http://" on.
+        System.Diagnostics.Process.Start(Mid(LabelX1.Text, InStr(LabelX1.Text, "http://")))
     End Sub
 
     Private Sub Form_OProgramie_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown

@@ -52,13 +52,19 @@ Public Class Form_Ustawienia
     End Sub
 
     Private Sub ButtonOpen_Click(sender As Object, e As EventArgs) Handles ButtonOpen.Click
-        ' FileMode.Open throws if this slot has never been saved.
-        Dim fs As New System.IO.FileStream(SpotColorManager.AppDataFolder & "\Marker_" & SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText & ".xml",
-                         IO.FileMode.Open,
-                         IO.FileAccess.Read)
-        ' Loading replaces the whole settings document with the slot's marker.
-        SpotColorManager.SettingsDocument.Load(fs)
-        fs.Close()
+        ' FileMode.Open throws if this slot has never been saved: that is reported and nothing
+        ' is opened.
+        Try
+            Using fs As New System.IO.FileStream(SpotColorManager.AppDataFolder & "\Marker_" & SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText & ".xml",
+                             IO.FileMode.Open,
+                             IO.FileAccess.Read)
+                ' Loading replaces the whole settings document with the slot's marker.
+                SpotColorManager.SettingsDocument.Load(fs)
+            End Using
+        Catch ex As IO.FileNotFoundException
+            SpotColorManager.NaszMsgBox(ex.Message, StringResources.StringTable.GetString(20754), "", "", StringResources.StringTable.GetString(11348), "!"c, False)
+            Exit Sub
+        End Try
         ' Missing entries are appended under /Marker/Ustawienia, which must exist in the loaded
         ' file.
         If SpotColorManager.SettingsDocument.SelectSingleNode(".//" & My.Resources.Unit) Is Nothing Then

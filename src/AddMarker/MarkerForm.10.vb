@@ -29,7 +29,7 @@ Partial Public Class MarkerForm
             End Try
 
             Try
-                If Not File.Exists(SpotColorManager.AppDataFolder + "Version.vxdX") Then My.Computer.Network.DownloadFile("https://mirror.example/Version.vxd", Path.Combine(SpotColorManager.AppDataFolder + "Version.vxd"), "USERNAME", "PASSWORD", False, 1500, True)
+                If Not File.Exists(SpotColorManager.AppDataFolder + "Version.vxd") Then My.Computer.Network.DownloadFile("https://mirror.example/Version.vxd", Path.Combine(SpotColorManager.AppDataFolder + "Version.vxd"), "USERNAME", "PASSWORD", False, 1500, True)
             Catch ex As Exception
             End Try
 
@@ -45,7 +45,7 @@ Partial Public Class MarkerForm
 
         Catch ex As Exception
             FileClose(1)
-            If File.Exists(SpotColorManager.AppDataFolder + "Version.vxdX") Then File.Delete(SpotColorManager.AppDataFolder + "Version.vxd")
+            If File.Exists(SpotColorManager.AppDataFolder + "Version.vxd") Then File.Delete(SpotColorManager.AppDataFolder + "Version.vxd")
             Cursor.Current = Cursors.Default
         End Try
         ' Runs on both the normal and the error path; the file is removed so each call starts from
@@ -58,7 +58,7 @@ Partial Public Class MarkerForm
 
     Private Sub CheckVersionOnLoad(sender As Object, e As EventArgs) Handles Me.Shown
         Try
-            If CInt(_latestVersion.Replace(".", "")) > CInt(My.Application.Info.Version.ToString.Replace(".", "")) Then
+            If New Version(_latestVersion) > My.Application.Info.Version Then
                 My.Forms.DialogFormNowaWersja.ButtonX_Wykonaj.Text = "Pobierz najnowszą wersję " & _latestVersion & "."
                 My.Forms.DialogFormNowaWersja.ShowDialog()
             End If

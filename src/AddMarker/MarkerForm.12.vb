@@ -74,22 +74,22 @@ Partial Public Class MarkerForm
                     SpotColorManager.IsInitializing = ref_Val
                 End If
             End If
-            ' This branch updates the controls even while a folder is being processed, because it
-            ' has no PrzetwarzanieFolderu check.
             If SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21960)) = 1 Then
                 ' ZAKRES STRON
                 SpotColorManager.SettingsDocument.SelectSingleNode(StringResources.StringTable.GetString(22838)).InnerText = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15744))
 
                 SpotColorManager.SettingsDocument.SelectSingleNode(StringResources.StringTable.GetString(22686)).InnerText = CStr(ppage.Dimensions.Width / 100 * SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15744))).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 SpotColorManager.SettingsDocument.SelectSingleNode(StringResources.StringTable.GetString(22734)).InnerText = CStr(ppage.Dimensions.Height / 100 * SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15702))).ToString(System.Globalization.CultureInfo.InvariantCulture)
-                Dim ref_Val As Boolean = SpotColorManager.IsInitializing
-                SpotColorManager.IsInitializing = True
-                nst_SzerokoscWartosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)) * SpotColorManager.MillimetersPerPoint, 1)
-                nst_WysokoscWartosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)) * SpotColorManager.MillimetersPerPoint, 1)
-                ' Only the height percentage control is refreshed here. The active-page branch
-                ' refreshes only the width one.
-                nud_ProcentWysokosc.Value = Math.Round(CDbl(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15702))), 1)
-                SpotColorManager.IsInitializing = ref_Val
+                If PrzetwarzanieFolderu = False Then
+                    Dim ref_Val As Boolean = SpotColorManager.IsInitializing
+                    SpotColorManager.IsInitializing = True
+                    nst_SzerokoscWartosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)) * SpotColorManager.MillimetersPerPoint, 1)
+                    nst_WysokoscWartosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)) * SpotColorManager.MillimetersPerPoint, 1)
+                    ' Only the height percentage control is refreshed here. The active-page branch
+                    ' refreshes only the width one.
+                    nud_ProcentWysokosc.Value = Math.Round(CDbl(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15702))), 1)
+                    SpotColorManager.IsInitializing = ref_Val
+                End If
             End If
         End If
         ' Mode 2 takes fixed sizes in millimetres from the form and converts them to points with

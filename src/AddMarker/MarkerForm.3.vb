@@ -80,16 +80,16 @@ Partial Public Class MarkerForm
         '-- poniewaz korzystamy z bazy (pliku xml) przechowujacej infromacje ile klinetn zarejestrowało wydrukow
         'w tym celu odczytuje plik i aktualizuje kolejny numer wydruku wynikami
 
-        Dim fsXml As New System.IO.FileStream(SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(12010), IO.FileMode.Open, IO.FileAccess.Read)
-        SpotColorManager.Xml_Dokumenty.Load(fsXml)
-        fsXml.Close()
+        Using fsXml As New System.IO.FileStream(SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(12010), IO.FileMode.Open, IO.FileAccess.Read)
+            SpotColorManager.Xml_Dokumenty.Load(fsXml)
+        End Using
 
         '------------------------------------
         '-- Pobieram liczbę ile wykonano wydrukow
         '------------------------------------
-        Dim fsXml_for_prints_count As New System.IO.FileStream(SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(11948) & SpotColorManager.Xml_Dokumenty.SelectSingleNode(StringResources.StringTable.GetString(11708)).InnerText & StringResources.StringTable.GetString(11978), IO.FileMode.Open, IO.FileAccess.Read)
-        SpotColorManager.SettingsDocument.Load(fsXml_for_prints_count)
-        fsXml_for_prints_count.Close()
+        Using fsXml_for_prints_count As New System.IO.FileStream(SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(11948) & SpotColorManager.Xml_Dokumenty.SelectSingleNode(StringResources.StringTable.GetString(11708)).InnerText & StringResources.StringTable.GetString(11978), IO.FileMode.Open, IO.FileAccess.Read)
+            SpotColorManager.SettingsDocument.Load(fsXml_for_prints_count)
+        End Using
 
         '-- czy jest węzeł "Fragmentation" to jeśli NIE/NULL/NOTHING to go TWORZĘ
         '-- aktualizacja VERSION 1.0.5.11
@@ -290,7 +290,7 @@ Partial Public Class MarkerForm
 
 
             SaveFileDialog1.FileName = ""
-            SaveFileDialog1.InitialDirectory = Path.GetDirectoryName(0)
+            SaveFileDialog1.InitialDirectory = Path.GetDirectoryName(System.Windows.Forms.Application.StartupPath & StringResources.StringTable.GetString(20776))
             SaveFileDialog1.FileName = ""
 
             SplashScreen1.ProgressBarAdv1.Value = SplashScreen1.ProgressBarAdv1.Value + 5

@@ -80,6 +80,7 @@ Partial Public Class MarkerForm
             Me.ProgressBarX1Page.Value = 0
             aPanel1.Enabled = True
             aPanel2.Enabled = True
+            Me.Cursor = Cursors.Default
         End If
         Me.Refresh()
     End Sub
@@ -188,8 +189,8 @@ SprobujPonownie:
 
     Public Sub Oblicz_podglad()
         Me.Cursor = Cursors.WaitCursor
-        ' The 21092 preset sets only _marginSize. The counts and _markerMode keep whatever an
-        ' earlier call left in them.
+        ' The 21092 preset has no counts; its pages are chosen by its own combo box,
+        ' cmt_MarkerStronyD.
         Select Case SpotColorManager.ReadStringSetting(StringResources.StringTable.GetString(21056))
             Case StringResources.StringTable.GetString(2988)
                 _marginSize = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(13750))
@@ -209,6 +210,9 @@ SprobujPonownie:
                 _markerMode = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(17172))
             Case StringResources.StringTable.GetString(21092)
                 _marginSize = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(13184))
+                IloscPionowa = 0
+                _pageTotal = 0
+                _markerMode = SpotColorManager.ReadIntSetting("cmt_MarkerStronyD")
             Case StringResources.StringTable.GetString(21098)
                 _marginSize = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(13294))
                 IloscPionowa = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13254))

@@ -150,7 +150,7 @@ Partial Public Class MarkerForm
             If SpotColorManager.ReadIntSetting(StringTable.GetString(21158)) = 3 Then 'NA PRAWO/LEWO
                 Dim py As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
                 Dim szer As Single = _pageHeight2 - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
-                TransGroup.Add(New Rectangle(_pageWidth - _marginSize, py, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), szer, 0, TabColors(0))) 'linia korekcyjna?
+                TransGroup.Add(New Rectangle(_pageWidth - SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), py, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), szer, 0, TabColors(0))) 'linia korekcyjna?
             End If
 
         End If

@@ -91,6 +91,8 @@ Module FileInstaller
             End If
 
         Catch ex As Exception
+            ' A failed install is shown as PrepareWorkFolder shows its failure; the start goes on.
+            ToSN1WOtiaNXltEOps.SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtError1FormGlowna_load & vbNewLine & ex.Message, My.Resources.LocalizedStrings.txtOstrzezenie, QVdBgrPu8bV45uP7rD.StringTable.GetString(11348), "", "", "!"c, False)
         Finally
             ' Runs even after a failure. Moved files are already gone, so only leftovers matching
             ' the pattern are deleted.

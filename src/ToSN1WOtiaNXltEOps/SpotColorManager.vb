@@ -105,6 +105,8 @@ Module SpotColorManager
                     ' In Visual Basic a Nothing string compares equal to "", so both tests reject
                     ' an empty name.
                     If FieldBuffer(0, 0) = "" Or FieldBuffer(0, 0) = Nothing Then blad = True
+                    ' A line with fewer than five fields would take the rest from the previous line.
+                    If Pole.Length < 5 Then blad = True
                     ' Each of the four values must be 0 to 100 inclusive. "Name,0,50,100,0"
                     ' passes, while a 101 or a -1 rejects the line.
                     If CInt(FieldBuffer(0, 1)) < 0 Then blad = True
@@ -218,8 +220,8 @@ Module SpotColorManager
 
             ' The loop repeats only while DeleteFileWithRetry returns False and leaves
             ' IsFileLocked False, which happens when the user picks the first button after an
-            ' IOException. Any other outcome ends the loop, and IsFileLocked then decides at the
-            ' write step whether the file is drawn.
+            ' IOException or an UnauthorizedAccessException. Any other outcome ends the loop, and
+            ' IsFileLocked then decides at the write step whether the file is drawn.
             While Not DeleteFileWithRetry(NazwaPDF)
                 If IsFileLocked Then Exit While
             End While
@@ -284,7 +286,7 @@ Module SpotColorManager
                             SavePdfDocument = True
                         Catch ex3 As Exception
                             'zwróci blad i nie zapisze pliku
-                            NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & Chr(34) & NazwaPDF & Chr(34) & Chr(10) & ex.Message.ToString, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtOk, "", "", "!"c, False)
+                            NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & Chr(34) & NazwaPDF & Chr(34) & Chr(10) & ex3.Message.ToString, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtOk, "", "", "!"c, False)
                             SavePdfDocument = False
                         End Try
                     End Try
@@ -340,11 +342,10 @@ Module SpotColorManager
 
     Public Function ShortenMiddle(ByVal s As String, ByVal max As Integer) As String
         If Len(s) > max Then
-            ' CInt rounds half to even, so max 7 takes 4 characters from each end and max 9 also
-            ' takes 4. With the separator the result can be longer than max: max 10 gives 5 + 1 +
-            ' 5 = 11 characters. Chr(133) is mapped through the system ANSI code page.
-            Dim p1 As String = Left(s, CInt(max / 2))
-            Dim p2 As String = Right(s, CInt(max / 2))
+            ' The two ends and the separator together take max characters: max 10 gives 4 + 1 + 5.
+            ' Chr(133) is mapped through the system ANSI code page.
+            Dim p1 As String = Left(s, (max - 1) \ 2)
+            Dim p2 As String = Right(s, max - 1 - (max - 1) \ 2)
             Return p1 & Chr(133) & p2
         Else
             Return s
@@ -378,10 +379,13 @@ Module SpotColorManager
                 End If
             End If
             If ex.GetType.Name = "UnauthorizedAccessException" Then
-                ' Choosing retry here returns False but sets IsFileLocked True, so the caller's
-                ' loop still ends and nothing is written.
+                ' As above: retry keeps the caller looping, any other answer stops it and nothing
+                ' is written.
                 If NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_uzyskac_dostepu & vbCrLf & stun & vbCrLf & My.Resources.LocalizedStrings.txtPrawdopodobnie_only_read, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtPonow, My.Resources.LocalizedStrings.txtAnuluj, "", "!"c, False) = 1 Then
                     DeleteFileWithRetry = False
+                    IsFileLocked = False
+                Else
+                    DeleteFileWithRetry = True
                     IsFileLocked = True
                 End If
             End If
