@@ -231,23 +231,11 @@ Public Class Form_Kolor
     End Sub
 
     ''' <summary>
-    ''' Restores the snapshot taken in Kolor_Load. This button is also the form's CancelButton, so
-    ''' Escape comes here as well.
+    ''' Closes without OK, so Kolor_Closing restores the snapshot taken in Kolor_Load. This button
+    ''' is also the form's CancelButton, so Escape comes here as well.
     ''' </summary>
     Private Sub ButtonAnuluj_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonAnuluj2.Click
         Me.DialogResult = DialogResult.Cancel
-        SpotColorManager.RowCount = _lastKyellink
-        SpotColorManager.LineCount = _lastBlack
-        SpotColorManager.SpotIndex = _lastMagenta
-        SpotColorManager.ItemCount = _lastDark
-        SpotColorManager.StepCount = _lastR
-        SpotColorManager.RetryCount = _lastG
-        SpotColorManager.ColumnCount = _lastB
-        SpotColorManager.Crop_Marks_C = _lastDodatek
-        SpotColorManager.SpotColorName = _lastSName
-        SpotColorManager.DefaultAlpha = _lastImin
-        SpotColorManager.IsDrawingPreview = _lastCMYK
-        SpotColorManager.ColorPrefix = _lastTwoimntn
         Me.Close()
     End Sub
 
@@ -576,7 +564,7 @@ Public Class Form_Kolor
     End Sub
 
     Private Sub Kolor_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Closing without OK (the window's close box) cancels as well: the snapshot is restored.
+        ' Closing without OK (Anuluj, Escape or the window's close box) restores the snapshot.
         If Me.DialogResult <> DialogResult.OK Then
             SpotColorManager.RowCount = _lastKyellink
             SpotColorManager.LineCount = _lastBlack
