@@ -11,9 +11,3 @@ Namespace StringResources
         End Function
     End Class
 End Namespace
-
-Namespace QVdBgrPu8bV45uP7rD
-    Public Class StringTable
-        Inherits StringResources.StringTable
-    End Class
-End Namespace

@@ -1,5 +1,5 @@
 Imports System.Xml
-Imports ToSN1WOtiaNXltEOps
+Imports Common
 
 Namespace AddMarker
 Public Class Form_Ustawienia

@@ -1,5 +1,5 @@
 Imports System.Xml
-Imports ToSN1WOtiaNXltEOps
+Imports Common
 
 Namespace AddMarker
 Partial Public Class MarkerForm

@@ -1,7 +1,7 @@
 Imports ceTe.DynamicPDF
 Imports ceTe.DynamicPDF.PageElements
 Imports AppPaths
-Imports ToSN1WOtiaNXltEOps
+Imports Common
 Imports StringResources
 
 Namespace AddMarker

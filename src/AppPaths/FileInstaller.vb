@@ -17,15 +17,15 @@ Module FileInstaller
     ''' </summary>
     Public Sub PrepareWorkFolder()
         Try
-            If Directory.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23716)) = False Then
-                Directory.CreateDirectory(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23716))
+            If Directory.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23716)) = False Then
+                Directory.CreateDirectory(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23716))
             End If
         Catch ex As Exception
-            ToSN1WOtiaNXltEOps.SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtError1FormGlowna_load, My.Resources.LocalizedStrings.txtOstrzezenie, QVdBgrPu8bV45uP7rD.StringTable.GetString(11348), "", "", "!"c, False)
+            Common.SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtError1FormGlowna_load, My.Resources.LocalizedStrings.txtOstrzezenie, StringResources.StringTable.GetString(11348), "", "", "!"c, False)
         End Try
 
         Try
-            For Each Foundfile As String In Directory.GetFiles(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23716), QVdBgrPu8bV45uP7rD.StringTable.GetString(23730))
+            For Each Foundfile As String In Directory.GetFiles(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23716), StringResources.StringTable.GetString(23730))
                 Try
                     ' A file that cannot be deleted is skipped alone so the remaining files are
                     ' still removed.
@@ -44,60 +44,60 @@ Module FileInstaller
     Public _targetDirectory As String
     Public Sub ExtractAndInstall()
         Try
-            _targetDirectory = ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23716)
+            _targetDirectory = Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23716)
             ' ExtractToDirectory throws IOException if an unpacked file already exists there.
             ' Leftover files therefore make every move below fail, which is why PrepareWorkFolder
             ' clears the folder first.
-            ZipFile.ExtractToDirectory(QVdBgrPu8bV45uP7rD.StringTable.GetString(23740), _targetDirectory)
+            ZipFile.ExtractToDirectory(StringResources.StringTable.GetString(23740), _targetDirectory)
             ' Each block moves one unpacked file up only when the target is absent, so an existing
             ' copy is never overwritten. Source and target names are separate entries and may
             ' differ: 23796 moves to 12010. An exception skips all later moves, leaving those
             ' files in the work folder.
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23760)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(23760), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23760))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23760)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(23760), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23760))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(12010)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(23796), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(12010))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(12010)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(23796), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(12010))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23816)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(23866), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23816))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23816)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(23866), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23816))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23898)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(23948), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23898))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23898)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(23948), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23898))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23980)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(24030), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(23980))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23980)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(24030), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(23980))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24062)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(24112), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24062))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24062)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(24112), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24062))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24144)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(24194), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24144))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24144)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(24194), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24144))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24226)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(24276), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24226))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24226)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(24276), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24226))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24308)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(24358), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24308))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24308)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(24358), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24308))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24390)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(24440), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24390))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24390)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(24440), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24390))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24472)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(24522), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24472))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24472)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(24522), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24472))
             End If
-            If File.Exists(ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24554)) = False Then
-                File.Move(_targetDirectory & QVdBgrPu8bV45uP7rD.StringTable.GetString(24604), ToSN1WOtiaNXltEOps.SpotColorManager.AppDataFolder & QVdBgrPu8bV45uP7rD.StringTable.GetString(24554))
+            If File.Exists(Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24554)) = False Then
+                File.Move(_targetDirectory & StringResources.StringTable.GetString(24604), Common.SpotColorManager.AppDataFolder & StringResources.StringTable.GetString(24554))
             End If
 
         Catch ex As Exception
             ' A failed install is shown as PrepareWorkFolder shows its failure; the start goes on.
-            ToSN1WOtiaNXltEOps.SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtError1FormGlowna_load & vbNewLine & ex.Message, My.Resources.LocalizedStrings.txtOstrzezenie, QVdBgrPu8bV45uP7rD.StringTable.GetString(11348), "", "", "!"c, False)
+            Common.SpotColorManager.NaszMsgBox(My.Resources.LocalizedStrings.txtError1FormGlowna_load & vbNewLine & ex.Message, My.Resources.LocalizedStrings.txtOstrzezenie, StringResources.StringTable.GetString(11348), "", "", "!"c, False)
         Finally
             ' Runs even after a failure. Moved files are already gone, so only leftovers matching
             ' the pattern are deleted.
             Try
-                For Each Foundfile As String In Directory.GetFiles(_targetDirectory, QVdBgrPu8bV45uP7rD.StringTable.GetString(23730))
+                For Each Foundfile As String In Directory.GetFiles(_targetDirectory, StringResources.StringTable.GetString(23730))
                     Try
                         File.Delete(Foundfile)
                     Catch myerror As Exception

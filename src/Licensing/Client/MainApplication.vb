@@ -1,6 +1,6 @@
 Imports Infralution.Licensing.Forms
 Imports Microsoft.VisualBasic.ApplicationServices
-Imports ToSN1WOtiaNXltEOps
+Imports Common
 
 Namespace Licensing.Client
     ''' <summary>

@@ -6,7 +6,7 @@ Imports ceTe.DynamicPDF
 Imports ceTe.DynamicPDF.Merger
 Imports ceTe.DynamicPDF.PageElements
 
-Namespace ToSN1WOtiaNXltEOps
+Namespace Common
 Module SpotColorManager
 
     Public IsInitializing As Boolean = True '- blokuje zmiany w Dokumentach XML

@@ -1,6 +1,6 @@
 Imports System.Xml
 
-Namespace ToSN1WOtiaNXltEOps
+Namespace Common
 ''' <summary>
 ''' The program's texts in the current language, read from Language.xml beside the program: one
 ''' element per language (the culture name), holding the panel captions by key and, under each
