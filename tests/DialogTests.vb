@@ -89,7 +89,7 @@ Public Class DialogTests
                                 k.nudC.Value = 40
                                 k.Close()
                             End Sub)
-            Assert.Equal(0, SpotColorManager.RowCount)
+            Assert.Equal(0, SpotColorManager.Cyan)
             Dim pdf = Run(f)
             ' Page 1 at 72 dpi: the marks are yellow now, where the settings had them magenta.
             Using png = Workspace.Render(pdf)

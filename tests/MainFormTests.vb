@@ -30,9 +30,9 @@ Public Class MainFormTests
                                         End Sub)
             Raise(form, "OnKeyDown", New KeyEventArgs(Keys.Escape))
             Assert.Equal(My.Resources.LocalizedStrings.txtKomunikat, asked)
-            Assert.True(SpotColorManager.HasChanges)
+            Assert.True(SpotColorManager.AbortRequested)
             Raise(form, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-            Assert.True(SpotColorManager.HasChanges)
+            Assert.True(SpotColorManager.AbortRequested)
         End Using
     End Sub
 

@@ -5,17 +5,17 @@ Public Class Form_Kolor
     ''' <summary>
     ''' Values captured in Kolor_Load so that cancelling can put SpotColorManager back as it was.
     ''' </summary>
-    Private _lastKyellink As Integer
+    Private _lastCyan As Integer
     Private _lastBlack As Integer
     Private _lastMagenta As Integer
-    Private _lastDark As Integer
+    Private _lastYellow As Integer
     Private _lastR As Byte
     Private _lastG As Byte
     Private _lastB As Byte
-    Private _lastDodatek As Boolean
+    Private _lastIsSpotColor As Boolean
     Private _lastSName As String
-    Private _lastImin As Byte
-    Private _lastTwoimntn As String
+    Private _lastTint As Byte
+    Private _lastColorPrefix As String
     Private _lastCMYK As Boolean
     Private _czytajKolor As Boolean = True
     ' ReSharper disable once MemberCanBePrivate.Global
@@ -36,23 +36,23 @@ Public Class Form_Kolor
         ' preview is drawn, and the value-changed handlers do not write back to the sliders.
         If wczytywanieKolor Then Exit Sub
         If rb_CMYK.Checked Then
-            SpotColorManager.IsDrawingPreview = True
-            SpotColorManager.Crop_Marks_C = False
+            SpotColorManager.IsCmykColor = True
+            SpotColorManager.IsSpotColor = False
             ' Full tint outside spot mode.
-            SpotColorManager.DefaultAlpha = CByte(100)
-            SpotColorManager.RowCount = CInt(nudC.Value)
-            SpotColorManager.SpotIndex = CInt(nudM.Value)
-            SpotColorManager.ItemCount = CInt(nudY.Value)
-            SpotColorManager.LineCount = CInt(nudK.Value)
+            SpotColorManager.SpotTint = 100
+            SpotColorManager.Cyan = CInt(nudC.Value)
+            SpotColorManager.Magenta = CInt(nudM.Value)
+            SpotColorManager.Yellow = CInt(nudY.Value)
+            SpotColorManager.Black = CInt(nudK.Value)
         End If
 
         If rb_RGB.Checked Then
-            SpotColorManager.IsDrawingPreview = False
-            SpotColorManager.Crop_Marks_C = False
-            SpotColorManager.DefaultAlpha = CByte(100)
-            SpotColorManager.StepCount = CInt(nudR.Value)
-            SpotColorManager.RetryCount = CInt(nudG.Value)
-            SpotColorManager.ColumnCount = CInt(nudB.Value)
+            SpotColorManager.IsCmykColor = False
+            SpotColorManager.IsSpotColor = False
+            SpotColorManager.SpotTint = 100
+            SpotColorManager.Red = CInt(nudR.Value)
+            SpotColorManager.Green = CInt(nudG.Value)
+            SpotColorManager.Blue = CInt(nudB.Value)
         End If
 
         If rb_SPOT.Checked Then
@@ -64,33 +64,33 @@ Public Class Form_Kolor
                 Exit Sub
             End If
             SpotColorManager.SpotColorName = CBox_ListaSpot.Text
-            SpotColorManager.Crop_Marks_C = True
-            SpotColorManager.DefaultAlpha = CByte(SliderTinta.Value)
-            SpotColorManager.RowCount = CInt(nudC.Value)
-            SpotColorManager.SpotIndex = CInt(nudM.Value)
-            SpotColorManager.ItemCount = CInt(nudY.Value)
-            SpotColorManager.LineCount = CInt(nudK.Value)
+            SpotColorManager.IsSpotColor = True
+            SpotColorManager.SpotTint = CByte(SliderTinta.Value)
+            SpotColorManager.Cyan = CInt(nudC.Value)
+            SpotColorManager.Magenta = CInt(nudM.Value)
+            SpotColorManager.Yellow = CInt(nudY.Value)
+            SpotColorManager.Black = CInt(nudK.Value)
         End If
 
         If rb_ALL.Checked Then
             SpotColorManager.SpotColorName = My.Resources.LocalizedStrings.txtDuze
-            SpotColorManager.Crop_Marks_C = True
-            SpotColorManager.DefaultAlpha = CByte(100)
-            SpotColorManager.RowCount = 100
-            SpotColorManager.SpotIndex = 100
-            SpotColorManager.ItemCount = 100
-            SpotColorManager.LineCount = 100
+            SpotColorManager.IsSpotColor = True
+            SpotColorManager.SpotTint = 100
+            SpotColorManager.Cyan = 100
+            SpotColorManager.Magenta = 100
+            SpotColorManager.Yellow = 100
+            SpotColorManager.Black = 100
         End If
 
 
         ' The colour is built from SpotColorManager, not from the controls, so each mode block
         ' above must store its values first.
-        Dim mamKolor As ceTe.DynamicPDF.Color = New CmykColor(CSng(SpotColorManager.RowCount / 100), CSng(SpotColorManager.SpotIndex / 100), CSng(SpotColorManager.ItemCount / 100), CSng(SpotColorManager.LineCount / 100))
+        Dim mamKolor As ceTe.DynamicPDF.Color = New CmykColor(CSng(SpotColorManager.Cyan / 100), CSng(SpotColorManager.Magenta / 100), CSng(SpotColorManager.Yellow / 100), CSng(SpotColorManager.Black / 100))
 
-        If rb_CMYK.Checked Then mamKolor = New CmykColor(CSng(SpotColorManager.RowCount / 100), CSng(SpotColorManager.SpotIndex / 100), CSng(SpotColorManager.ItemCount / 100), CSng(SpotColorManager.LineCount / 100))
+        If rb_CMYK.Checked Then mamKolor = New CmykColor(CSng(SpotColorManager.Cyan / 100), CSng(SpotColorManager.Magenta / 100), CSng(SpotColorManager.Yellow / 100), CSng(SpotColorManager.Black / 100))
 
         If rb_SPOT.Checked Then
-            Dim aktKolorCMYK As New CmykColor(CSng(SpotColorManager.RowCount / 100), CSng(SpotColorManager.SpotIndex / 100), CSng(SpotColorManager.ItemCount / 100), CSng(SpotColorManager.LineCount / 100))
+            Dim aktKolorCMYK As New CmykColor(CSng(SpotColorManager.Cyan / 100), CSng(SpotColorManager.Magenta / 100), CSng(SpotColorManager.Yellow / 100), CSng(SpotColorManager.Black / 100))
             Dim aktKolorSPOT As New SpotColorInk(CBox_ListaSpot.Text, aktKolorCMYK)
             ' The tint slider runs from 0 to 100 and SpotColor takes a fraction, so 40 becomes
             ' 0.4.
@@ -101,7 +101,7 @@ Public Class Form_Kolor
         ' here, at full tint.
         If rb_ALL.Checked Then mamKolor = New SpotColor(1.0F, SpotColorManager.SpotInk)
 
-        If rb_RGB.Checked Then mamKolor = New RgbColor(CByte(SpotColorManager.StepCount), CByte(SpotColorManager.RetryCount), CByte(SpotColorManager.ColumnCount))
+        If rb_RGB.Checked Then mamKolor = New RgbColor(CByte(SpotColorManager.Red), CByte(SpotColorManager.Green), CByte(SpotColorManager.Blue))
         Try
             ' Each preview is a new one-page 300 by 300 PDF holding a single filled rectangle. It
             ' is drawn into a fresh stream and loaded into the viewer's document.
@@ -181,27 +181,27 @@ Public Class Form_Kolor
     Private Sub ButtonOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonOK.Click
 
         If rb_CMYK.Checked Then
-            SpotColorManager.IsDrawingPreview = True
-            SpotColorManager.Crop_Marks_C = False
-            SpotColorManager.DefaultAlpha = CByte(100)
-            SpotColorManager.RowCount = CInt(nudC.Value)
-            SpotColorManager.SpotIndex = CInt(nudM.Value)
-            SpotColorManager.ItemCount = CInt(nudY.Value)
-            SpotColorManager.LineCount = CInt(nudK.Value)
+            SpotColorManager.IsCmykColor = True
+            SpotColorManager.IsSpotColor = False
+            SpotColorManager.SpotTint = 100
+            SpotColorManager.Cyan = CInt(nudC.Value)
+            SpotColorManager.Magenta = CInt(nudM.Value)
+            SpotColorManager.Yellow = CInt(nudY.Value)
+            SpotColorManager.Black = CInt(nudK.Value)
             ' The RGB equivalent is stored as well, so a later switch to RGB mode starts from this
             ' colour. Example: C 20 and K 50 give R = 255 * 0.8 * 0.5 = 102. CInt rounds halves to
             ' the even integer.
-            SpotColorManager.StepCount = CInt(255 * (1 - (SpotColorManager.RowCount / 100)) * (1 - (SpotColorManager.LineCount / 100)))
-            SpotColorManager.RetryCount = CInt(255 * (1 - (SpotColorManager.SpotIndex / 100)) * (1 - (SpotColorManager.LineCount / 100)))
-            SpotColorManager.ColumnCount = CInt(255 * (1 - (SpotColorManager.ItemCount / 100)) * (1 - (SpotColorManager.LineCount / 100)))
+            SpotColorManager.Red = CInt(255 * (1 - (SpotColorManager.Cyan / 100)) * (1 - (SpotColorManager.Black / 100)))
+            SpotColorManager.Green = CInt(255 * (1 - (SpotColorManager.Magenta / 100)) * (1 - (SpotColorManager.Black / 100)))
+            SpotColorManager.Blue = CInt(255 * (1 - (SpotColorManager.Yellow / 100)) * (1 - (SpotColorManager.Black / 100)))
         End If
         If rb_RGB.Checked Then
-            SpotColorManager.IsDrawingPreview = False
-            SpotColorManager.Crop_Marks_C = False
-            SpotColorManager.DefaultAlpha = CByte(100)
-            SpotColorManager.StepCount = CInt(nudR.Value)
-            SpotColorManager.RetryCount = CInt(nudG.Value)
-            SpotColorManager.ColumnCount = CInt(nudB.Value)
+            SpotColorManager.IsCmykColor = False
+            SpotColorManager.IsSpotColor = False
+            SpotColorManager.SpotTint = 100
+            SpotColorManager.Red = CInt(nudR.Value)
+            SpotColorManager.Green = CInt(nudG.Value)
+            SpotColorManager.Blue = CInt(nudB.Value)
         End If
         If rb_SPOT.Checked Then
             If CBox_ListaSpot.Text = "" Or CBox_ListaSpot.Text = My.Resources.LocalizedStrings.txtDuze Then
@@ -210,21 +210,21 @@ Public Class Form_Kolor
                 Exit Sub
             End If
             SpotColorManager.SpotColorName = CBox_ListaSpot.Text
-            SpotColorManager.Crop_Marks_C = True
-            SpotColorManager.DefaultAlpha = CByte(SliderTinta.Value)
-            SpotColorManager.RowCount = CInt(nudC.Value)
-            SpotColorManager.SpotIndex = CInt(nudM.Value)
-            SpotColorManager.ItemCount = CInt(nudY.Value)
-            SpotColorManager.LineCount = CInt(nudK.Value)
+            SpotColorManager.IsSpotColor = True
+            SpotColorManager.SpotTint = CByte(SliderTinta.Value)
+            SpotColorManager.Cyan = CInt(nudC.Value)
+            SpotColorManager.Magenta = CInt(nudM.Value)
+            SpotColorManager.Yellow = CInt(nudY.Value)
+            SpotColorManager.Black = CInt(nudK.Value)
         End If
         If rb_ALL.Checked Then
             SpotColorManager.SpotColorName = My.Resources.LocalizedStrings.txtDuze
-            SpotColorManager.Crop_Marks_C = True
-            SpotColorManager.DefaultAlpha = CByte(100)
-            SpotColorManager.RowCount = 100
-            SpotColorManager.SpotIndex = 100
-            SpotColorManager.ItemCount = 100
-            SpotColorManager.LineCount = 100
+            SpotColorManager.IsSpotColor = True
+            SpotColorManager.SpotTint = 100
+            SpotColorManager.Cyan = 100
+            SpotColorManager.Magenta = 100
+            SpotColorManager.Yellow = 100
+            SpotColorManager.Black = 100
         End If
         Me.DialogResult = DialogResult.OK
         Me.Close()
@@ -246,7 +246,7 @@ Public Class Form_Kolor
         Try
             ' Definitions are stored as four space-separated integers "C M Y K", in the format
             ' written by ButtonX_Zapisz_Click, so both sides must change together.
-            Dim partsc() As String = Split(SpotColorManager.SpotColorDefinitions(CBox_ListaSpot.Text).ToString, " ")
+            Dim partsc() As String = Split(SpotColorManager.SpotColorDefinitions(CBox_ListaSpot.Text), " ")
             nudC.Value = CInt(partsc(0))
             nudM.Value = CInt(partsc(1))
             nudY.Value = CInt(partsc(2))
@@ -258,17 +258,17 @@ Public Class Form_Kolor
             SliderY.Value = CInt(nudY.Value)
             SliderK.Value = CInt(nudK.Value)
 
-            SpotColorManager.RowCount = CInt(nudC.Value)
-            SpotColorManager.SpotIndex = CInt(nudM.Value)
-            SpotColorManager.ItemCount = CInt(nudY.Value)
-            SpotColorManager.LineCount = CInt(nudK.Value)
+            SpotColorManager.Cyan = CInt(nudC.Value)
+            SpotColorManager.Magenta = CInt(nudM.Value)
+            SpotColorManager.Yellow = CInt(nudY.Value)
+            SpotColorManager.Black = CInt(nudK.Value)
 
-            SpotColorManager.StepCount = CInt(255 * (1 - (SpotColorManager.RowCount / 100)) * (1 - (SpotColorManager.LineCount / 100)))
-            SpotColorManager.RetryCount = CInt(255 * (1 - (SpotColorManager.SpotIndex / 100)) * (1 - (SpotColorManager.LineCount / 100)))
-            SpotColorManager.ColumnCount = CInt(255 * (1 - (SpotColorManager.ItemCount / 100)) * (1 - (SpotColorManager.LineCount / 100)))
+            SpotColorManager.Red = CInt(255 * (1 - (SpotColorManager.Cyan / 100)) * (1 - (SpotColorManager.Black / 100)))
+            SpotColorManager.Green = CInt(255 * (1 - (SpotColorManager.Magenta / 100)) * (1 - (SpotColorManager.Black / 100)))
+            SpotColorManager.Blue = CInt(255 * (1 - (SpotColorManager.Yellow / 100)) * (1 - (SpotColorManager.Black / 100)))
 
             ' Resetting the tint passes through nudTinta_ValueChanged, which has no guard and so
-            ' sets DefaultAlpha to 100. Its preview call returns at once because the guard is
+            ' sets SpotTint to 100. Its preview call returns at once because the guard is
             ' still set.
             SliderTinta.Value = 100
         Catch ex As Exception
@@ -304,12 +304,12 @@ Public Class Form_Kolor
         End If
         ' Rebinding the data source changes the combo's selection and text, so the typed name is
         ' kept here and put back after the rebind.
-        Dim tmpValue As String = CBox_ListaSpot.Text.ToString
+        Dim tmpValue As String = CBox_ListaSpot.Text
         ' Removing first lets a save under an existing name replace its definition instead of
         ' adding the name a second time.
-        SpotColorManager.SpotColorDefinitions.Remove((CBox_ListaSpot.Text.ToString))
+        SpotColorManager.SpotColorDefinitions.Remove(CBox_ListaSpot.Text)
         ' This is the format that the selection and spot handlers read back with Split on a space.
-        SpotColorManager.SpotColorDefinitions.Add(CBox_ListaSpot.Text.ToString, CStr(nudC.Value) & " " & CStr(nudM.Value) & " " & CStr(nudY.Value) & " " & CStr(nudK.Value))
+        SpotColorManager.SpotColorDefinitions.Add(CBox_ListaSpot.Text, CStr(nudC.Value) & " " & CStr(nudM.Value) & " " & CStr(nudY.Value) & " " & CStr(nudK.Value))
         CBox_ListaSpot.DataSource = New BindingSource(SpotColorManager.SpotColorDefinitions.ToList, Nothing)
         CBox_ListaSpot.DisplayMember = "Key"
         CBox_ListaSpot.Refresh()
@@ -325,10 +325,10 @@ Public Class Form_Kolor
         ' The guard keeps these assignments from drawing a preview. The controls are enabled
         ' because the reserved name may have disabled them.
         CBox_ListaSpot.Text = ""
-        nudC.Value = CDec(50)
-        nudM.Value = CDec(50)
-        nudY.Value = CDec(50)
-        nudK.Value = CDec(50)
+        nudC.Value = 50
+        nudM.Value = 50
+        nudY.Value = 50
+        nudK.Value = 50
         SliderC.Value = 50
         SliderM.Value = 50
         SliderY.Value = 50
@@ -347,41 +347,41 @@ Public Class Form_Kolor
         Me.DialogResult = DialogResult.None
         ' Snapshot of every SpotColorManager value this dialog changes. The mode handlers and the
         ' preview write into it as the user edits, and cancelling restores it.
-        _lastKyellink = SpotColorManager.RowCount
-        _lastBlack = SpotColorManager.LineCount
-        _lastMagenta = SpotColorManager.SpotIndex
-        _lastDark = SpotColorManager.ItemCount
-        ' CByte requires StepCount, RetryCount and ColumnCount to be within 0 to 255, or it throws
+        _lastCyan = SpotColorManager.Cyan
+        _lastBlack = SpotColorManager.Black
+        _lastMagenta = SpotColorManager.Magenta
+        _lastYellow = SpotColorManager.Yellow
+        ' CByte requires Red, Green and Blue to be within 0 to 255, or it throws
         ' OverflowException.
-        _lastR = CByte(SpotColorManager.StepCount)
-        _lastG = CByte(SpotColorManager.RetryCount)
-        _lastB = CByte(SpotColorManager.ColumnCount)
-        _lastDodatek = SpotColorManager.Crop_Marks_C
+        _lastR = CByte(SpotColorManager.Red)
+        _lastG = CByte(SpotColorManager.Green)
+        _lastB = CByte(SpotColorManager.Blue)
+        _lastIsSpotColor = SpotColorManager.IsSpotColor
         _lastSName = SpotColorManager.SpotColorName
-        _lastImin = SpotColorManager.DefaultAlpha
-        _lastCMYK = SpotColorManager.IsDrawingPreview
-        _lastTwoimntn = SpotColorManager.ColorPrefix
+        _lastTint = SpotColorManager.SpotTint
+        _lastCMYK = SpotColorManager.IsCmykColor
+        _lastColorPrefix = SpotColorManager.ColorPrefix
 
-        nudC.Value = CInt(SpotColorManager.RowCount)
-        nudM.Value = CInt(SpotColorManager.SpotIndex)
-        nudY.Value = CInt(SpotColorManager.ItemCount)
-        nudK.Value = CInt(SpotColorManager.LineCount)
+        nudC.Value = SpotColorManager.Cyan
+        nudM.Value = SpotColorManager.Magenta
+        nudY.Value = SpotColorManager.Yellow
+        nudK.Value = SpotColorManager.Black
 
         ' The sliders take 0 to 100 for CMYK and tint and 0 to 255 for RGB. A stored value outside
         ' a control's range throws ArgumentOutOfRangeException.
-        SliderC.Value = CInt(SpotColorManager.RowCount)
-        SliderM.Value = CInt(SpotColorManager.SpotIndex)
-        SliderY.Value = CInt(SpotColorManager.ItemCount)
-        SliderK.Value = CInt(SpotColorManager.LineCount)
+        SliderC.Value = SpotColorManager.Cyan
+        SliderM.Value = SpotColorManager.Magenta
+        SliderY.Value = SpotColorManager.Yellow
+        SliderK.Value = SpotColorManager.Black
 
-        nudR.Value = CInt(SpotColorManager.StepCount)
-        nudG.Value = CInt(SpotColorManager.RetryCount)
-        nudB.Value = CInt(SpotColorManager.ColumnCount)
+        nudR.Value = SpotColorManager.Red
+        nudG.Value = SpotColorManager.Green
+        nudB.Value = SpotColorManager.Blue
 
-        SliderR.Value = CInt(SpotColorManager.StepCount)
-        SliderG.Value = CInt(SpotColorManager.RetryCount)
-        SliderB.Value = CInt(SpotColorManager.ColumnCount)
-        SliderTinta.Value = CByte(SpotColorManager.DefaultAlpha)
+        SliderR.Value = SpotColorManager.Red
+        SliderG.Value = SpotColorManager.Green
+        SliderB.Value = SpotColorManager.Blue
+        SliderTinta.Value = SpotColorManager.SpotTint
 
         CBox_ListaSpot.Text = SpotColorManager.SpotColorName
         wczytywanieKolor = False
@@ -394,7 +394,7 @@ Public Class Form_Kolor
         ' The inequality check ends the loop between the slider and the box, because each handler
         ' writes to the other only when the two differ.
         If Not (SliderTinta.Value = nudTinta.Value) Then
-            nudTinta.Value = CInt(SliderTinta.Value)
+            nudTinta.Value = SliderTinta.Value
         End If
     End Sub
 
@@ -421,38 +421,38 @@ Public Class Form_Kolor
         GradientLabel2.Text = My.Resources.LocalizedStrings.txtSkladoweCMYK
         If Not wczytywanieKolor Then
             If rb_CMYK.Checked Then
-                ' IsDrawingPreview is True after CMYK mode and False after RGB mode, and the spot
+                ' IsCmykColor is True after CMYK mode and False after RGB mode, and the spot
                 ' and all-separations modes leave it alone. The conversion runs only when the RGB
                 ' values are the newer ones.
-                If Not SpotColorManager.IsDrawingPreview Then
-                    Dim maxKolorR As Single = CSng(Math.Max(Math.Max(SpotColorManager.StepCount / 255, SpotColorManager.RetryCount / 255), SpotColorManager.ColumnCount / 255))
-                    Dim tmpCzarnyWTmp As Single = 1.0F - maxKolorR
+                If Not SpotColorManager.IsCmykColor Then
+                    Dim maxKolorRGB As Single = CSng(Math.Max(Math.Max(SpotColorManager.Red / 255, SpotColorManager.Green / 255), SpotColorManager.Blue / 255))
+                    Dim czarny As Single = 1.0F - maxKolorRGB
                     ' Only pure black (R, G and B all 0) makes K exactly 1. That case is set
                     ' directly because the formulas below would divide by 1 - K = 0.
-                    If tmpCzarnyWTmp = 1.0F Then
-                        SpotColorManager.RowCount = 0
-                        SpotColorManager.SpotIndex = 0
-                        SpotColorManager.ItemCount = 0
-                        SpotColorManager.LineCount = 100
+                    If czarny = 1.0F Then
+                        SpotColorManager.Cyan = 0
+                        SpotColorManager.Magenta = 0
+                        SpotColorManager.Yellow = 0
+                        SpotColorManager.Black = 100
                     Else
                         ' Inverse of the CMYK-to-RGB formula, with black taken as 1 minus the
                         ' largest channel. Example: R 255, G 128, B 0 gives K 0, C 0, M (1 -
                         ' 0.502) * 100 = 50 and Y 100.
-                        SpotColorManager.RowCount = CInt((1 - SpotColorManager.StepCount / 255 - tmpCzarnyWTmp) / (1.0F - tmpCzarnyWTmp) * 100)
-                        SpotColorManager.SpotIndex = CInt((1 - SpotColorManager.RetryCount / 255 - tmpCzarnyWTmp) / (1.0F - tmpCzarnyWTmp) * 100)
-                        SpotColorManager.ItemCount = CInt((1 - SpotColorManager.ColumnCount / 255 - tmpCzarnyWTmp) / (1.0F - tmpCzarnyWTmp) * 100)
-                        SpotColorManager.LineCount = CInt(tmpCzarnyWTmp * 100.0F)
+                        SpotColorManager.Cyan = CInt((1 - SpotColorManager.Red / 255 - czarny) / (1.0F - czarny) * 100)
+                        SpotColorManager.Magenta = CInt((1 - SpotColorManager.Green / 255 - czarny) / (1.0F - czarny) * 100)
+                        SpotColorManager.Yellow = CInt((1 - SpotColorManager.Blue / 255 - czarny) / (1.0F - czarny) * 100)
+                        SpotColorManager.Black = CInt(czarny * 100.0F)
                     End If
                 End If
-                SpotColorManager.Crop_Marks_C = False
-                SpotColorManager.IsDrawingPreview = True
+                SpotColorManager.IsSpotColor = False
+                SpotColorManager.IsCmykColor = True
                 ' The guard stays on while the eight controls are filled, so their handlers do not
                 ' redraw the preview eight times.
                 wczytywanieKolor = True
-                nudC.Value = CInt(SpotColorManager.RowCount)
-                nudM.Value = CInt(SpotColorManager.SpotIndex)
-                nudY.Value = CInt(SpotColorManager.ItemCount)
-                nudK.Value = CInt(SpotColorManager.LineCount)
+                nudC.Value = SpotColorManager.Cyan
+                nudM.Value = SpotColorManager.Magenta
+                nudY.Value = SpotColorManager.Yellow
+                nudK.Value = SpotColorManager.Black
                 SliderC.Value = CInt(nudC.Value)
                 SliderM.Value = CInt(nudM.Value)
                 SliderY.Value = CInt(nudY.Value)
@@ -472,15 +472,15 @@ Public Class Form_Kolor
 
         If Not wczytywanieKolor Then
             If rb_SPOT.Checked Then
-                SpotColorManager.Crop_Marks_C = True
+                SpotColorManager.IsSpotColor = True
                 Dim partsc() As String
                 Try
-                    partsc = Split(SpotColorManager.SpotColorDefinitions(CBox_ListaSpot.Text).ToString, " ")
+                    partsc = Split(SpotColorManager.SpotColorDefinitions(CBox_ListaSpot.Text), " ")
                 Catch
                     ' Falling back to the first list entry raises SelectedIndexChanged, which
                     ' loads that entry. This path needs the list to hold at least one item.
                     CBox_ListaSpot.SelectedIndex = 0
-                    partsc = Split(SpotColorManager.SpotColorDefinitions(CBox_ListaSpot.Text).ToString, " ")
+                    partsc = Split(SpotColorManager.SpotColorDefinitions(CBox_ListaSpot.Text), " ")
                 End Try
                 wczytywanieKolor = True
                 nudC.Value = CInt(partsc(0))
@@ -492,16 +492,16 @@ Public Class Form_Kolor
                 SliderY.Value = CInt(nudY.Value)
                 SliderK.Value = CInt(nudK.Value)
 
-                SpotColorManager.RowCount = CInt(nudC.Value)
-                SpotColorManager.SpotIndex = CInt(nudM.Value)
-                SpotColorManager.ItemCount = CInt(nudY.Value)
-                SpotColorManager.LineCount = CInt(nudK.Value)
+                SpotColorManager.Cyan = CInt(nudC.Value)
+                SpotColorManager.Magenta = CInt(nudM.Value)
+                SpotColorManager.Yellow = CInt(nudY.Value)
+                SpotColorManager.Black = CInt(nudK.Value)
 
-                SliderTinta.Value = CByte(SpotColorManager.DefaultAlpha)
+                SliderTinta.Value = SpotColorManager.SpotTint
 
-                SpotColorManager.StepCount = CInt(255 * (1 - (SpotColorManager.RowCount / 100)) * (1 - (SpotColorManager.LineCount / 100)))
-                SpotColorManager.RetryCount = CInt(255 * (1 - (SpotColorManager.SpotIndex / 100)) * (1 - (SpotColorManager.LineCount / 100)))
-                SpotColorManager.ColumnCount = CInt(255 * (1 - (SpotColorManager.ItemCount / 100)) * (1 - (SpotColorManager.LineCount / 100)))
+                SpotColorManager.Red = CInt(255 * (1 - (SpotColorManager.Cyan / 100)) * (1 - (SpotColorManager.Black / 100)))
+                SpotColorManager.Green = CInt(255 * (1 - (SpotColorManager.Magenta / 100)) * (1 - (SpotColorManager.Black / 100)))
+                SpotColorManager.Blue = CInt(255 * (1 - (SpotColorManager.Yellow / 100)) * (1 - (SpotColorManager.Black / 100)))
 
 
                 wczytywanieKolor = False
@@ -537,7 +537,7 @@ Public Class Form_Kolor
             If rb_ALL.Checked Then
 
                 ' Pokaz_kolor sets the name, tint and components for this mode.
-                SpotColorManager.Crop_Marks_C = True
+                SpotColorManager.IsSpotColor = True
                 Pokaz_kolor()
 
             End If
@@ -554,8 +554,8 @@ Public Class Form_Kolor
             SliderTinta.Value = CInt(nudTinta.Value)
         End If
         If rb_SPOT.Checked Then _czytajKolor = False
-        ' DefaultAlpha follows the tint at once, in every mode, not only when OK is pressed.
-        SpotColorManager.DefaultAlpha = CByte(SliderTinta.Value)
+        ' SpotTint follows the tint at once, in every mode, not only when OK is pressed.
+        SpotColorManager.SpotTint = CByte(SliderTinta.Value)
         Pokaz_kolor()
     End Sub
 
@@ -566,18 +566,18 @@ Public Class Form_Kolor
     Private Sub Kolor_Closing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Closing without OK (Anuluj, Escape or the window's close box) restores the snapshot.
         If Me.DialogResult <> DialogResult.OK Then
-            SpotColorManager.RowCount = _lastKyellink
-            SpotColorManager.LineCount = _lastBlack
-            SpotColorManager.SpotIndex = _lastMagenta
-            SpotColorManager.ItemCount = _lastDark
-            SpotColorManager.StepCount = _lastR
-            SpotColorManager.RetryCount = _lastG
-            SpotColorManager.ColumnCount = _lastB
-            SpotColorManager.Crop_Marks_C = _lastDodatek
+            SpotColorManager.Cyan = _lastCyan
+            SpotColorManager.Black = _lastBlack
+            SpotColorManager.Magenta = _lastMagenta
+            SpotColorManager.Yellow = _lastYellow
+            SpotColorManager.Red = _lastR
+            SpotColorManager.Green = _lastG
+            SpotColorManager.Blue = _lastB
+            SpotColorManager.IsSpotColor = _lastIsSpotColor
             SpotColorManager.SpotColorName = _lastSName
-            SpotColorManager.DefaultAlpha = _lastImin
-            SpotColorManager.IsDrawingPreview = _lastCMYK
-            SpotColorManager.ColorPrefix = _lastTwoimntn
+            SpotColorManager.SpotTint = _lastTint
+            SpotColorManager.IsCmykColor = _lastCMYK
+            SpotColorManager.ColorPrefix = _lastColorPrefix
         End If
         ms.Dispose()
     End Sub
@@ -589,7 +589,7 @@ Public Class Form_Kolor
     Private Sub SliderY_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles SliderY.Scroll
         wczytywanieKolor = True
 
-        nudY.Value = CInt(SliderY.Value)
+        nudY.Value = SliderY.Value
         wczytywanieKolor = False
         Pokaz_kolor()
     End Sub
@@ -602,17 +602,17 @@ Public Class Form_Kolor
             If rb_RGB.Checked Then
                 ' Convert only when the CMYK values are the newer ones, using the same formula as
                 ' ButtonOK_Click.
-                If SpotColorManager.IsDrawingPreview Then
-                    SpotColorManager.StepCount = CInt((255 * (1 - (SpotColorManager.RowCount / 100)) * (1 - (SpotColorManager.LineCount / 100))))
-                    SpotColorManager.RetryCount = CInt((255 * (1 - (SpotColorManager.SpotIndex / 100)) * (1 - (SpotColorManager.LineCount / 100))))
-                    SpotColorManager.ColumnCount = CInt((255 * (1 - (SpotColorManager.ItemCount / 100)) * (1 - (SpotColorManager.LineCount / 100))))
+                If SpotColorManager.IsCmykColor Then
+                    SpotColorManager.Red = CInt((255 * (1 - (SpotColorManager.Cyan / 100)) * (1 - (SpotColorManager.Black / 100))))
+                    SpotColorManager.Green = CInt((255 * (1 - (SpotColorManager.Magenta / 100)) * (1 - (SpotColorManager.Black / 100))))
+                    SpotColorManager.Blue = CInt((255 * (1 - (SpotColorManager.Yellow / 100)) * (1 - (SpotColorManager.Black / 100))))
                 End If
-                SpotColorManager.Crop_Marks_C = False
-                SpotColorManager.IsDrawingPreview = False
+                SpotColorManager.IsSpotColor = False
+                SpotColorManager.IsCmykColor = False
                 wczytywanieKolor = True
-                nudR.Value = CInt(SpotColorManager.StepCount)
-                nudG.Value = CInt(SpotColorManager.RetryCount)
-                nudB.Value = CInt(SpotColorManager.ColumnCount)
+                nudR.Value = SpotColorManager.Red
+                nudG.Value = SpotColorManager.Green
+                nudB.Value = SpotColorManager.Blue
                 SliderR.Value = CInt(nudR.Value)
                 SliderG.Value = CInt(nudG.Value)
                 SliderB.Value = CInt(nudB.Value)
@@ -626,7 +626,7 @@ Public Class Form_Kolor
     Private Sub SliderR_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles SliderR.Scroll
         wczytywanieKolor = True
 
-        nudR.Value = CInt(SliderR.Value)
+        nudR.Value = SliderR.Value
         wczytywanieKolor = False
         Pokaz_kolor()
     End Sub
@@ -634,7 +634,7 @@ Public Class Form_Kolor
     Private Sub SliderG_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles SliderG.Scroll
         wczytywanieKolor = True
 
-        nudG.Value = CInt(SliderG.Value)
+        nudG.Value = SliderG.Value
         wczytywanieKolor = False
         Pokaz_kolor()
     End Sub
@@ -642,7 +642,7 @@ Public Class Form_Kolor
     Private Sub SliderB_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles SliderB.Scroll
         wczytywanieKolor = True
 
-        nudB.Value = CInt(SliderB.Value)
+        nudB.Value = SliderB.Value
         wczytywanieKolor = False
         Pokaz_kolor()
     End Sub
@@ -672,7 +672,7 @@ Public Class Form_Kolor
     Private Sub SliderK_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles SliderK.Scroll
         wczytywanieKolor = True
 
-        nudK.Value = CInt(SliderK.Value)
+        nudK.Value = SliderK.Value
         wczytywanieKolor = False
         Pokaz_kolor()
     End Sub
@@ -680,7 +680,7 @@ Public Class Form_Kolor
     Private Sub SliderC_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles SliderC.Scroll
         wczytywanieKolor = True
 
-        nudC.Value = CInt(SliderC.Value)
+        nudC.Value = SliderC.Value
         wczytywanieKolor = False
         Pokaz_kolor()
     End Sub
@@ -688,7 +688,7 @@ Public Class Form_Kolor
     Private Sub SliderM_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles SliderM.Scroll
         wczytywanieKolor = True
 
-        nudM.Value = CInt(SliderM.Value)
+        nudM.Value = SliderM.Value
         wczytywanieKolor = False
         Pokaz_kolor()
     End Sub

@@ -197,14 +197,14 @@ Namespace AddMarker
 
         Private Sub OnKeyDownConfirmCancel(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
             If (e.KeyCode = Keys.Escape) Then
-                ' HasChanges carries the answer to the abort prompt. It ends True only when the
+                ' AbortRequested carries the answer to the abort prompt. It ends True only when the
                 ' user confirms with Yes. Keys other than Escape leave it unchanged.
-                SpotColorManager.HasChanges = False
+                SpotColorManager.AbortRequested = False
                 If MessageBox.Show(My.Resources.LocalizedStrings.txtPrzerwac_dzialanie_modulu, My.Resources.LocalizedStrings.txtKomunikat, MessageBoxButtons.YesNo, MessageBoxIcon.Error
               ) = Windows.Forms.DialogResult.Yes Then
-                    SpotColorManager.HasChanges = True
+                    SpotColorManager.AbortRequested = True
                 Else
-                    SpotColorManager.HasChanges = False
+                    SpotColorManager.AbortRequested = False
                 End If
             End If
         End Sub

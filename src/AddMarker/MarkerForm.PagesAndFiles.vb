@@ -73,17 +73,17 @@ Partial Public Class MarkerForm
             aPanel1.Enabled = False
             aPanel2.Enabled = False
             For K As Integer = 0 To XX.GetLength(0) - 1
-                ' HasChanges acts as the cancel flag. It is checked before each file and after
+                ' AbortRequested acts as the cancel flag. It is checked before each file and after
                 ' each page, so a started page always finishes first. The flag is cleared here so
                 ' the next run starts uncancelled.
-                If SpotColorManager.HasChanges Then
+                If SpotColorManager.AbortRequested Then
                     Me.ProgressBarX1Page.Visible = False
                     Me.ProgressBarX1Page.Value = 0
                     Me.ProgressBarX2File.Visible = False
                     Me.ProgressBarX2File.Value = 0
                     aPanel1.Enabled = True
                     aPanel2.Enabled = True
-                    SpotColorManager.HasChanges = False
+                    SpotColorManager.AbortRequested = False
                     Me.Cursor = Cursors.Default
                     PrzetwarzanieFolderu = False
                     SpotColorManager.SettingsDocument.SelectSingleNode(StringResources.StringTable.GetString(21524)).InnerXml = SpotColorManager.CurrentNode.InnerXml
@@ -110,14 +110,14 @@ Partial Public Class MarkerForm
                         Me.ProgressBarX1Page_value.Text = Math.Round((Me.ProgressBarX1Page.Value / Me.ProgressBarX1Page.Maximum) * 100, 0) & "%"
                         ' Both path arguments are the file currently being read.
                         DodajMarkeryDoPlikuPDF(XX(K), XX(K), a)
-                        If SpotColorManager.HasChanges Then
+                        If SpotColorManager.AbortRequested Then
                             Me.ProgressBarX1Page.Visible = False
                             Me.ProgressBarX1Page.Value = 0
                             Me.ProgressBarX2File.Visible = False
                             Me.ProgressBarX2File.Value = 0
                             aPanel1.Enabled = True
                             aPanel2.Enabled = True
-                            SpotColorManager.HasChanges = False
+                            SpotColorManager.AbortRequested = False
                             Me.Cursor = Cursors.Default
                             PrzetwarzanieFolderu = False
                             SpotColorManager.SettingsDocument.SelectSingleNode(StringResources.StringTable.GetString(21524)).InnerXml = SpotColorManager.CurrentNode.InnerXml

@@ -12,7 +12,7 @@ Partial Public Class MarkerForm
 
 
     Private Sub OnSaveClick(ByVal e As System.Object, ByVal o As System.EventArgs) Handles ButtonX_Wykonaj.Click
-        SpotColorManager.HasChanges = False
+        SpotColorManager.AbortRequested = False
         If SpotColorManager.LastFilePath <> "" Then  'ze jest PDF wybrany
             ' The chosen name is never written itself. It is only the base for the per-page and
             ' merged file names, so an overwrite prompt would ask about the wrong file.
@@ -36,10 +36,10 @@ Partial Public Class MarkerForm
                     Oblicz_Skalowanie(New ImportedPage(SpotColorManager.CurrentDocument.GetPage(idx)))
                     Oblicz_podglad()
                     DodajMarkeryDoPlikuPDF(SpotColorManager.LastFilePath, SaveFileDialog1.FileName, idx)
-                    ' If anything during this page set HasChanges, the run stops, and the controls
-                    ' and cursor are restored before leaving. HasChanges is cleared before the
+                    ' If anything during this page set AbortRequested, the run stops, and the controls
+                    ' and cursor are restored before leaving. AbortRequested is cleared before the
                     ' loop so that a stale value does not abort page 1.
-                    If SpotColorManager.HasChanges = True Then
+                    If SpotColorManager.AbortRequested = True Then
                         Me.ProgressBarX1Page.Visible = False
                         Me.ProgressBarX1Page.Value = 0
                         Me.ProgressBarX2File.Visible = False
@@ -47,7 +47,7 @@ Partial Public Class MarkerForm
                         aPanel1.Enabled = True
                         aPanel2.Enabled = True
                         Me.Cursor = Cursors.Default
-                        SpotColorManager.HasChanges = False
+                        SpotColorManager.AbortRequested = False
                         Exit Sub
                     End If
                 Next idx
@@ -62,9 +62,9 @@ Partial Public Class MarkerForm
                         If IO.File.Exists(ListaStron(idx)) Then doc.Append(ListaStron(idx)) ' a page not written (reported, or cancelled) is left out
                     Next idx
                     Dim pliktempCel As String
-                    ' PendingText holds the value last set while saving a page, so the merged name
+                    ' OutputFileSuffix holds the value last set while saving a page, so the merged name
                     ' carries the same suffix as the page files.
-                    pliktempCel = IO.Path.GetDirectoryName(SaveFileDialog1.FileName) & StringResources.StringTable.GetString(20992) & IO.Path.GetFileNameWithoutExtension(SaveFileDialog1.FileName) & SpotColorManager.PendingText & StringResources.StringTable.GetString(20998)
+                    pliktempCel = IO.Path.GetDirectoryName(SaveFileDialog1.FileName) & StringResources.StringTable.GetString(20992) & IO.Path.GetFileNameWithoutExtension(SaveFileDialog1.FileName) & SpotColorManager.OutputFileSuffix & StringResources.StringTable.GetString(20998)
                     ' Page files are deleted only when the merged save reports success. On failure
                     ' they stay on disk.
                     If SpotColorManager.SavePdfDocument(doc, pliktempCel, False, False) = True Then
@@ -157,12 +157,12 @@ Partial Public Class MarkerForm
         Dim temp As String = StringResources.StringTable.GetString(21010) & Strings.Left(My.Resources.LocalizedStrings.txtStrona, 1).ToUpper
 
         If SpotColorManager.ReadStringSetting(StringResources.StringTable.GetString(21018)) = "" Then 'Gdy prefix jest niezdefiniowany
-            SpotColorManager.PendingText = StringResources.StringTable.GetString(21042)
+            SpotColorManager.OutputFileSuffix = StringResources.StringTable.GetString(21042)
         Else 'Gdy prefix jest zdefiniowany
-            SpotColorManager.PendingText = StringResources.StringTable.GetString(21010) & SpotColorManager.ReadStringSetting(StringResources.StringTable.GetString(21018))
+            SpotColorManager.OutputFileSuffix = StringResources.StringTable.GetString(21010) & SpotColorManager.ReadStringSetting(StringResources.StringTable.GetString(21018))
         End If
 
-        pliktemp = IO.Path.GetDirectoryName(NowaNazwaPliku) & StringResources.StringTable.GetString(20992) & IO.Path.GetFileNameWithoutExtension(NowaNazwaPliku) & temp & NumerStrony & SpotColorManager.PendingText & StringResources.StringTable.GetString(20998)
+        pliktemp = IO.Path.GetDirectoryName(NowaNazwaPliku) & StringResources.StringTable.GetString(20992) & IO.Path.GetFileNameWithoutExtension(NowaNazwaPliku) & temp & NumerStrony & SpotColorManager.OutputFileSuffix & StringResources.StringTable.GetString(20998)
 ' Retries the delete until it succeeds. When IsFileLocked is set, the page is neither saved nor
 ' recorded in ListaStron.
 SprobujPonownie:

@@ -28,26 +28,26 @@ Module SpotColorManager
     Public SpotColorDefinitions As New SortedDictionary(Of String, String)
 
     Public IsFileLocked As Boolean = False
-    Public HasChanges As Boolean = False
+    Public AbortRequested As Boolean = False
     Public IsBusy As Boolean = False
 
-    Public StepCount As Integer
-    Public RetryCount As Integer
-    Public ColumnCount As Integer
-    Public RowCount As Integer
-    Public LineCount As Integer
-    Public SpotIndex As Integer
-    Public ItemCount As Integer
+    Public Red As Integer
+    Public Green As Integer
+    Public Blue As Integer
+    Public Cyan As Integer
+    Public Black As Integer
+    Public Magenta As Integer
+    Public Yellow As Integer
 
-    Public Crop_Marks_C As Boolean
+    Public IsSpotColor As Boolean
     Public SpotColorName As String
-    Public DefaultAlpha As Byte
+    Public SpotTint As Byte
     Public ColorPrefix As String
 
     Public RegistrationColor As CmykColor = New CmykColor(1.0F, 1.0F, 1.0F, 1.0F)
     Public SpotInk As SpotColorInk = New SpotColorInk(My.Resources.LocalizedStrings.txtBiala, RegistrationColor)
     Public DefaultSpotColor As SpotColor = New SpotColor(1.0F, SpotInk)
-    Public IsDrawingPreview As Boolean
+    Public IsCmykColor As Boolean
     Public ExportOptions As String = ExportSettings.OptionsBuilder.Create(True, True, False, True)
     Public DefaultPageCount As Integer
     Public DisplayFormat As String
@@ -62,7 +62,7 @@ Module SpotColorManager
 
     Public PdfProducer As String = My.Resources.LocalizedStrings.txtPrzegladarkaGrafiki
     Public PdfCreator As String = My.Resources.LocalizedStrings.txtWersjaOnlyUp & My.Application.Info.Version.ToString & My.Resources.LocalizedStrings.txtSzkolnyNakladZoplaty
-    Public PendingText As String = ""
+    Public OutputFileSuffix As String = ""
     Public NumberCulture As CultureInfo
 
     Public AppDataFolder As String = System.Windows.Forms.Application.UserAppDataPath
