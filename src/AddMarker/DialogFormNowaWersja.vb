@@ -1,6 +1,6 @@
 Namespace AddMarker
 ''' <summary>
-''' Tells that a newer version is published; CheckVersionOnLoad puts the version on ButtonX_Wykonaj.
+''' Tells that a newer version is published; CheckVersionOnShown puts the version on ButtonX_Wykonaj.
 ''' </summary>
 Public Class DialogFormNowaWersja
     Inherits System.Windows.Forms.Form

@@ -18,10 +18,10 @@ Partial Public Class MarkerForm
     Public PrzetwarzanieFolderu As Boolean = False
     Public tryb As Boolean = False
 
-    Dim _columnSpacing As Single = 0
-    Dim _leftMargin As Single = 0
+    Dim _firstEdgeSpacing As Single = 0
+    Dim _secondEdgeSpacing As Single = 0
     Dim _pageWidth As Single = 0
-    Dim _pageHeight2 As Single = 0
+    Dim _pageHeight As Single = 0
 
     ''' <summary>
     ''' An upper bound of 1 gives each array two entries, indices 0 and 1.

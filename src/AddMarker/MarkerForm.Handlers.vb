@@ -27,7 +27,7 @@ Namespace AddMarker
                     nud_Filepage.Value = 1
                     nud_Filepage.Enabled = True
                     ' With 12 pages this reads "z  12  stron".
-                    Lbl_IloscStron.Text = "z  " & CType(nud_Filepage.Maximum, String) & "  stron"
+                    Lbl_IloscStron.Text = "z  " & nud_Filepage.Maximum & "  stron"
                     ' Both flags are set only after the document and page open without error. If
                     ' any step throws, the earlier assignments to LastFilePath and CurrentDocument
                     ' stay changed, but these flags do not.
@@ -226,7 +226,7 @@ Namespace AddMarker
             ProgressBarX2File_value.Visible = ProgressBarX2File.Visible
         End Sub
 
-        Private Sub OnLoadSettingsShown(sender As System.Object, e As System.EventArgs) Handles ButtonSave.Click
+        Private Sub ButtonSave_Click(sender As System.Object, e As System.EventArgs) Handles ButtonSave.Click
             ' The number picks a radio button and the note at the same child index of "Colors".
             ' Values outside 0–9 leave both untouched, and a non-numeric value makes CInt throw.
             Select Case CInt(SpotColorManager.Xml_Dokumenty.SelectSingleNode(".//Nr_Kolorow_SB").InnerText)
@@ -280,8 +280,8 @@ Namespace AddMarker
         End Sub
 
         Private Sub OnCheckedToggleSync(sender As Object, e As EventArgs) Handles btn_Lupka.EnabledChanged, btn_PaskiPrzewijania.EnabledChanged
-            If CType(sender, Object).Enabled = True Then CType(sender, Object).Checked = CType(sender, Object).Checked
-            If CType(sender, Object).Enabled = False Then CType(sender, Object).Checked = CType(sender, Object).Checked
+            If sender.Enabled = True Then sender.Checked = sender.Checked
+            If sender.Enabled = False Then sender.Checked = sender.Checked
         End Sub
         '**************************************     Procedury Radiobutton    **************************************
         Private Sub OnMagnifierCheckStateChanged(sender As Object, e As EventArgs) Handles btn_Lupka.CheckStateChanged

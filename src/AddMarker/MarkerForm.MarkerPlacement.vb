@@ -11,7 +11,7 @@ Partial Public Class MarkerForm
     ''' also have two count settings, and the orientation setting 21158 (values 0 to 3) decides
     ''' which sheet edge each count governs.
     ''' </summary>
-    Public Sub DodajMarkery2()
+    Public Sub DodajMarkery()
         Select Case SpotColorManager.ReadStringSetting(StringTable.GetString(21056))
             Case StringTable.GetString(2988)
                 ' The size goes into the _marginSize field before any mark is drawn for this type.
@@ -52,19 +52,19 @@ Partial Public Class MarkerForm
                             ' routine gets the raw setting value, not the count minus the two
                             ' corners already placed.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13504)) > 2 Then
-                                ' The edge governed by the first count always gets _columnSpacing.
-                                ' The edge governed by the second count always gets _leftMargin.
+                                ' The edge governed by the first count always gets _firstEdgeSpacing.
+                                ' The edge governed by the second count always gets _secondEdgeSpacing.
                                 ' This pairing holds in every orientation and every mark type
                                 ' below.
                                 Me.RysujMarkeryAPoziomeGorne(_firstColumnX,
                                                              _firstRowY,
-                                                             _columnSpacing,
+                                                             _firstEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13504)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13462)) > 2 Then
                                 Me.RysujMarkeryAPoziomeDolne(_firstColumnX,
                                                              _lastRowY,
-                                                             _leftMargin,
+                                                             _secondEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13462)))
                             End If
 
@@ -87,17 +87,17 @@ Partial Public Class MarkerForm
                             End If
 
                             ' The last-row edge here still starts at _firstColumnX and keeps
-                            ' _columnSpacing, because it is driven by count 13504.
+                            ' _firstEdgeSpacing, because it is driven by count 13504.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13504)) > 2 Then
                                 Me.RysujMarkeryAPoziomeDolne(_firstColumnX,
                                                              _lastRowY,
-                                                             _columnSpacing,
+                                                             _firstEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13504)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13462)) > 2 Then
                                 Me.RysujMarkeryAPoziomeGorne(_firstColumnX,
                                                              _firstRowY,
-                                                             _leftMargin,
+                                                             _secondEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13462)))
                             End If
 
@@ -123,13 +123,13 @@ Partial Public Class MarkerForm
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13504)) > 2 Then
                                 Me.RysujMarkeryAPionoweLewe(_firstColumnX,
                                                             _lastRowY,
-                                                            _columnSpacing,
+                                                            _firstEdgeSpacing,
                                                             SpotColorManager.ReadIntSetting(StringTable.GetString(13504)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13462)) > 2 Then
                                 Me.RysujMarkeryAPionowePrawe(_lastColumnX,
                                                              _lastRowY,
-                                                             _leftMargin,
+                                                             _secondEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13462)))
                             End If
 
@@ -150,18 +150,18 @@ Partial Public Class MarkerForm
                                 Me.DodajMarkerA_LD(_firstColumnX, _lastRowY)
                             End If
 
-                            ' The _columnSpacing edge is the last column here, because it follows
+                            ' The _firstEdgeSpacing edge is the last column here, because it follows
                             ' count 13504.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13504)) > 2 Then
                                 Me.RysujMarkeryAPionowePrawe(_lastColumnX,
                                                              _lastRowY,
-                                                             _columnSpacing,
+                                                             _firstEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13504)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13462)) > 2 Then
                                 Me.RysujMarkeryAPionoweLewe(_firstColumnX,
                                                             _lastRowY,
-                                                            _leftMargin,
+                                                            _secondEdgeSpacing,
                                                             SpotColorManager.ReadIntSetting(StringTable.GetString(13462)))
                             End If
 
@@ -194,12 +194,12 @@ Partial Public Class MarkerForm
                             End If
 
                             ' As for type A, the edge routine gets the full setting value, and the
-                            ' first-count edge is paired with _columnSpacing.
+                            ' first-count edge is paired with _firstEdgeSpacing.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13366)) > 2 Then
 
                                 Me.RysujMarkeryBPoziomeGorne(_firstColumnX,
                                                              _firstRowY,
-                                                             _columnSpacing,
+                                                             _firstEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13366)))
 
 
@@ -207,7 +207,7 @@ Partial Public Class MarkerForm
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13324)) > 2 Then
                                 Me.RysujMarkeryBPoziomeDolne(_firstColumnX,
                                                              _lastRowY,
-                                                             _leftMargin,
+                                                             _secondEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13324)))
                             End If
 
@@ -230,7 +230,7 @@ Partial Public Class MarkerForm
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13366)) > 2 Then
                                 Me.RysujMarkeryBPoziomeDolne(_firstColumnX,
                                                              _lastRowY,
-                                                             _columnSpacing,
+                                                             _firstEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13366)))
 
 
@@ -238,7 +238,7 @@ Partial Public Class MarkerForm
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13324)) > 2 Then
                                 Me.RysujMarkeryBPoziomeGorne(_firstColumnX,
                                                              _firstRowY,
-                                                             _leftMargin,
+                                                             _secondEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13324)))
                             End If
 
@@ -261,13 +261,13 @@ Partial Public Class MarkerForm
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13366)) > 2 Then
                                 Me.RysujMarkeryBPionoweLewe(_firstColumnX,
                                                             _lastRowY,
-                                                            _columnSpacing,
+                                                            _firstEdgeSpacing,
                                                             SpotColorManager.ReadIntSetting(StringTable.GetString(13366)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13324)) > 2 Then
                                 Me.RysujMarkeryBPionowePrawe(_lastColumnX,
                                                              _lastRowY,
-                                                             _leftMargin,
+                                                             _secondEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13324)))
                             End If
 
@@ -290,13 +290,13 @@ Partial Public Class MarkerForm
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13366)) > 2 Then
                                 Me.RysujMarkeryBPionowePrawe(_lastColumnX,
                                                              _lastRowY,
-                                                             _columnSpacing,
+                                                             _firstEdgeSpacing,
                                                              SpotColorManager.ReadIntSetting(StringTable.GetString(13366)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13324)) > 2 Then
                                 Me.RysujMarkeryBPionoweLewe(_firstColumnX,
                                                             _lastRowY,
-                                                            _leftMargin,
+                                                            _secondEdgeSpacing,
                                                             SpotColorManager.ReadIntSetting(StringTable.GetString(13324)))
                             End If
 
@@ -332,24 +332,24 @@ Partial Public Class MarkerForm
                                                 _lastRowY)
                             End If
 
-                            ' The first-row edge still gets _columnSpacing and the last-row edge
-                            ' gets _leftMargin, even though both go through the same routine.
+                            ' The first-row edge still gets _firstEdgeSpacing and the last-row edge
+                            ' gets _secondEdgeSpacing, even though both go through the same routine.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13114)) > 2 Then
                                 Me.RysujMarkeryCPoziome(_firstColumnX,
                                                         _firstRowY,
-                                                        _columnSpacing,
+                                                        _firstEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13114)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13072)) > 2 Then
                                 Me.RysujMarkeryCPoziome(_firstColumnX,
                                                         _lastRowY,
-                                                        _leftMargin,
+                                                        _secondEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13072)))
                             End If
 
                         ' Orientation 3 for type C: count 13072 governs the first row, starting at
-                        ' _lastColumnX, and count 13114 governs the last row. Here the _leftMargin
-                        ' edge is drawn before the _columnSpacing edge.
+                        ' _lastColumnX, and count 13114 governs the last row. Here the _secondEdgeSpacing
+                        ' edge is drawn before the _firstEdgeSpacing edge.
                         Case 3
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13072)) > 0 Then
                                 Me.DodajMarkerC(_lastColumnX,
@@ -368,18 +368,18 @@ Partial Public Class MarkerForm
                                                 _lastRowY)
                             End If
 
-                            ' Count 13072 drives the first-row edge with _leftMargin, and the
-                            ' block below drives the last-row edge with _columnSpacing.
+                            ' Count 13072 drives the first-row edge with _secondEdgeSpacing, and the
+                            ' block below drives the last-row edge with _firstEdgeSpacing.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13072)) > 2 Then
                                 Me.RysujMarkeryCPoziome(_firstColumnX,
                                                         _firstRowY,
-                                                        _leftMargin,
+                                                        _secondEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13072)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13114)) > 2 Then
                                 Me.RysujMarkeryCPoziome(_firstColumnX,
                                                         _lastRowY,
-                                                        _columnSpacing,
+                                                        _firstEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13114)))
                             End If
 
@@ -404,19 +404,19 @@ Partial Public Class MarkerForm
                                                 _firstRowY)
                             End If
 
-                            ' The last-column edge (count 13072, _leftMargin) is drawn before the
-                            ' first-column edge (count 13114, _columnSpacing). Both vertical calls
+                            ' The last-column edge (count 13072, _secondEdgeSpacing) is drawn before the
+                            ' first-column edge (count 13114, _firstEdgeSpacing). Both vertical calls
                             ' start at _lastRowY.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13072)) > 2 Then
                                 Me.RysujMarkeryCPionowe(_lastColumnX,
                                                         _lastRowY,
-                                                        _leftMargin,
+                                                        _secondEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13072)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13114)) > 2 Then
                                 Me.RysujMarkeryCPionowe(_firstColumnX,
                                                         _lastRowY,
-                                                        _columnSpacing,
+                                                        _firstEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13114)))
                             End If
 
@@ -440,18 +440,18 @@ Partial Public Class MarkerForm
                                                 _lastRowY)
                             End If
 
-                            ' Count 13072 drives the first-column edge with _leftMargin. Count
-                            ' 13114 drives the last-column edge below with _columnSpacing.
+                            ' Count 13072 drives the first-column edge with _secondEdgeSpacing. Count
+                            ' 13114 drives the last-column edge below with _firstEdgeSpacing.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13072)) > 2 Then
                                 Me.RysujMarkeryCPionowe(_firstColumnX,
                                                         _lastRowY,
-                                                        _leftMargin,
+                                                        _secondEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13072)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13114)) > 2 Then
                                 Me.RysujMarkeryCPionowe(_lastColumnX,
                                                         _lastRowY,
-                                                        _columnSpacing,
+                                                        _firstEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13114)))
                             End If
 
@@ -502,13 +502,13 @@ Partial Public Class MarkerForm
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13254)) > 2 Then
                                 Me.RysujMarkeryEPoziome(_firstColumnX,
                                                         _firstRowY,
-                                                        _columnSpacing,
+                                                        _firstEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13254)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13212)) > 2 Then
                                 Me.RysujMarkeryEPoziome(_firstColumnX,
                                                         _lastRowY,
-                                                        _leftMargin,
+                                                        _secondEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13212)))
                             End If
 
@@ -535,13 +535,13 @@ Partial Public Class MarkerForm
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13212)) > 2 Then
                                 Me.RysujMarkeryEPoziome(_firstColumnX,
                                                         _firstRowY,
-                                                        _leftMargin,
+                                                        _secondEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13212)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13254)) > 2 Then
                                 Me.RysujMarkeryEPoziome(_firstColumnX,
                                                         _lastRowY,
-                                                        _columnSpacing,
+                                                        _firstEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13254)))
                             End If
 
@@ -565,18 +565,18 @@ Partial Public Class MarkerForm
                                                 _firstRowY)
                             End If
 
-                            ' As in type C, the last-column edge (count 13212, _leftMargin) is
-                            ' drawn before the first-column edge (count 13254, _columnSpacing).
+                            ' As in type C, the last-column edge (count 13212, _secondEdgeSpacing) is
+                            ' drawn before the first-column edge (count 13254, _firstEdgeSpacing).
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13212)) > 2 Then
                                 Me.RysujMarkeryEPionowe(_lastColumnX,
                                                         _lastRowY,
-                                                        _leftMargin,
+                                                        _secondEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13212)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13254)) > 2 Then
                                 Me.RysujMarkeryEPionowe(_firstColumnX,
                                                         _lastRowY,
-                                                        _columnSpacing,
+                                                        _firstEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13254)))
                             End If
 
@@ -600,18 +600,18 @@ Partial Public Class MarkerForm
                                                 _lastRowY)
                             End If
 
-                            ' Count 13212 drives the first-column edge with _leftMargin. Count
-                            ' 13254 drives the last-column edge below with _columnSpacing.
+                            ' Count 13212 drives the first-column edge with _secondEdgeSpacing. Count
+                            ' 13254 drives the last-column edge below with _firstEdgeSpacing.
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13212)) > 2 Then
                                 Me.RysujMarkeryEPionowe(_firstColumnX,
                                                         _lastRowY,
-                                                        _leftMargin,
+                                                        _secondEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13212)))
                             End If
                             If SpotColorManager.ReadIntSetting(StringTable.GetString(13254)) > 2 Then
                                 Me.RysujMarkeryEPionowe(_lastColumnX,
                                                         _lastRowY,
-                                                        _columnSpacing,
+                                                        _firstEdgeSpacing,
                                                         SpotColorManager.ReadIntSetting(StringTable.GetString(13254)))
                             End If
                     End Select

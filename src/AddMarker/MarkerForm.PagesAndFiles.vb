@@ -7,34 +7,34 @@ Partial Public Class MarkerForm
     Inherits System.Windows.Forms.Form
 
     Sub DodajStrone(Plik As String, NumerStrony As Integer)
-        Dim SkalowanieStrony_W As Single
-        Dim SkalowanieStrony_H As Single
+        Dim PrzesuniecieX As Single
+        Dim PrzesuniecieY As Single
         ' Angles turn an element about its placement point, so for 90, 180 and 270 the point moves
         ' by the page extent to keep the turned page on the sheet. Any other angle value leaves
         ' both offsets at zero.
         Select Case SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104))
             Case 0
-                SkalowanieStrony_W = 0
-                SkalowanieStrony_H = 0
+                PrzesuniecieX = 0
+                PrzesuniecieY = 0
             Case 180
-                SkalowanieStrony_W = _leftMargin2
+                PrzesuniecieX = _contentWidth
                 ' The Y shift is negated here and subtracted later, so 180 and 270 end up adding
-                ' _pageHeight to _marginTop.
-                SkalowanieStrony_H = -_pageHeight
+                ' _contentHeight to _topOffset.
+                PrzesuniecieY = -_contentHeight
             Case 90
-                SkalowanieStrony_W = _leftMargin2
-                SkalowanieStrony_H = 0
+                PrzesuniecieX = _contentWidth
+                PrzesuniecieY = 0
             Case 270
-                SkalowanieStrony_W = 0
-                SkalowanieStrony_H = -_pageHeight
+                PrzesuniecieX = 0
+                PrzesuniecieY = -_contentHeight
         End Select
 
         ' When tryb is False the shared ImportedArea is centred in a grey box and the group is
         ' rotated; when True the page is imported directly at the full setting size and rotated by
         ' itself.
         If Not tryb Then
-            Dim Sstrona As New TransformationGroup(_leftOffset + SkalowanieStrony_W, _marginTop - SkalowanieStrony_H, SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)), SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)))
-            Sstrona.Add(New Rectangle(0, 0, SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)), SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)), 0, RgbColor.DarkGray))
+            Dim GrupaStrony As New TransformationGroup(_leftOffset + PrzesuniecieX, _topOffset - PrzesuniecieY, SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)), SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)))
+            GrupaStrony.Add(New Rectangle(0, 0, SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)), SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)), 0, RgbColor.DarkGray))
             ' The page is fitted into a square whose side is the shorter of the two setting sizes.
             If SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)) > SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)) Then
                 ImportedArea.Width = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788))
@@ -47,15 +47,14 @@ Partial Public Class MarkerForm
             ' area at X = 100, Y = 0.
             ImportedArea.X = (SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)) - ImportedArea.Width) / 2
             ImportedArea.Y = (SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)) - ImportedArea.Height) / 2
-            Sstrona.Add(ImportedArea)
-            Sstrona.Angle = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104))
-            TransGroup.Add(Sstrona)
+            GrupaStrony.Add(ImportedArea)
+            GrupaStrony.Angle = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104))
+            TransGroup.Add(GrupaStrony)
         Else
-            Dim NP As New Merger.ImportedPageArea(Plik, NumerStrony, _leftOffset + SkalowanieStrony_W, _marginTop - SkalowanieStrony_H, 1) With {
+            TransGroup.Add(New Merger.ImportedPageArea(Plik, NumerStrony, _leftOffset + PrzesuniecieX, _topOffset - PrzesuniecieY, 1) With {
                 .Width = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)),
                 .Height = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)),
-                .Angle = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104))}
-            TransGroup.Add(NP)
+                .Angle = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104))})
         End If
 
     End Sub
@@ -66,13 +65,13 @@ Partial Public Class MarkerForm
             SpotColorManager.CurrentNode = SpotColorManager.SettingsDocument.SelectSingleNode(StringResources.StringTable.GetString(21524)).Clone
             ' With an empty folder the loop is skipped, so the percentage division never runs with
             ' a zero maximum.
-            Dim XX As String() = Directory.GetFiles(FolderBrowserDialog1.SelectedPath, "*.pdf")
-            Me.ProgressBarX2File.Maximum = XX.GetLength(0)
+            Dim PlikiPdf As String() = Directory.GetFiles(FolderBrowserDialog1.SelectedPath, "*.pdf")
+            Me.ProgressBarX2File.Maximum = PlikiPdf.GetLength(0)
             Me.ProgressBarX2File.Visible = True
             Me.ProgressBarX1Page.Visible = True
             aPanel1.Enabled = False
             aPanel2.Enabled = False
-            For K As Integer = 0 To XX.GetLength(0) - 1
+            For K As Integer = 0 To PlikiPdf.GetLength(0) - 1
                 ' AbortRequested acts as the cancel flag. It is checked before each file and after
                 ' each page, so a started page always finishes first. The flag is cleared here so
                 ' the next run starts uncancelled.
@@ -95,21 +94,21 @@ Partial Public Class MarkerForm
                 ' For example, file 2 of 3 gives 66.67, which shows as 67%.
                 Me.ProgressBarX2File_value.Text = Math.Round((Me.ProgressBarX2File.Value / Me.ProgressBarX2File.Maximum) * 100, 0) & "%"
                 Try
-                    Dim Pobrana As New Merger.PdfDocument(XX(K))
+                    Dim Pobrana As New Merger.PdfDocument(PlikiPdf(K))
                     Me.ProgressBarX1Page.Value = 1
                     ' This sizes the array to Count + 1 slots, so the 1-based page numbers used
                     ' below index it directly.
                     ReDim ListaStron(Pobrana.Pages.Count)
                     Me.ProgressBarX1Page.Maximum = Pobrana.Pages.Count
                     For a As Integer = 1 To Pobrana.Pages.Count
-                        Dim RefoX As New Merger.ImportedPage(Pobrana.GetPage(a))
+                        Dim ImportowanaStrona As New Merger.ImportedPage(Pobrana.GetPage(a))
                         PrzetwarzanieFolderu = True
-                        Oblicz_Skalowanie(RefoX)
+                        Oblicz_Skalowanie(ImportowanaStrona)
                         Oblicz_podglad()
                         Me.ProgressBarX1Page.Value = a
                         Me.ProgressBarX1Page_value.Text = Math.Round((Me.ProgressBarX1Page.Value / Me.ProgressBarX1Page.Maximum) * 100, 0) & "%"
                         ' Both path arguments are the file currently being read.
-                        DodajMarkeryDoPlikuPDF(XX(K), XX(K), a)
+                        DodajMarkeryDoPlikuPDF(PlikiPdf(K), PlikiPdf(K), a)
                         If SpotColorManager.AbortRequested Then
                             Me.ProgressBarX1Page.Visible = False
                             Me.ProgressBarX1Page.Value = 0
@@ -127,7 +126,7 @@ Partial Public Class MarkerForm
                     Next a
                 Catch ex As Exception
                     ' A file that fails is reported, and the loop moves on to the next file.
-                    SpotColorManager.NaszMsgBox(XX(K) & vbNewLine & ex.Message, StringResources.StringTable.GetString(20754), "", "", StringResources.StringTable.GetString(11348), "!"c, False)
+                    SpotColorManager.NaszMsgBox(PlikiPdf(K) & vbNewLine & ex.Message, StringResources.StringTable.GetString(20754), "", "", StringResources.StringTable.GetString(11348), "!"c, False)
                 End Try
 
             Next K
@@ -186,8 +185,8 @@ Partial Public Class MarkerForm
         If Not SpotColorManager.StampAreas(numerK) Is Nothing Then
             ' The marker is a square 60% of the shorter page side. For example, 595 x 842 gives
             ' 357.
-            If _pageWidth >= _pageHeight2 Then
-                SpotColorManager.StampAreas(numerK).Width = 0.6 * _pageHeight2
+            If _pageWidth >= _pageHeight Then
+                SpotColorManager.StampAreas(numerK).Width = 0.6 * _pageHeight
             Else
                 SpotColorManager.StampAreas(numerK).Width = 0.6 * _pageWidth
             End If
@@ -199,7 +198,7 @@ Partial Public Class MarkerForm
             If SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21158)) = 0 Then
                 SpotColorManager.StampAreas(numerK).Angle = 0
                 SpotColorManager.StampAreas(numerK).X = _pageWidth / 2 - SpotColorManager.StampAreas(numerK).Width / 2
-                SpotColorManager.StampAreas(numerK).Y = _pageHeight2 - SpotColorManager.StampAreas(numerK).Height
+                SpotColorManager.StampAreas(numerK).Y = _pageHeight - SpotColorManager.StampAreas(numerK).Height
             End If
             If SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21158)) = 1 Then
                 SpotColorManager.StampAreas(numerK).Angle = 180	'obrecie podkładki
@@ -211,13 +210,13 @@ Partial Public Class MarkerForm
                 SpotColorManager.StampAreas(numerK).Angle = 90	'obrecie podkładki
                 ' After turning 90, the square spans 0 to Height along X.
                 SpotColorManager.StampAreas(numerK).X = SpotColorManager.StampAreas(numerK).Height
-                SpotColorManager.StampAreas(numerK).Y = _pageHeight2 / 2 + SpotColorManager.StampAreas(numerK).Width / 2 - SpotColorManager.StampAreas(numerK).Width
+                SpotColorManager.StampAreas(numerK).Y = _pageHeight / 2 + SpotColorManager.StampAreas(numerK).Width / 2 - SpotColorManager.StampAreas(numerK).Width
             End If
             If SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21158)) = 3 Then
                 SpotColorManager.StampAreas(numerK).Angle = 270	'obrecie podkładki
                 ' After turning 270, the square spans _pageWidth - Height to _pageWidth along X.
                 SpotColorManager.StampAreas(numerK).X = _pageWidth - SpotColorManager.StampAreas(numerK).Height
-                SpotColorManager.StampAreas(numerK).Y = _pageHeight2 / 2 - SpotColorManager.StampAreas(numerK).Width / 2 + SpotColorManager.StampAreas(numerK).Width
+                SpotColorManager.StampAreas(numerK).Y = _pageHeight / 2 - SpotColorManager.StampAreas(numerK).Width / 2 + SpotColorManager.StampAreas(numerK).Width
             End If
             TransGroup.Add(SpotColorManager.StampAreas(numerK))
         End If

@@ -20,35 +20,35 @@ Partial Public Class MarkerForm
             Oblicz_podglad()
             ' Sizes are stored in points and shown in millimetres. Abs keeps a negative dimension
             ' from showing a minus sign. For example, 595 pt at 25.4/72 mm per pt shows as 209.9.
-            lbl_Podglad.Text = StringTable.GetString(21200) & Math.Round(Math.Abs(_pageWidth) * SpotColorManager.MillimetersPerPoint, 1) & StringTable.GetString(21272) & Math.Round(Math.Abs(_pageHeight2) * SpotColorManager.MillimetersPerPoint, 1) & StringTable.GetString(21282) & Math.Round(Math.Abs(_columnSpacing) * SpotColorManager.MillimetersPerPoint, 1) & StringTable.GetString(21388) & Math.Round(Math.Abs(_leftMargin) * SpotColorManager.MillimetersPerPoint, 1)
+            lbl_Podglad.Text = StringTable.GetString(21200) & Math.Round(Math.Abs(_pageWidth) * SpotColorManager.MillimetersPerPoint, 1) & StringTable.GetString(21272) & Math.Round(Math.Abs(_pageHeight) * SpotColorManager.MillimetersPerPoint, 1) & StringTable.GetString(21282) & Math.Round(Math.Abs(_firstEdgeSpacing) * SpotColorManager.MillimetersPerPoint, 1) & StringTable.GetString(21388) & Math.Round(Math.Abs(_secondEdgeSpacing) * SpotColorManager.MillimetersPerPoint, 1)
             Me.Text = StringTable.GetString(20882) & SpotColorManager.ShortenMiddle(IO.Path.GetFileName(SpotColorManager.LastFilePath), 40) & StringTable.GetString(21426) & Math.Round(Math.Abs(SpotColorManager.CurrentPage.Dimensions.Width) * SpotColorManager.MillimetersPerPoint, 1) & StringTable.GetString(21272) & Math.Round(Math.Abs(SpotColorManager.CurrentPage.Dimensions.Height) * SpotColorManager.MillimetersPerPoint, 1)
 
             ' When this setting is off, the output page matches the content size. When it is on,
             ' the page takes its size from the saved settings, and the content group is centred on
             ' it further down.
             If SpotColorManager.ReadBoolSetting(StringTable.GetString(12178)) = False Then
-                MyPage = New Page(_pageWidth, _pageHeight2, 0)
+                MyPage = New Page(_pageWidth, _pageHeight, 0)
             Else
                 MyPage = New Page(SpotColorManager.ReadFloatSetting(StringTable.GetString(12298)), SpotColorManager.ReadFloatSetting(StringTable.GetString(12408)), 0)
             End If
 
             ' All marks are added to this group, so in the centred case they move together with
             ' the page content.
-            TransGroup = New TransformationGroup(0, 0, _pageWidth, _pageHeight2, 0)
+            TransGroup = New TransformationGroup(0, 0, _pageWidth, _pageHeight, 0)
 
             If btn_SIATKA.Checked = True Then
-                Rysuj_Siatke_mm(_pageWidth, _pageHeight2)
+                Rysuj_Siatke_mm(_pageWidth, _pageHeight)
             End If
 
             DodajStrone(SpotColorManager.LastFilePath, CInt(nud_Filepage.Value))
 
             ' Marker mode 0 marks every page, 1 marks only odd pages and 2 marks only even pages.
-            ' The two parity tests exclude each other, so DodajMarkery2 runs at most once.
+            ' The two parity tests exclude each other, so DodajMarkery runs at most once.
             If nud_Filepage.Value Mod 2 = 0 And (_markerMode = 0 Or _markerMode = 2) Then
-                DodajMarkery2()
+                DodajMarkery()
             End If
             If nud_Filepage.Value Mod 2 = 1 And (_markerMode = 0 Or _markerMode = 1) Then
-                DodajMarkery2()
+                DodajMarkery()
             End If
 
             ' DodajLinieKorekcyjna checks _needsCorrectionLine again, so the field must be set
@@ -109,7 +109,7 @@ Partial Public Class MarkerForm
                 doc.Draw(FileInstaller._targetDirectory & StringTable.GetString(21500))
                 Viewer.Open(FileInstaller._targetDirectory & StringTable.GetString(21500))
             End Try
-            UaktualnikOpisyPaneli()
+            UaktualnijOpisyPaneli()
             ' Any exception from restoring the earlier view is ignored, so the new preview still
             ' shows.
             Try
@@ -133,96 +133,96 @@ Partial Public Class MarkerForm
     Public Sub DodajLinieKorekcyjna()
         If _needsCorrectionLine = True Then
             If SpotColorManager.ReadIntSetting(StringTable.GetString(21158)) = 1 Then
-                Dim szer As Single = _pageWidth - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
-                Dim py As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
-                TransGroup.Add(New Rectangle(py, 0, szer, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), 0, TabColors(0))) 'linia korekcyjna?
+                Dim dlugosc As Single = _pageWidth - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
+                Dim odsuniecie As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
+                TransGroup.Add(New Rectangle(odsuniecie, 0, dlugosc, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), 0, TabColors(0))) 'linia korekcyjna?
             End If
             If SpotColorManager.ReadIntSetting(StringTable.GetString(21158)) = 0 Then 'NA GORZE/DOLE
-                Dim szer As Single = _pageWidth - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
-                Dim py As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
-                TransGroup.Add(New Rectangle(py, _pageHeight2 - SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), szer, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), 0, TabColors(0))) 'linia korekcyjna?
+                Dim dlugosc As Single = _pageWidth - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
+                Dim odsuniecie As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
+                TransGroup.Add(New Rectangle(odsuniecie, _pageHeight - SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), dlugosc, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), 0, TabColors(0))) 'linia korekcyjna?
             End If
             If SpotColorManager.ReadIntSetting(StringTable.GetString(21158)) = 2 Then 'NA PRAWO/LEWO
-                Dim py As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
-                Dim szer As Single = _pageHeight2 - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
-                TransGroup.Add(New Rectangle(0, py, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), szer, 0, TabColors(0))) 'linia korekcyjna?
+                Dim odsuniecie As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
+                Dim dlugosc As Single = _pageHeight - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
+                TransGroup.Add(New Rectangle(0, odsuniecie, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), dlugosc, 0, TabColors(0))) 'linia korekcyjna?
             End If
             If SpotColorManager.ReadIntSetting(StringTable.GetString(21158)) = 3 Then 'NA PRAWO/LEWO
-                Dim py As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
-                Dim szer As Single = _pageHeight2 - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
-                TransGroup.Add(New Rectangle(_pageWidth - SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), py, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), szer, 0, TabColors(0))) 'linia korekcyjna?
+                Dim odsuniecie As Single = _marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982))
+                Dim dlugosc As Single = _pageHeight - 2 * (_marginSize + SpotColorManager.ReadFloatSetting(StringTable.GetString(18982)))
+                TransGroup.Add(New Rectangle(_pageWidth - SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), odsuniecie, SpotColorManager.ReadFloatSetting(StringTable.GetString(18618)), dlugosc, 0, TabColors(0))) 'linia korekcyjna?
             End If
 
         End If
     End Sub
 
     ''' <summary>
-    ''' These loops draw _liczba - 2 intermediate markers, at steps 1 to _liczba - 2 from the start
-    ''' point. Step 0 and step _liczba - 1 are left out. For example, start 20, spacing 100 and
-    ''' _liczba 5 give 120, 220 and 320. A _liczba below 3 draws nothing.
+    ''' These loops draw liczba - 2 intermediate markers, at steps 1 to liczba - 2 from the start
+    ''' point. Step 0 and step liczba - 1 are left out. For example, start 20, spacing 100 and
+    ''' liczba 5 give 120, 220 and 320. A liczba below 3 draws nothing.
     ''' </summary>
-    Public Sub RysujMarkeryAPionoweLewe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerPosredniALewy(wsp_x, wsp_y + (f1 - 2) * _odstep)
+    Public Sub RysujMarkeryAPionoweLewe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerPosredniALewy(wsp_x, wsp_y + (f1 - 2) * odstep)
         Next
     End Sub
-    Public Sub RysujMarkeryAPionowePrawe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerPosredniAPrawy(wsp_x, wsp_y + (f1 - 2) * _odstep)
+    Public Sub RysujMarkeryAPionowePrawe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerPosredniAPrawy(wsp_x, wsp_y + (f1 - 2) * odstep)
         Next
     End Sub
-    Public Sub RysujMarkeryAPoziomeGorne(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerPosredniAGorny(wsp_x + (f1 - 2) * _odstep, wsp_y)
+    Public Sub RysujMarkeryAPoziomeGorne(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerPosredniAGorny(wsp_x + (f1 - 2) * odstep, wsp_y)
         Next
     End Sub
-    Public Sub RysujMarkeryAPoziomeDolne(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerPosredniADolny(wsp_x + (f1 - 2) * _odstep, wsp_y)
-        Next
-    End Sub
-
-
-    Public Sub RysujMarkeryBPionoweLewe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerPosredniBLewy(wsp_x, wsp_y + (f1 - 2) * _odstep)
-        Next
-    End Sub
-    Public Sub RysujMarkeryBPionowePrawe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerPosredniBPrawy(wsp_x, wsp_y + (f1 - 2) * _odstep)
-        Next
-    End Sub
-    Public Sub RysujMarkeryBPoziomeGorne(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerPosredniBGorny(wsp_x + (f1 - 2) * _odstep, wsp_y)
-        Next
-    End Sub
-    Public Sub RysujMarkeryBPoziomeDolne(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerPosredniBDolny(wsp_x + (f1 - 2) * _odstep, wsp_y)
+    Public Sub RysujMarkeryAPoziomeDolne(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerPosredniADolny(wsp_x + (f1 - 2) * odstep, wsp_y)
         Next
     End Sub
 
-    Public Sub RysujMarkeryEPoziome(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerE(wsp_x + (f1 - 2) * _odstep, wsp_y)
+
+    Public Sub RysujMarkeryBPionoweLewe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerPosredniBLewy(wsp_x, wsp_y + (f1 - 2) * odstep)
         Next
     End Sub
-    Public Sub RysujMarkeryEPionowe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerE(wsp_x, wsp_y + (f1 - 2) * _odstep)
+    Public Sub RysujMarkeryBPionowePrawe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerPosredniBPrawy(wsp_x, wsp_y + (f1 - 2) * odstep)
+        Next
+    End Sub
+    Public Sub RysujMarkeryBPoziomeGorne(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerPosredniBGorny(wsp_x + (f1 - 2) * odstep, wsp_y)
+        Next
+    End Sub
+    Public Sub RysujMarkeryBPoziomeDolne(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerPosredniBDolny(wsp_x + (f1 - 2) * odstep, wsp_y)
         Next
     End Sub
 
-    Public Sub RysujMarkeryCPoziome(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerC(wsp_x + (f1 - 2) * _odstep, wsp_y)
+    Public Sub RysujMarkeryEPoziome(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerE(wsp_x + (f1 - 2) * odstep, wsp_y)
         Next
     End Sub
-    Public Sub RysujMarkeryCPionowe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal _odstep As Single, ByVal _liczba As Integer)
-        For f1 = 3 To _liczba
-            DodajMarkerC(wsp_x, wsp_y + (f1 - 2) * _odstep)
+    Public Sub RysujMarkeryEPionowe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerE(wsp_x, wsp_y + (f1 - 2) * odstep)
+        Next
+    End Sub
+
+    Public Sub RysujMarkeryCPoziome(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerC(wsp_x + (f1 - 2) * odstep, wsp_y)
+        Next
+    End Sub
+    Public Sub RysujMarkeryCPionowe(ByVal wsp_x As Single, ByVal wsp_y As Single, ByVal odstep As Single, ByVal liczba As Integer)
+        For f1 = 3 To liczba
+            DodajMarkerC(wsp_x, wsp_y + (f1 - 2) * odstep)
         Next
     End Sub
 

@@ -7,11 +7,11 @@ Namespace AddMarker
 Partial Public Class MarkerForm
     Inherits System.Windows.Forms.Form
 
-    Private IloscPionowa As Integer
+    Private _firstEdgeCount As Integer
 
 
 
-    Private Sub OnSaveClick(ByVal e As System.Object, ByVal o As System.EventArgs) Handles ButtonX_Wykonaj.Click
+    Private Sub OnRunClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX_Wykonaj.Click
         SpotColorManager.AbortRequested = False
         If SpotColorManager.LastFilePath <> "" Then  'ze jest PDF wybrany
             ' The chosen name is never written itself. It is only the base for the per-page and
@@ -61,13 +61,13 @@ Partial Public Class MarkerForm
                     For idx As Integer = 1 To ListaStron.Length - 1
                         If IO.File.Exists(ListaStron(idx)) Then doc.Append(ListaStron(idx)) ' a page not written (reported, or cancelled) is left out
                     Next idx
-                    Dim pliktempCel As String
+                    Dim plikWynikowy As String
                     ' OutputFileSuffix holds the value last set while saving a page, so the merged name
                     ' carries the same suffix as the page files.
-                    pliktempCel = IO.Path.GetDirectoryName(SaveFileDialog1.FileName) & StringResources.StringTable.GetString(20992) & IO.Path.GetFileNameWithoutExtension(SaveFileDialog1.FileName) & SpotColorManager.OutputFileSuffix & StringResources.StringTable.GetString(20998)
+                    plikWynikowy = IO.Path.GetDirectoryName(SaveFileDialog1.FileName) & StringResources.StringTable.GetString(20992) & IO.Path.GetFileNameWithoutExtension(SaveFileDialog1.FileName) & SpotColorManager.OutputFileSuffix & StringResources.StringTable.GetString(20998)
                     ' Page files are deleted only when the merged save reports success. On failure
                     ' they stay on disk.
-                    If SpotColorManager.SavePdfDocument(doc, pliktempCel, False, False) = True Then
+                    If SpotColorManager.SavePdfDocument(doc, plikWynikowy, False, False) = True Then
                         For idx As Integer = 1 To ListaStron.Length - 1
                             If IO.File.Exists(ListaStron(idx)) Then IO.File.Delete(ListaStron(idx))
                         Next idx
@@ -91,23 +91,23 @@ Partial Public Class MarkerForm
         If SpotColorManager.ReadBoolSetting(StringResources.StringTable.GetString(12178)) = False Then
             ' Uses the size from Oblicz_podglad, so that method must run before saving. Otherwise
             ' a fixed page size comes from settings and the group is centred on it below.
-            strona = New Page(_pageWidth, _pageHeight2, 0.0F)
+            strona = New Page(_pageWidth, _pageHeight, 0.0F)
         Else
             strona = New Page(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(12298)), SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(12408)), 0.0F)
         End If
         ' The group always takes the computed size, even when the page uses the fixed size from
         ' settings.
-        TransGroup = New TransformationGroup(0, 0, _pageWidth, _pageHeight2, 0)
+        TransGroup = New TransformationGroup(0, 0, _pageWidth, _pageHeight, 0)
         Me.tryb = True
         If SpotColorManager.IsBusy = True Then SpotColorManager.DrawPagePreviewDecorations(strona)
         DodajStrone(NazwaPliku, NumerStrony)
         '-------------------------------------------------------------------------------------
         'Dodaj linie
         If NumerStrony Mod 2 = 0 And (_markerMode = 0 Or _markerMode = 2) Then
-            DodajMarkery2()
+            DodajMarkery()
         End If
         If NumerStrony Mod 2 = 1 And (_markerMode = 0 Or _markerMode = 1) Then
-            DodajMarkery2()
+            DodajMarkery()
         End If
 
         'Dodaj linie korekcyjne
@@ -154,7 +154,7 @@ Partial Public Class MarkerForm
         PlikDoZapisu.Creator = SpotColorManager.PdfCreator
         Dim pliktemp As String
 
-        Dim temp As String = StringResources.StringTable.GetString(21010) & Strings.Left(My.Resources.LocalizedStrings.txtStrona, 1).ToUpper
+        Dim prefiksStrony As String = StringResources.StringTable.GetString(21010) & Strings.Left(My.Resources.LocalizedStrings.txtStrona, 1).ToUpper
 
         If SpotColorManager.ReadStringSetting(StringResources.StringTable.GetString(21018)) = "" Then 'Gdy prefix jest niezdefiniowany
             SpotColorManager.OutputFileSuffix = StringResources.StringTable.GetString(21042)
@@ -162,7 +162,7 @@ Partial Public Class MarkerForm
             SpotColorManager.OutputFileSuffix = StringResources.StringTable.GetString(21010) & SpotColorManager.ReadStringSetting(StringResources.StringTable.GetString(21018))
         End If
 
-        pliktemp = IO.Path.GetDirectoryName(NowaNazwaPliku) & StringResources.StringTable.GetString(20992) & IO.Path.GetFileNameWithoutExtension(NowaNazwaPliku) & temp & NumerStrony & SpotColorManager.OutputFileSuffix & StringResources.StringTable.GetString(20998)
+        pliktemp = IO.Path.GetDirectoryName(NowaNazwaPliku) & StringResources.StringTable.GetString(20992) & IO.Path.GetFileNameWithoutExtension(NowaNazwaPliku) & prefiksStrony & NumerStrony & SpotColorManager.OutputFileSuffix & StringResources.StringTable.GetString(20998)
 ' Retries the delete until it succeeds. When IsFileLocked is set, the page is neither saved nor
 ' recorded in ListaStron.
 SprobujPonownie:
@@ -172,14 +172,14 @@ SprobujPonownie:
         End If
         If SpotColorManager.IsFileLocked = False Then
             SpotColorManager.SavePdfDocument(PlikDoZapisu, pliktemp, False, SpotColorManager.IsBusy)
-            ' Records the saved path so the merge and delete steps in OnSaveClick can find this
+            ' Records the saved path so the merge and delete steps in OnRunClick can find this
             ' page.
             ListaStron(NumerStrony) = pliktemp
             PlikDoZapisu = Nothing
             strona = Nothing
         End If
     End Sub
-    Private Sub OnPagePreviewChanged(ByVal e As System.Object, ByVal o As System.EventArgs) Handles nud_Filepage.ValueChanged
+    Private Sub OnPagePreviewChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_Filepage.ValueChanged
         If SpotColorManager.LastFilePath <> "" Then 'ze jest PDF wybrany
             SpotColorManager.CurrentPage = New ImportedPage(SpotColorManager.CurrentDocument.GetPage(nud_Filepage.Value))
             Oblicz_Skalowanie(SpotColorManager.CurrentPage)
@@ -194,29 +194,29 @@ SprobujPonownie:
         Select Case SpotColorManager.ReadStringSetting(StringResources.StringTable.GetString(21056))
             Case StringResources.StringTable.GetString(2988)
                 _marginSize = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(13750))
-                IloscPionowa = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13504))
-                _pageTotal = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13462))
+                _firstEdgeCount = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13504))
+                _secondEdgeCount = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13462))
                 _markerMode = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13822))
             Case StringResources.StringTable.GetString(21080)
                 _marginSize = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(13434))
-                IloscPionowa = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13366))
-                _pageTotal = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13324))
+                _firstEdgeCount = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13366))
+                _secondEdgeCount = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13324))
                 _markerMode = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(16850))
             Case StringResources.StringTable.GetString(21086)
                 _marginSize = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(13154))
-                IloscPionowa = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13114))
-                _pageTotal = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13072))
+                _firstEdgeCount = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13114))
+                _secondEdgeCount = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13072))
 
                 _markerMode = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(17172))
             Case StringResources.StringTable.GetString(21092)
                 _marginSize = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(13184))
-                IloscPionowa = 0
-                _pageTotal = 0
+                _firstEdgeCount = 0
+                _secondEdgeCount = 0
                 _markerMode = SpotColorManager.ReadIntSetting("cmt_MarkerStronyD")
             Case StringResources.StringTable.GetString(21098)
                 _marginSize = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(13294))
-                IloscPionowa = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13254))
-                _pageTotal = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13212))
+                _firstEdgeCount = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13254))
+                _secondEdgeCount = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(13212))
 
                 _markerMode = SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(17780))
         End Select
@@ -226,46 +226,46 @@ SprobujPonownie:
         ' At 90 or 270 degrees, the two size settings swap roles. Any other angle leaves both
         ' fields unchanged from the last call.
         If SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104)) = 0 Or SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104)) = 180 Then ' obrocenie none lub 180 stopni
-            _leftMargin2 = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830))
-            _pageHeight = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788))
+            _contentWidth = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830))
+            _contentHeight = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788))
 
         End If
 
         If SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104)) = 90 Or SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21104)) = 270 Then
-            _leftMargin2 = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788))
-            _pageHeight = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830))
+            _contentWidth = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788))
+            _contentHeight = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830))
         End If
 
 
         ' The offset from the edge is setting 14054 plus the margin. Example: 5 and 10 with
         ' content 200 wide give offset 15 and width 230.
         _leftOffset = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054)) + _marginSize
-        _marginTop = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054)) + _marginSize
-        _pageWidth = (SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054)) + _marginSize) * 2 + _leftMargin2
-        _pageHeight2 = (SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054)) + _marginSize) * 2 + _pageHeight
+        _topOffset = SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054)) + _marginSize
+        _pageWidth = (SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054)) + _marginSize) * 2 + _contentWidth
+        _pageHeight = (SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054)) + _marginSize) * 2 + _contentHeight
 
         ' A negative 14054 can make the page smaller than its content. In that case the content
         ' size is used and the offset drops to 0.
-        If _pageWidth < _leftMargin2 Then
-            _pageWidth = _leftMargin2
+        If _pageWidth < _contentWidth Then
+            _pageWidth = _contentWidth
             _leftOffset = 0.0
         End If
 
 
-        If _pageHeight2 < _pageHeight Then
-            _pageHeight2 = _pageHeight
-            _marginTop = 0.0
+        If _pageHeight < _contentHeight Then
+            _pageHeight = _contentHeight
+            _topOffset = 0.0
         End If
 
 
-        _bottomMargin = _leftOffset + _pageHeight
-        _gridStartY = _marginTop + _leftMargin2
+        _bottomMargin = _leftOffset + _contentHeight
+        _gridStartY = _topOffset + _contentWidth
 
         ' Markers sit centred in the margin, half a margin from each edge.
         _firstColumnX = _marginSize / 2
         _lastColumnX = _pageWidth - _marginSize / 2
         _firstRowY = _marginSize / 2
-        _lastRowY = _pageHeight2 - _marginSize / 2
+        _lastRowY = _pageHeight - _marginSize / 2
 
         ' A negative 14054 moves the outer marker lines inward by its size. Example: -4 with
         ' margin 10 puts the first column at 9.
@@ -273,37 +273,37 @@ SprobujPonownie:
             _firstColumnX = _marginSize / 2 + -SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054))
             _lastColumnX = _pageWidth - _marginSize / 2 + SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054))
             _firstRowY = _marginSize / 2 + -SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054))
-            _lastRowY = _pageHeight2 - _marginSize / 2 + SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054))
+            _lastRowY = _pageHeight - _marginSize / 2 + SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(14054))
         End If
 
         If SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21158)) = 2 Or SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21158)) = 3 Then
-            If IloscPionowa > 1 Then
+            If _firstEdgeCount > 1 Then
                 ' Spreads markers evenly from the first to the last column. Example: 5 markers
                 ' from 5 to 205 are 50 apart. A count of 1 or less gives 0 and avoids dividing by
                 ' zero.
-                _columnSpacing = (_lastColumnX - _firstColumnX) / (IloscPionowa - 1)
+                _firstEdgeSpacing = (_lastColumnX - _firstColumnX) / (_firstEdgeCount - 1)
             Else
-                _columnSpacing = 0
+                _firstEdgeSpacing = 0
             End If
-            If _pageTotal > 1 Then
-                _leftMargin = (_lastColumnX - _firstColumnX) / (_pageTotal - 1)
+            If _secondEdgeCount > 1 Then
+                _secondEdgeSpacing = (_lastColumnX - _firstColumnX) / (_secondEdgeCount - 1)
             Else
-                _leftMargin = 0
+                _secondEdgeSpacing = 0
             End If
         End If
 
         If SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21158)) = 0 Or SpotColorManager.ReadIntSetting(StringResources.StringTable.GetString(21158)) = 1 Then
-            If IloscPionowa > 1 Then
+            If _firstEdgeCount > 1 Then
                 ' First minus last, so the step is negative whenever _lastRowY is larger than
                 ' _firstRowY.
-                _columnSpacing = (_firstRowY - _lastRowY) / (IloscPionowa - 1)
+                _firstEdgeSpacing = (_firstRowY - _lastRowY) / (_firstEdgeCount - 1)
             Else
-                _columnSpacing = 0
+                _firstEdgeSpacing = 0
             End If
-            If _pageTotal > 1 Then
-                _leftMargin = (_firstRowY - _lastRowY) / (_pageTotal - 1)
+            If _secondEdgeCount > 1 Then
+                _secondEdgeSpacing = (_firstRowY - _lastRowY) / (_secondEdgeCount - 1)
             Else
-                _leftMargin = 0
+                _secondEdgeSpacing = 0
             End If
         End If
 

@@ -69,7 +69,7 @@ Partial Public Class MarkerForm
                     SpotColorManager.IsInitializing = True
                     nst_SzerokoscWartosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15830)) * SpotColorManager.MillimetersPerPoint, 1)
                     nst_WysokoscWartosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)) * SpotColorManager.MillimetersPerPoint, 1)
-                    nud_ProcentSzerokosc.Value = Math.Round(CDbl(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15744))), 1)
+                    nud_ProcentSzerokosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15744)), 1)
 
                     SpotColorManager.IsInitializing = ref_Val
                 End If
@@ -87,7 +87,7 @@ Partial Public Class MarkerForm
                     nst_WysokoscWartosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15788)) * SpotColorManager.MillimetersPerPoint, 1)
                     ' Only the height percentage control is refreshed here. The active-page branch
                     ' refreshes only the width one.
-                    nud_ProcentWysokosc.Value = Math.Round(CDbl(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15702))), 1)
+                    nud_ProcentWysokosc.Value = Math.Round(SpotColorManager.ReadFloatSetting(StringResources.StringTable.GetString(15702)), 1)
                     SpotColorManager.IsInitializing = ref_Val
                 End If
             End If
@@ -173,14 +173,14 @@ Partial Public Class MarkerForm
         ' The files array is only indexed after this check confirms the format. When the format is
         ' absent, e.Effect is left unchanged.
         If e.Data.GetDataPresent(StringResources.StringTable.GetString(22884)) Then
-            Dim ckres As Boolean = False
+            Dim rozszerzenieZgodne As Boolean = False
             ' Only the first file is checked, so other files in the same drag are not examined.
             ' Lower-casing the extension makes the comparison case-insensitive, provided string
             ' 20998 is itself lower case.
             If System.IO.Path.GetExtension(files(0)).ToLower() = StringResources.StringTable.GetString(20998) Then
-                ckres = True
+                rozszerzenieZgodne = True
             End If
-            If ckres Then
+            If rozszerzenieZgodne Then
                 e.Effect = DragDropEffects.Copy
             Else
                 e.Effect = DragDropEffects.None

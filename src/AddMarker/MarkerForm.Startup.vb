@@ -318,7 +318,7 @@ Partial Public Class MarkerForm
             ' page size in millimetres: points times MillimetersPerPoint, rounded to one decimal.
             ' For example, at 25.4/72 mm per point a 595.28 pt width shows 210. Abs keeps the
             ' shown size positive even if a dimension is negative.
-            Me.Text = StringResources.StringTable.GetString(20882) & SpotColorManager.ShortenMiddle(IO.Path.GetFileName(SpotColorManager.LastFilePath), 40) & StringResources.StringTable.GetString(20924) & CStr(Round(Abs(CType(SpotColorManager.CurrentPage.Dimensions, AreaDimensions).Width) * SpotColorManager.MillimetersPerPoint, 1)) & StringResources.StringTable.GetString(20934) & CStr(Round(Abs(CType(SpotColorManager.CurrentPage.Dimensions, AreaDimensions).Height) * SpotColorManager.MillimetersPerPoint, 1)) & StringResources.StringTable.GetString(20940)
+            Me.Text = StringResources.StringTable.GetString(20882) & SpotColorManager.ShortenMiddle(IO.Path.GetFileName(SpotColorManager.LastFilePath), 40) & StringResources.StringTable.GetString(20924) & CStr(Round(Abs(SpotColorManager.CurrentPage.Dimensions.Width) * SpotColorManager.MillimetersPerPoint, 1)) & StringResources.StringTable.GetString(20934) & CStr(Round(Abs(SpotColorManager.CurrentPage.Dimensions.Height) * SpotColorManager.MillimetersPerPoint, 1)) & StringResources.StringTable.GetString(20940)
 
             SplashScreen1.ProgressBarAdv1.Value = SplashScreen1.ProgressBarAdv1.Value + 5
 

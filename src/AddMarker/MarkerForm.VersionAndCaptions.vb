@@ -56,7 +56,7 @@ Partial Public Class MarkerForm
     End Sub
 
 
-    Private Sub CheckVersionOnLoad(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub CheckVersionOnShown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             If New Version(_latestVersion) > My.Application.Info.Version Then
                 My.Forms.DialogFormNowaWersja.ButtonX_Wykonaj.Text = "Pobierz najnowszą wersję " & _latestVersion & "."
@@ -120,12 +120,12 @@ Partial Public Class MarkerForm
         cmt_LKStrony.Enabled = cbt_LiniaKorekcyjna.Checked
         tlp_Centrowanie.Enabled = cbt_CentrujNaStronie.Checked
         ' Runs last because the captions read the settings and control values restored above.
-        UaktualnikOpisyPaneli()
+        UaktualnijOpisyPaneli()
 
         SpotColorManager.IsInitializing = ps_LastValue
     End Sub
 
-    Public Sub UaktualnikOpisyPaneli()
+    Public Sub UaktualnijOpisyPaneli()
 
         ' Only methods 0, 1 and 2 set this caption; any other value keeps the previous text. The
         ' whole caption is upper-cased, units included.
@@ -137,7 +137,7 @@ Partial Public Class MarkerForm
             If SpotColorManager.ReadIntSetting("SkalowanieSzerWys") = 2 Then GroupBarItemSkalowanie.Text = (SpotColorManager.GetText_Path("pnStalaWysokosc") + " " + Math.Round(nst_WysokoscWartosc.Value, 1).ToString + " mm").ToUpper
         End If
 
-        GroupBarItemMarkery.Text = (SpotColorManager.GetText_Path("pnMarkery") + ": " + SpotColorManager.ReadStringSetting("SelectedTab") + " - " + _markerSize.ToString + "cm, " + SpotColorManager.GetText_Path("pnOdleglosc") + " " + _pageTotal.ToString).ToUpper
+        GroupBarItemMarkery.Text = (SpotColorManager.GetText_Path("pnMarkery") + ": " + SpotColorManager.ReadStringSetting("SelectedTab") + " - " + _markerSize.ToString + "cm, " + SpotColorManager.GetText_Path("pnOdleglosc") + " " + _secondEdgeCount.ToString).ToUpper
         If Not SpotColorManager.ReadBoolSetting("cbt_CentrujNaStronie") Then
             GroupBarItemKorekcyjna.Text = (SpotColorManager.GetText_Path("pnLinieKorekcyjne") + " " + nst_SzerokoscLK.Value.ToString).ToUpper
         Else
@@ -171,8 +171,8 @@ Partial Public Class MarkerForm
 
         If xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(0).InnerText.ToLower = "spot" Then
 
-            Dim PvColor As New CmykColor(CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(2).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(3).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(4).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(5).InnerText) / 100)
-            pc_SpotColorInk = New SpotColorInk(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(1).InnerText, PvColor)
+            Dim pc_AlternateColor As New CmykColor(CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(2).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(3).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(4).InnerText) / 100, CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(5).InnerText) / 100)
+            pc_SpotColorInk = New SpotColorInk(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(1).InnerText, pc_AlternateColor)
             ' Tint is a percentage, e.g. 50 gives 0.5. The CMYK built above is the ink's alternate
             ' colour.
             pv_Color = New SpotColor(CSng(xml_doc.SelectSingleNode(".//Color/" + NazwaNode).ChildNodes(6).InnerText) / 100, pc_SpotColorInk)

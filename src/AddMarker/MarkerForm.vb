@@ -190,24 +190,24 @@ Partial Public Class MarkerForm
     Private _activeView As ceTe.DynamicPDF.Viewer.View
 
     ''' <summary>
-    ''' These Singles start at 0 and the Booleans at False. If _columnSpacing, _widthScale or
+    ''' These Singles start at 0 and the Booleans at False. If _firstEdgeSpacing, _widthScale or
     ''' _heightScale is used as a divisor before it is set, Single division gives Infinity, or NaN
     ''' for 0/0, instead of raising an exception, and the bad value carries silently into later
     ''' coordinates. A Single holds about seven significant digits.
     ''' </summary>
     Private _marginSize As Single
     Private _pageIndex As Integer
-    Private _pageTotal As Integer
+    Private _secondEdgeCount As Integer
     Private _needsCorrectionLine As Boolean
-    Private _leftMargin2 As Single
-    Private _pageHeight As Single
+    Private _contentWidth As Single
+    Private _contentHeight As Single
     Private _markerMode As Integer
     Private _firstColumnX As Single
     Private _lastColumnX As Single
     Private _firstRowY As Single
     Private _lastRowY As Single
     Private _leftOffset As Single
-    Private _marginTop As Single
+    Private _topOffset As Single
     Private _bottomMargin As Single
     Private _gridStartY As Single
     Private _widthScale As Single
