@@ -131,8 +131,7 @@ Module SpotColorManager
                     End If
                 Catch ex As SystemException
                 Catch emsg As FileIO.MalformedLineException
-                    Dim linianr As String = My.Resources.LocalizedStrings.txtWiersz
-                    NaszMsgBox((linianr & Chr(34) & emsg.Message & Chr(34) & My.Resources.LocalizedStrings.txt_Wiersz_jest_bledny), My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtOk, "", "", "i"c, False)
+                    NaszMsgBox((My.Resources.LocalizedStrings.txtWiersz & ControlChars.Quote & emsg.Message & ControlChars.Quote & My.Resources.LocalizedStrings.txt_Wiersz_jest_bledny), My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtOk, "", "", "i"c, False)
                 End Try
             End While
         End Using 'FiPr
@@ -159,7 +158,7 @@ Module SpotColorManager
             For ix = 0 To Form_Kolor.CBox_ListaSpot.Items.Count - 1
                 ' Line breaks are stripped so each item stays on a single line of the file.
                 ' Each item is written as "Name,C,M,Y,K", the format the loader reads.
-                Dim dane As String = (Form_Kolor.CBox_ListaSpot.Items.Item(ix).Key & "," & Replace(Form_Kolor.CBox_ListaSpot.Items.Item(ix).Value, " ", ",")).ToString.Replace(Chr(10), "").ToString.Replace(Chr(13), "")
+                Dim dane As String = (Form_Kolor.CBox_ListaSpot.Items.Item(ix).Key & "," & Replace(Form_Kolor.CBox_ListaSpot.Items.Item(ix).Value, " ", ",")).ToString.Replace(vbLf, "").Replace(vbCr, "")
                 SW.WriteLine(dane)
             Next ix
             SW.Close()
@@ -198,7 +197,7 @@ Module SpotColorManager
 
         DialogForm.ShowDialog()
 
-        ' Callers compare this result with 1, which is DialogResult.OK.
+        ' Callers compare this result with DialogResult.OK.
         Return DialogForm.DialogResult
 
     End Function 'NaszMsgBox
@@ -227,8 +226,7 @@ Module SpotColorManager
             End While
 
             'Ustawienia Optymalizacji pliku 
-            Dim My_Optimize_Parametr As DocumentOptimization = New DocumentOptimization(OptymalizeOk)
-            New_PDF.Optimization = My_Optimize_Parametr
+            New_PDF.Optimization = New DocumentOptimization(OptymalizeOk)
 
             New_PDF.Producer = PdfProducer
             New_PDF.Creator = PdfCreator
@@ -279,14 +277,13 @@ Module SpotColorManager
                         OptymalizeOk = False
                         ' This is the second attempt, with optimization turned off. OptymalizeOk
                         ' is ByVal, so the caller's value is unchanged.
-                        My_Optimize_Parametr = New DocumentOptimization(OptymalizeOk)
-                        New_PDF.Optimization = My_Optimize_Parametr
+                        New_PDF.Optimization = New DocumentOptimization(OptymalizeOk)
                         Try
                             New_PDF.Draw(NazwaPDF)
                             SavePdfDocument = True
                         Catch ex3 As Exception
                             'zwróci blad i nie zapisze pliku
-                            NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & Chr(34) & NazwaPDF & Chr(34) & Chr(10) & ex3.Message.ToString, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtOk, "", "", "!"c, False)
+                            NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & ControlChars.Quote & NazwaPDF & ControlChars.Quote & vbLf & ex3.Message, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtOk, "", "", "!"c, False)
                             SavePdfDocument = False
                         End Try
                     End Try
@@ -295,7 +292,7 @@ Module SpotColorManager
                         New_PDF.Draw(NazwaPDF)
                         SavePdfDocument = True
                     Catch ex As Exception
-                        NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & Chr(34) & NazwaPDF & Chr(34) & Chr(10) & ex.Message.ToString, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtOk, "", "", "!"c, False)
+                        NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_poprawnie_zapisac_pliku & ControlChars.Quote & NazwaPDF & ControlChars.Quote & vbLf & ex.Message, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtOk, "", "", "!"c, False)
                         SavePdfDocument = False
                     End Try
                 End If
@@ -352,25 +349,25 @@ Module SpotColorManager
         End If
     End Function
 
-    Public Function DeleteFileWithRetry(ByVal stun As String) As Boolean
+    Public Function DeleteFileWithRetry(ByVal sciezkaPliku As String) As Boolean
 
         DeleteFileWithRetry = True
         IsFileLocked = False
 
-        Dim plik As IO.FileInfo = New IO.FileInfo(stun)
+        Dim plik As IO.FileInfo = New IO.FileInfo(sciezkaPliku)
         Try
             ' A file that does not exist counts as deleted.
-            If System.IO.File.Exists(stun) Then plik.Delete()
+            If System.IO.File.Exists(sciezkaPliku) Then plik.Delete()
             IsFileLocked = False
             DeleteFileWithRetry = True
         Catch ex As Exception
             ' Type names are compared exactly, so subclasses of IOException do not match here. Any
             ' unmatched exception leaves the function returning True with IsFileLocked False.
             If ex.GetType.Name = "IOException" Then
-                ' A result of 1 (DialogResult.OK) asks for a retry: False with IsFileLocked False
+                ' A result of DialogResult.OK asks for a retry: False with IsFileLocked False
                 ' keeps the caller looping. Any other result returns True with IsFileLocked True,
                 ' so the caller stops and writes nothing.
-                If NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_utworzyc_pliku & vbCrLf & stun & vbCrLf & My.Resources.LocalizedStrings.txtPlik_zajety_inna_aplikacja & vbCrLf & My.Resources.LocalizedStrings.txtZwolnij_plik_iponow, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtPonow, My.Resources.LocalizedStrings.txtAnuluj, "", "!"c, False) = 1 Then
+                If NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_utworzyc_pliku & vbCrLf & sciezkaPliku & vbCrLf & My.Resources.LocalizedStrings.txtPlik_zajety_inna_aplikacja & vbCrLf & My.Resources.LocalizedStrings.txtZwolnij_plik_iponow, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtPonow, My.Resources.LocalizedStrings.txtAnuluj, "", "!"c, False) = DialogResult.OK Then
                     DeleteFileWithRetry = False
                     IsFileLocked = False
                 Else
@@ -381,7 +378,7 @@ Module SpotColorManager
             If ex.GetType.Name = "UnauthorizedAccessException" Then
                 ' As above: retry keeps the caller looping, any other answer stops it and nothing
                 ' is written.
-                If NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_uzyskac_dostepu & vbCrLf & stun & vbCrLf & My.Resources.LocalizedStrings.txtPrawdopodobnie_only_read, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtPonow, My.Resources.LocalizedStrings.txtAnuluj, "", "!"c, False) = 1 Then
+                If NaszMsgBox(My.Resources.LocalizedStrings.txtNie_mozna_uzyskac_dostepu & vbCrLf & sciezkaPliku & vbCrLf & My.Resources.LocalizedStrings.txtPrawdopodobnie_only_read, My.Resources.LocalizedStrings.txtKomunikat, My.Resources.LocalizedStrings.txtPonow, My.Resources.LocalizedStrings.txtAnuluj, "", "!"c, False) = DialogResult.OK Then
                     DeleteFileWithRetry = False
                     IsFileLocked = False
                 Else
@@ -441,11 +438,11 @@ Module SpotColorManager
                         AddHandler WNUD.GotFocus, New System.EventHandler(AddressOf SendKeysOnFocus)
                         'Dodanie EVENT-u mouse click
                         AddHandler WNUD.MouseClick, New System.Windows.Forms.MouseEventHandler(AddressOf SendKeysOnFocus)
-                        If Left(child.Name.ToString, 4) = "nst_" Then '-- Edytory numeryczne Mierzone
+                        If Left(child.Name, 4) = "nst_" Then '-- Edytory numeryczne Mierzone
                             AddHandler WNUD.ValueChanged, New System.EventHandler(AddressOf OnScaleValueChanged)
                         End If
 
-                        If Left(child.Name.ToString, 4) = "nit_" Then '-- Edytory numeryczne nie-mierzone
+                        If Left(child.Name, 4) = "nit_" Then '-- Edytory numeryczne nie-mierzone
                             AddHandler WNUD.ValueChanged, New System.EventHandler(AddressOf OnNumericValueChanged)
                         End If
                         ' WinForms raises MouseWheel with HandledMouseEventArgs, which makes the
@@ -455,39 +452,39 @@ Module SpotColorManager
 
                     Case Is = "System.Windows.Forms.RadioButton"
                         Dim WRB As RadioButton = CType(child, System.Windows.Forms.RadioButton)
-                        If Left(child.Name.ToString, 4) = "rbt_" Or Left(child.Name.ToString, 4) = "rbf_" Then
+                        If Left(child.Name, 4) = "rbt_" Or Left(child.Name, 4) = "rbf_" Then
                             AddHandler WRB.CheckedChanged, New System.EventHandler(AddressOf OnRadioChecked)
                         End If
 
                     Case Is = "Syncfusion.Windows.Forms.Tools.RadioButtonAdv"
                         Dim WRB As Syncfusion.Windows.Forms.Tools.RadioButtonAdv = CType(child, Syncfusion.Windows.Forms.Tools.RadioButtonAdv)
                         WRB.BackColor = System.Drawing.Color.Transparent
-                        If Left(child.Name.ToString, 4) = "rbt_" Or Left(child.Name.ToString, 4) = "rbf_" Then
+                        If Left(child.Name, 4) = "rbt_" Or Left(child.Name, 4) = "rbf_" Then
                             AddHandler WRB.CheckChanged, New System.EventHandler(AddressOf OnRadioChecked)
                         End If
 
                     Case Is = "System.Windows.Forms.CheckBox"
                         Dim WCB As CheckBox = CType(child, System.Windows.Forms.CheckBox)
-                        If Left(child.Name.ToString, 4) = "cbt_" Or Left(child.Name.ToString, 4) = "cbf_" Then
+                        If Left(child.Name, 4) = "cbt_" Or Left(child.Name, 4) = "cbf_" Then
                             AddHandler WCB.CheckedChanged, New System.EventHandler(AddressOf OnCheckStateChanged)
                         End If
 
                     Case Is = "Syncfusion.Windows.Forms.Tools.CheckBoxAdv"
                         Dim WCB As Syncfusion.Windows.Forms.Tools.CheckBoxAdv = CType(child, Syncfusion.Windows.Forms.Tools.CheckBoxAdv)
                         WCB.BackColor = System.Drawing.Color.Transparent
-                        If Left(child.Name.ToString, 4) = "cbt_" Or Left(child.Name.ToString, 4) = "cbf_" Then
+                        If Left(child.Name, 4) = "cbt_" Or Left(child.Name, 4) = "cbf_" Then
                             AddHandler WCB.CheckStateChanged, New System.EventHandler(AddressOf OnCheckStateChanged)
                         End If
 
                     Case Is = "System.Windows.Forms.ComboBox"
                         Dim wCo As ComboBox = CType(child, System.Windows.Forms.ComboBox)
-                        If Left(child.Name.ToString, 4) = "cmt_" Or Left(child.Name.ToString, 4) = "cmf_" Then
+                        If Left(child.Name, 4) = "cmt_" Or Left(child.Name, 4) = "cmf_" Then
                             AddHandler wCo.SelectedIndexChanged, New System.EventHandler(AddressOf OnSelectedIndexChanged)
                         End If
 
                     Case Is = "System.Windows.Forms.Button"
                         Dim WBu As Button = CType(child, System.Windows.Forms.Button)
-                        If Left(child.Name.ToString, 4) = "bkt_" Or Left(child.Name.ToString, 4) = "bkf_" Then
+                        If Left(child.Name, 4) = "bkt_" Or Left(child.Name, 4) = "bkf_" Then
                             AddHandler WBu.Click, New System.EventHandler(AddressOf OnColorButtonClick)
                         End If
 
@@ -496,7 +493,7 @@ Module SpotColorManager
                         ' Only three characters are compared here, so any name starting tbt or tbf
                         ' is written back on Leave, while LoadControlValues requires the
                         ' underscore.
-                        If Left(child.Name.ToString, 3) = "tbt" Or Left(child.Name.ToString, 3) = "tbf" Then
+                        If Left(child.Name, 3) = "tbt" Or Left(child.Name, 3) = "tbf" Then
                             AddHandler wTe.Leave, New System.EventHandler(AddressOf WprowadzanieDanych_Leave)
                         End If
                 End Select
@@ -510,12 +507,11 @@ Module SpotColorManager
         ' LoadControlValues set control values without the resulting change events writing them
         ' back.
         If IsInitializing = False Then
-            Dim WTest As XmlNode = SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString)
             ' The millimetre value is rounded to 0.1 and stored in points: 10.04 mm becomes 10.0 ×
             ' 2.8346457 = 28.346457. CStr formats with the current culture, so the stored text may
             ' hold a decimal comma. ReadFloatSetting accepts that by turning a comma into a
             ' period.
-            WTest.InnerText = CStr(Math.Round(sender.Value, 1) * PointsPerMillimeter).ToString(CultureInfo.InvariantCulture)
+            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name).InnerText = CStr(Math.Round(sender.Value, 1) * PointsPerMillimeter).ToString(CultureInfo.InvariantCulture)
             MarkerForm.Oblicz_Skalowanie(CurrentPage)
             ' Only controls whose third name character equals txtPodgladud redraw the preview; the
             ' others only update the XML.
@@ -525,7 +521,7 @@ Module SpotColorManager
 
     Public Sub OnNumericValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False Then
-            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.Value
+            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name).InnerText = sender.Value
             MarkerForm.Oblicz_Skalowanie(CurrentPage)
             If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
@@ -536,7 +532,7 @@ Module SpotColorManager
             ' The last three characters of a radio button's name carry its value and the rest
             ' after the prefix is the XML key, so "rbt_Pos002" writes 2 to node "Pos". Only the
             ' button being checked writes, so the one being cleared does not overwrite it.
-            Dim klucz As String = Mid(sender.Name, 5, sender.Name.ToString.Length - 7)
+            Dim klucz As String = Mid(sender.Name, 5, sender.Name.Length - 7)
             SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & klucz).InnerText = Val(Right(sender.Name, 3))
             MarkerForm.Oblicz_Skalowanie(CurrentPage)
             If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
@@ -546,7 +542,7 @@ Module SpotColorManager
     Public Sub OnCheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False Then
             ' The Boolean is stored as the text "True" or "False".
-            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.Checked
+            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name).InnerText = sender.Checked
             If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
     End Sub
@@ -554,7 +550,7 @@ Module SpotColorManager
     Public Sub OnSelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsInitializing = False Then
             ' The index is stored, as LoadControlValues and the drawing code read it back.
-            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.SelectedIndex
+            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name).InnerText = sender.SelectedIndex
             If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
     End Sub
@@ -562,7 +558,7 @@ Module SpotColorManager
 
         If IsInitializing = False Then
 
-            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name.ToString).InnerText = sender.Text
+            SettingsDocument.SelectSingleNode(My.Resources.LocalizedStrings.txtDocPg & sender.Name).InnerText = sender.Text
 
             If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
@@ -574,7 +570,7 @@ Module SpotColorManager
             ' TabColors(3). Val yields 0 when they are not digits.
             Dim iKolor As Integer = Val(Mid(sender.Name, 5, 2))
 
-            MarkerForm.TabColors(iKolor) = MarkerForm.DefiniujKolor(MarkerForm.TabColors(iKolor), SettingsDocument, sender.Name.ToString, sender)
+            MarkerForm.TabColors(iKolor) = MarkerForm.DefiniujKolor(MarkerForm.TabColors(iKolor), SettingsDocument, sender.Name, sender)
 
             If Mid(sender.Name, 3, 1) = My.Resources.LocalizedStrings.txtPodgladud Then MarkerForm.Narysuj_podglad()
         End If
@@ -597,34 +593,34 @@ Module SpotColorManager
                         ' This reverses the write in OnScaleValueChanged: 28.346457 points ×
                         ' 0.35278 ≈ 10.0 mm after rounding to one decimal. The result must lie
                         ' within the control's Minimum and Maximum, or setting Value throws.
-                        If Left(child.Name.ToString, 4) = "nst_" Then WNUD.Value = CDec(Math.Round(ReadFloatSetting(child.Name.ToString) * MillimetersPerPoint, 1))
-                        If Left(child.Name.ToString, 4) = "nit_" Then WNUD.Value = ReadIntSetting(child.Name.ToString)
+                        If Left(child.Name, 4) = "nst_" Then WNUD.Value = CDec(Math.Round(ReadFloatSetting(child.Name) * MillimetersPerPoint, 1))
+                        If Left(child.Name, 4) = "nit_" Then WNUD.Value = ReadIntSetting(child.Name)
                         Continue For
 
                     Case Is = "System.Windows.Forms.CheckBox"
                         Dim wCB As CheckBox = CType(child, System.Windows.Forms.CheckBox)
-                        If Left(child.Name.ToString, 4) = "cbt_" Or Left(child.Name.ToString, 4) = "cbf_" Then wCB.Checked = ReadBoolSetting(child.Name.ToString)
+                        If Left(child.Name, 4) = "cbt_" Or Left(child.Name, 4) = "cbf_" Then wCB.Checked = ReadBoolSetting(child.Name)
                         Continue For
                     Case Is = "System.Windows.Forms.TextBox"
                         Dim WTC As TextBox = CType(child, System.Windows.Forms.TextBox)
-                        If Left(child.Name.ToString, 4) = "tbt_" Or Left(child.Name.ToString, 4) = "tbf_" Then WTC.Text = ReadStringSetting(child.Name.ToString)
+                        If Left(child.Name, 4) = "tbt_" Or Left(child.Name, 4) = "tbf_" Then WTC.Text = ReadStringSetting(child.Name)
                         Continue For
                     Case Is = "Syncfusion.Windows.Forms.Tools.CheckBoxAdv"
                         Dim wCB As Syncfusion.Windows.Forms.Tools.CheckBoxAdv = CType(child, Syncfusion.Windows.Forms.Tools.CheckBoxAdv)
-                        If Left(child.Name.ToString, 4) = "cbt_" Or Left(child.Name.ToString, 4) = "cbf_" Then wCB.Checked = ReadBoolSetting(child.Name.ToString)
+                        If Left(child.Name, 4) = "cbt_" Or Left(child.Name, 4) = "cbf_" Then wCB.Checked = ReadBoolSetting(child.Name)
                         Continue For
                     Case Is = "System.Windows.Forms.ComboBox"
                         Dim wCB As ComboBox = CType(child, System.Windows.Forms.ComboBox)
                         ' The stored number is used as an index and must be -1 to Count − 1, or
                         ' the assignment throws.
-                        If Left(child.Name.ToString, 4) = "cmt_" Or Left(child.Name.ToString, 4) = "cmf_" Then wCB.SelectedIndex = ReadIntSetting(child.Name.ToString)
+                        If Left(child.Name, 4) = "cmt_" Or Left(child.Name, 4) = "cmf_" Then wCB.SelectedIndex = ReadIntSetting(child.Name)
                         Continue For
 
                     Case Is = "System.Windows.Forms.Button"
                         Dim WBu As Button = CType(child, System.Windows.Forms.Button)
-                        If Left(child.Name.ToString, 4) = "bkt_" Or Left(child.Name.ToString, 4) = "bkf_" Then
+                        If Left(child.Name, 4) = "bkt_" Or Left(child.Name, 4) = "bkf_" Then
                             Dim x As Integer = CInt(Val(Mid(WBu.Name, 5, 2)))
-                            MarkerForm.TabColors(x) = MarkerForm.UtworzKolorZNode(SettingsDocument, WBu.Name.ToString, WBu)
+                            MarkerForm.TabColors(x) = MarkerForm.UtworzKolorZNode(SettingsDocument, WBu.Name, WBu)
                         End If
                         Continue For
                 End Select
