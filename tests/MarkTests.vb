@@ -1,7 +1,7 @@
 Imports PdfSharp.Pdf.IO
 Imports StringResources
 
-' Issue 9's jobs through the program's own code, behind the start (Workspace): a PDF opened by dropping it, page
+' The marking jobs through the program's own code, behind the start (Workspace): a PDF opened by dropping it, page
 ' navigation and the preview, Run (one PDF per page, then merged), the folder job, a page file that cannot be written.
 Public Class MarkTests
     ' Three pages: A4 portrait, landscape, portrait (points). Marker type A of the settings adds 28.3 pt each side.

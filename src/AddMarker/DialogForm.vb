@@ -13,18 +13,18 @@ Public Class DialogForm
     End Sub
 
 
-    Private Sub ButtonX_rysuj2_Click(sender As Object, e As EventArgs) Handles ButtonX2.Click
+    Private Sub ButtonX2_Click(sender As Object, e As EventArgs) Handles ButtonX2.Click
         Me.DialogResult = DialogResult.Cancel
         Me.Close()
     End Sub
 
-    Private Sub ButtonX_rysuj3_Click(sender As Object, e As EventArgs) Handles ButtonX3.Click
+    Private Sub ButtonX3_Click(sender As Object, e As EventArgs) Handles ButtonX3.Click
         Me.DialogResult = DialogResult.Abort
         Me.Close()
     End Sub
 
 
-    Private Sub ButtonX_rysuj_Click(sender As System.Object, e As System.EventArgs) Handles ButtonX1.Click
+    Private Sub ButtonX1_Click(sender As System.Object, e As System.EventArgs) Handles ButtonX1.Click
         Me.DialogResult = DialogResult.OK
         Cursor.Current = Cursors.Default
         Me.Close()
